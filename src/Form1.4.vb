@@ -453,6 +453,7 @@ Partial Public Class Form1
 			ch_Teki1_1_Val36_1_2_4_cnt(i) = 0
 		Next 
 		
+		Call InitTeki1_1_55_E_Val1_1_0()
 		Call InitTeki1_1_55_E_Val1_1_1()
 		Call InitTeki1_1_55_E_Val1_1_2()
 		Call InitTeki1_1_55_E_Val1_1_3()
