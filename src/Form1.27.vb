@@ -27,7 +27,7 @@ Partial Public Class Form1
             g.DrawImage(picBacks0_0_0.Image, ch_Backs0_0_0_Px, ch_Backs0_0_0_Py - B480, B270, B480)
             g.DrawImage(back, ch_Back0_0_0_Px, ch_Back0_0_0_Py, B270, B480)
             g.DrawImage(back, ch_Back0_0_0_Px, ch_Back0_0_0_Py - B480, B270, B480)
-            DrawPicSized(g, Pic("picJBack0_" & (1 + ch_Back0_1_BkfCnt1_1 \ 4)), ch_Back0_1_Px, ch_Back0_1_Py, (ch_Back0_1_Sx1_1 - ch_Back0_1_Sx1_2) \ 2, (ch_Back0_1_Sy1_1 - ch_Back0_1_Sy1_2) \ 2)
+            DrawPicSized(g, Pic("picJBack0_" & (1 + ch_Back0_1_BkfCnt1_1 \ 4)), ch_Back0_1_Px, ch_Back0_1_Py, (ch_Back0_1_Sx1_1 - ch_Back0_1_Sx1_2) \ 4, (ch_Back0_1_Sy1_1 - ch_Back0_1_Sy1_2) \ 4)
 
             For i = 0 To ch_Jiki1_1_Bkf1_1_MAX
                 If ch_Jiki1_1_Bkf1_1_Active(i) = 1 Then DrawPic(g, picJiki1_Ha01.Image, ch_Jiki1_1_Bkf1_1_Px(i), ch_Jiki1_1_Bkf1_1_Py(i))

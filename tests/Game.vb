@@ -20,6 +20,13 @@ Friend Module Game
         Return f
     End Function
 
+    ''' <summary>A shown game run on to tick 292 of stage 1, where the ship is free to move.</summary>
+    Friend Function InStage() As ShooterVB004.Form1
+        Dim f = NewGame()
+        TickTo(f, 292)
+        Return f
+    End Function
+
     Friend Function GetValue(ByVal target As Object, ByVal name As String) As Object
         Dim field As FieldInfo = target.GetType().GetField(name, Members)
         If field IsNot Nothing Then Return field.GetValue(target)
