@@ -4,7 +4,9 @@ Public Class StageTests
         Dim f = NewGame()
         TickTo(f, 200)
         Assert.Equal(0, GetValue(f, "m_Back_No"))
+        f.ch_Teki1_1_55_E_Val1_1_0_active(3) = 1
         Tick(f, 2)
+        Assert.Equal(0, f.ch_Teki1_1_55_E_Val1_1_0_active(3))
         Assert.Equal(1, GetValue(f, "m_Back_No"))
         Assert.Equal(0, GetValue(f, "m_Score"))
         Assert.Equal(-6550, f.ch_Jiki1_1_Py)
