@@ -276,7 +276,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub PutTeki1_1(ByVal ti1_1 As Integer, ByVal ADD_DX As Integer, ByVal ADD_DY As Integer)
 
-        Dim r1 As System.Random = New System.Random()
+        Static r1 As System.Random = New System.Random()
 
         If ch_Teki1_1_Active(ti1_1) = 0 Then
 

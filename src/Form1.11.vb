@@ -359,10 +359,6 @@ Partial Public Class Form1
 			ch_Teki1_1_M_Val1_1_0_dr(Kazu0, Kazu1) = Math.PI / 2
 			ch_Teki1_1_M_Val1_1_0_drt(Kazu0, Kazu1) = 0
 			ch_Teki1_1_M_Val1_1_0_acnt(Kazu0, Kazu1) = 0
-			' Filling a slot zeroes this enemy's volley count, so the later threshold tests in
-			' SetTeki1_1_M_Val1_1_0 see zero and the count starts over. A slot that is still
-			' active is skipped and leaves the count running.
-			ch_Teki1_1_M_Val1_1_0_cnt(Kazu0) = 0
 
 			ch_Teki1_1_M_Val1_1_0_bonbon(Kazu0, Kazu1) = 0
 			ch_Teki1_1_M_Val1_1_0_bonbon_cnt(Kazu0, Kazu1) = 0

@@ -453,8 +453,6 @@ Partial Public Class Form1
             ' 攻撃を初期化する
             ' 敵の攻撃中を初期化する
             ch_Teki1_1_E_Val1_1_0_acnt(Kazu0, Kazu1) = 0
-            ' 敵の攻撃パターンカウンタ
-            ch_Teki1_1_E_Val1_1_0_cnt(Kazu0) = 0
 
             ' Set only after position, speed and aim are stored.
             ch_Teki1_1_E_Val1_1_0_active(Kazu0, Kazu1) = 1
@@ -533,11 +531,11 @@ Partial Public Class Form1
                 '==============================================
                 ' ちいさな爆発が壁に当たった判定
                 '==============================================
-                If ch_Teki1_1_E_Val1_1_0_x(cnt0, 5) <= -(3 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_0_x(cnt0, 5) >= B270 + _
+                If ch_Teki1_1_E_Val1_1_0_x(cnt0, cnt2) <= -(3 * 10) Or _
+                   ch_Teki1_1_E_Val1_1_0_x(cnt0, cnt2) >= B270 + _
                                                        (3 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_0_y(cnt0, 5) <= -(6 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_0_y(cnt0, 5) >= B480 + _
+                   ch_Teki1_1_E_Val1_1_0_y(cnt0, cnt2) <= -(6 * 10) Or _
+                   ch_Teki1_1_E_Val1_1_0_y(cnt0, cnt2) >= B480 + _
                                                        (6 * 10) Then
                     ' セットされていたメンバー変数をクリアする
                     ch_Teki1_1_E_Val1_1_0_x(cnt0, cnt2) = -(555 * 10)
@@ -635,8 +633,6 @@ Partial Public Class Form1
             ' 攻撃を初期化する
             ' 敵の攻撃中を初期化する
             ch_Teki1_1_E_Val1_1_1_acnt(Kazu0, Kazu1) = 0
-            ' 敵の攻撃パターンカウンタ
-            ch_Teki1_1_E_Val1_1_1_cnt(Kazu0) = 0
 
             ch_Teki1_1_E_Val1_1_1_active(Kazu0, Kazu1) = 1
         End If
@@ -716,11 +712,11 @@ Partial Public Class Form1
                 '==============================================
                 ' ちいさな爆発が壁に当たった判定
                 '==============================================
-                If ch_Teki1_1_E_Val1_1_1_x(cnt0, 5) <= -(3 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_1_x(cnt0, 5) >= B270 + _
+                If ch_Teki1_1_E_Val1_1_1_x(cnt0, cnt2) <= -(3 * 10) Or _
+                   ch_Teki1_1_E_Val1_1_1_x(cnt0, cnt2) >= B270 + _
                                                        (3 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_1_y(cnt0, 5) <= -(6 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_1_y(cnt0, 5) >= B480 + _
+                   ch_Teki1_1_E_Val1_1_1_y(cnt0, cnt2) <= -(6 * 10) Or _
+                   ch_Teki1_1_E_Val1_1_1_y(cnt0, cnt2) >= B480 + _
                                                        (6 * 10) Then
                     ' セットされていたメンバー変数をクリアする
                     ch_Teki1_1_E_Val1_1_1_x(cnt0, cnt2) = -(555 * 10)
@@ -815,8 +811,6 @@ Partial Public Class Form1
             ' 攻撃を初期化する
             ' 敵の攻撃中を初期化する
             ch_Teki1_1_E_Val1_1_2_acnt(Kazu0, Kazu1) = 0
-            ' 敵の攻撃パターンカウンタ
-            ch_Teki1_1_E_Val1_1_2_cnt(Kazu0) = 0
             ch_Teki1_1_E_Val1_1_2_active(Kazu0, Kazu1) = 1
         End If
     End Sub

@@ -20,10 +20,9 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_2_x(i, j) = ch_Teki1_1_E_Val1_1_2_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_2_dx(i, j) * System.Math.Cos(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_2_y(i, j) = ch_Teki1_1_E_Val1_1_2_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_2_dy(i, j) * System.Math.Sin(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(i, j)))
                 End If
-                ' Only slot 5, the last shot of the row, is tested. Every slot of row i is parked
-                ' together once that shot is 30 pixels past either side or 60 past the top or
-                ' bottom, and earlier shots keep moving until then.
-                If ch_Teki1_1_E_Val1_1_2_x(i, 5) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(i, 5) >= CInt(B270) + 30 Or ch_Teki1_1_E_Val1_1_2_y(i, 5) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(i, 5) >= CInt(B480) + 60 Then
+                ' Each shot is parked once it is 30 pixels past either side or 60 past the top or
+                ' bottom.
+                If ch_Teki1_1_E_Val1_1_2_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(i, j) >= CInt(B270) + 30 Or ch_Teki1_1_E_Val1_1_2_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(i, j) >= CInt(B480) + 60 Then
                     ' Parking at -5550 keeps the slot out of the x > 0 collision test below.
                     ch_Teki1_1_E_Val1_1_2_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_2_y(i, j) = -5550
@@ -89,10 +88,6 @@ Partial Public Class Form1
             ch_Teki1_1_E_Val1_1_3_dr(Kazu0, Kazu1) = System.Math.Atan2(ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 50), ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
             ch_Teki1_1_E_Val1_1_3_drt(Kazu0, Kazu1) = 0
             ch_Teki1_1_E_Val1_1_3_acnt(Kazu0, Kazu1) = 0
-            ' Firing resets this row's counter, so the SetTeki1_1_E_Val1_1_3 sequence restarts at
-            ' 1 after every shot, and slots already in flight are skipped. With all six slots free
-            ' and staying active, slots 0 to 5 fire on calls 1, 3, 6, 10, 15 and 21.
-            ch_Teki1_1_E_Val1_1_3_cnt(Kazu0) = 0
             ch_Teki1_1_E_Val1_1_3_active(Kazu0, Kazu1) = 1
         End If
     End Sub
@@ -124,8 +119,8 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_3_x(i, j) = ch_Teki1_1_E_Val1_1_3_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_3_dx(i, j) * System.Math.Cos(2.792526803190927 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_3_y(i, j) = ch_Teki1_1_E_Val1_1_3_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_3_dy(i, j) * System.Math.Sin(2.792526803190927 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
                 End If
-                ' The whole row is cleared together, keyed on slot 5.
-                If ch_Teki1_1_E_Val1_1_3_x(i, 5) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(i, 5) >= CInt(B270) + 30 Or ch_Teki1_1_E_Val1_1_3_y(i, 5) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(i, 5) >= CInt(B480) + 60 Then
+                ' Each shot is cleared on its own once it leaves the field.
+                If ch_Teki1_1_E_Val1_1_3_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(i, j) >= CInt(B270) + 30 Or ch_Teki1_1_E_Val1_1_3_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(i, j) >= CInt(B480) + 60 Then
                     ch_Teki1_1_E_Val1_1_3_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_3_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_3_dx(i, j) = 0
@@ -175,9 +170,6 @@ Partial Public Class Form1
             ch_Teki1_1_E_Val1_1_4_dr(Kazu0, Kazu1) = System.Math.Atan2(ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 50), ch_Teki1_1_E_Val1_1_4_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
             ch_Teki1_1_E_Val1_1_4_drt(Kazu0, Kazu1) = 0
             ch_Teki1_1_E_Val1_1_4_acnt(Kazu0, Kazu1) = 0
-            ' Firing restarts the row's counter here too, so each gap between shots is one call
-            ' longer than the last.
-            ch_Teki1_1_E_Val1_1_4_cnt(Kazu0) = 0
             ch_Teki1_1_E_Val1_1_4_active(Kazu0, Kazu1) = 1
         End If
     End Sub
@@ -207,8 +199,8 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_4_x(i, j) = ch_Teki1_1_E_Val1_1_4_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_4_dx(i, j) * System.Math.Cos(3.490658503988659 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_4_y(i, j) = ch_Teki1_1_E_Val1_1_4_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_4_dy(i, j) * System.Math.Sin(3.490658503988659 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
                 End If
-                ' The whole row is cleared together, keyed on slot 5.
-                If ch_Teki1_1_E_Val1_1_4_x(i, 5) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(i, 5) >= CInt(B270) + 30 Or ch_Teki1_1_E_Val1_1_4_y(i, 5) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(i, 5) >= CInt(B480) + 60 Then
+                ' Each shot is cleared on its own once it leaves the field.
+                If ch_Teki1_1_E_Val1_1_4_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(i, j) >= CInt(B270) + 30 Or ch_Teki1_1_E_Val1_1_4_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(i, j) >= CInt(B480) + 60 Then
                     ch_Teki1_1_E_Val1_1_4_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_4_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_4_dx(i, j) = 0
@@ -305,9 +297,9 @@ Partial Public Class Form1
                 ch_Teki1_1_55_C_Val1_1_0_x(i) = ch_Teki1_1_55_C_Val1_1_0_x(i) + CInt(ch_Teki1_1_55_C_Val1_1_0_dx(i) * System.Math.Cos(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_0_dr(i)))
                 ch_Teki1_1_55_C_Val1_1_0_y(i) = ch_Teki1_1_55_C_Val1_1_0_y(i) + CInt(ch_Teki1_1_55_C_Val1_1_0_dy(i) * System.Math.Sin(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_0_dr(i)))
             End If
-            ' The whole 13-shot stream is parked at once, keyed on slot 12. The margin here is 500
+            ' Each shot of the stream is parked once it leaves the field. The margin here is 500
             ' pixels wider than for the E volleys.
-            If ch_Teki1_1_55_C_Val1_1_0_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_0_x(12) >= CInt(B270) + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_0_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_0_y(12) >= CInt(B480) + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_0_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_0_x(i) >= CInt(B270) + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_0_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_0_y(i) >= CInt(B480) + 60 + 500 Then
                 ch_Teki1_1_55_C_Val1_1_0_x(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_0_y(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_0_dx(i) = 0
@@ -391,8 +383,8 @@ Partial Public Class Form1
                 ch_Teki1_1_55_C_Val1_1_1_x(i) = ch_Teki1_1_55_C_Val1_1_1_x(i) + CInt(ch_Teki1_1_55_C_Val1_1_1_dx(i) * System.Math.Cos(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_1_dr(i)))
                 ch_Teki1_1_55_C_Val1_1_1_y(i) = ch_Teki1_1_55_C_Val1_1_1_y(i) + CInt(ch_Teki1_1_55_C_Val1_1_1_dy(i) * System.Math.Sin(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_1_dr(i)))
             End If
-            ' Parks the whole right-hand stream once slot 12 passes the widened margin.
-            If ch_Teki1_1_55_C_Val1_1_1_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_1_x(12) >= CInt(B270) + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_1_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_1_y(12) >= CInt(B480) + 60 + 500 Then
+            ' Parks each shot of the right-hand stream once it passes the widened margin.
+            If ch_Teki1_1_55_C_Val1_1_1_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_1_x(i) >= CInt(B270) + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_1_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_1_y(i) >= CInt(B480) + 60 + 500 Then
                 ch_Teki1_1_55_C_Val1_1_1_x(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_1_y(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_1_dx(i) = 0

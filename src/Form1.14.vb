@@ -158,7 +158,7 @@ Partial Public Class Form1
 
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_2_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_2_x(12) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_2_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_2_y(12) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_2_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_2_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_2_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_2_y(i) >= B480 + 60 + 500 Then
                 ' Parking at -5550 with zero speed and the flag cleared keeps the slot still and
                 ' fails the x > 0 test below, so a parked bullet can never hit the ship.
                 ch_Teki1_1_55_C_Val1_1_2_x(i) = -5550
@@ -323,7 +323,7 @@ Partial Public Class Form1
 
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_3_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_3_x(12) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_3_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_3_y(12) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_3_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_3_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_3_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_3_y(i) >= B480 + 60 + 500 Then
                 ' Parking far off at -5550 with the flag cleared keeps the slot out of the x > 0
                 ' hit test.
                 ch_Teki1_1_55_C_Val1_1_3_x(i) = -5550
@@ -478,7 +478,7 @@ Partial Public Class Form1
 
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_4_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_4_x(12) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_4_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_4_y(12) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_4_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_4_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_4_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_4_y(i) >= B480 + 60 + 500 Then
                 ' Parking far off at -5550 with the flag cleared keeps the slot out of the x > 0
                 ' hit test.
                 ch_Teki1_1_55_C_Val1_1_4_x(i) = -5550
@@ -633,7 +633,7 @@ Partial Public Class Form1
 
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_5_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_5_x(12) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_5_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_5_y(12) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_5_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_5_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_5_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_5_y(i) >= B480 + 60 + 500 Then
                 ' Parking far off at -5550 with the flag cleared keeps the slot out of the x > 0
                 ' hit test.
                 ch_Teki1_1_55_C_Val1_1_5_x(i) = -5550

@@ -77,9 +77,8 @@ Partial Public Class Form1
                 ch_Teki1_1_55_C_Val1_1_6_y(i) += CInt(ch_Teki1_1_55_C_Val1_1_6_dy(i) * Math.Sin(Math.PI + ch_Teki1_1_55_C_Val1_1_6_dr(i)))
             End If
 
-            ' Only slot 12, the last shot launched, is tested. While it is beyond 500 past the
-            ' field edges, every slot is reset on this pass, whatever its own position.
-            If ch_Teki1_1_55_C_Val1_1_6_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_6_x(12) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_6_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_6_y(12) >= B480 + 60 + 500 Then
+            ' Each slot is reset once it is beyond 500 past the field edges.
+            If ch_Teki1_1_55_C_Val1_1_6_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_6_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_6_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_6_y(i) >= B480 + 60 + 500 Then
                 ' Parking a cleared shot at -5550 keeps it far off screen and makes the x > 0 test
                 ' below fail, so a cleared shot can never hit.
                 ch_Teki1_1_55_C_Val1_1_6_x(i) = -5550
@@ -195,7 +194,7 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' This matches the _6 move step and uses the same clear rule based on slot 12 and the same hit
+    ''' This matches the _6 move step and uses the same clear rule for each slot and the same hit
     ''' box.
     ''' </summary>
     Public Sub MoveTeki1_1_55_C_Val1_1_7()
@@ -207,7 +206,7 @@ Partial Public Class Form1
             ch_Teki1_1_55_C_Val1_1_7_y(i) += CInt(ch_Teki1_1_55_C_Val1_1_7_dy(i) * Math.Sin(Math.PI + ch_Teki1_1_55_C_Val1_1_7_dr(i)))
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_7_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_7_x(12) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_7_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_7_y(12) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_7_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_7_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_7_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_7_y(i) >= B480 + 60 + 500 Then
                 ch_Teki1_1_55_C_Val1_1_7_x(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_7_y(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_7_dx(i) = 0
@@ -310,7 +309,7 @@ Partial Public Class Form1
             ch_Teki1_1_55_C_Val1_1_8_y(i) += CInt(ch_Teki1_1_55_C_Val1_1_8_dy(i) * Math.Sin(Math.PI + ch_Teki1_1_55_C_Val1_1_8_dr(i)))
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_8_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_8_x(12) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_8_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_8_y(12) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_8_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_8_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_8_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_8_y(i) >= B480 + 60 + 500 Then
                 ch_Teki1_1_55_C_Val1_1_8_x(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_8_y(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_8_dx(i) = 0
@@ -414,7 +413,7 @@ Partial Public Class Form1
             ch_Teki1_1_55_C_Val1_1_9_y(i) += CInt(ch_Teki1_1_55_C_Val1_1_9_dy(i) * Math.Sin(Math.PI + ch_Teki1_1_55_C_Val1_1_9_dr(i)))
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_9_x(12) <= -530 Or ch_Teki1_1_55_C_Val1_1_9_x(12) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_9_y(12) <= -560 Or ch_Teki1_1_55_C_Val1_1_9_y(12) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_9_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_9_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_9_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_9_y(i) >= B480 + 60 + 500 Then
                 ch_Teki1_1_55_C_Val1_1_9_x(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_9_y(i) = -5550
                 ch_Teki1_1_55_C_Val1_1_9_dx(i) = 0

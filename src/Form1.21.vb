@@ -39,7 +39,7 @@ Partial Public Class Form1
                 ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) += CInt(ch_Teki1_1_55_E_Val1_2_4_dx(Kazu0) * Math.Cos(200 * Math.PI / 180 + ch_Teki1_1_55_E_Val1_2_4_dr(Kazu0)))
                 ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) += CInt(ch_Teki1_1_55_E_Val1_2_4_dy(Kazu0) * Math.Sin(200 * Math.PI / 180 + ch_Teki1_1_55_E_Val1_2_4_dr(Kazu0)))
             End If
-            If ch_Teki1_1_55_E_Val1_2_4_x(6) <= -30 Or ch_Teki1_1_55_E_Val1_2_4_x(6) >= B270 + 30 Or ch_Teki1_1_55_E_Val1_2_4_y(6) <= -60 Or ch_Teki1_1_55_E_Val1_2_4_y(6) >= B480 + 60 Then
+            If ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) <= -30 Or ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) >= B270 + 30 Or ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) <= -60 Or ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) >= B480 + 60 Then
                 ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) = -5550
                 ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) = -5550
                 ch_Teki1_1_55_E_Val1_2_4_dx(Kazu0) = 0
