@@ -93,7 +93,7 @@ Partial Public Class Form1
 			Call PutTeki1_1_55_C_Val1_1_2(3)
 		End If
 		
-		If ch_Teki1_1_55_C_Val1_1_2_cnt = ch_Jiki1_1_Bkf1_1_MAX Then
+		If ch_Teki1_1_55_C_Val1_1_2_cnt = 10 Then
 			Call PutTeki1_1_55_C_Val1_1_2(4)
 		End If
 		
@@ -118,7 +118,7 @@ Partial Public Class Form1
 		End If
 		
 		If ch_Teki1_1_55_C_Val1_1_2_cnt = 22 Then
-			Call PutTeki1_1_55_C_Val1_1_2(ch_Jiki1_1_Bkf1_1_MAX)
+			Call PutTeki1_1_55_C_Val1_1_2(10)
 		End If
 		
 		If ch_Teki1_1_55_C_Val1_1_2_cnt = 24 Then
@@ -263,7 +263,7 @@ Partial Public Class Form1
 			Call PutTeki1_1_55_C_Val1_1_3(3)
 		End If
 		
-		If ch_Teki1_1_55_C_Val1_1_3_cnt = ch_Jiki1_1_Bkf1_1_MAX Then
+		If ch_Teki1_1_55_C_Val1_1_3_cnt = 10 Then
 			Call PutTeki1_1_55_C_Val1_1_3(4)
 		End If
 		
@@ -288,7 +288,7 @@ Partial Public Class Form1
 		End If
 		
 		If ch_Teki1_1_55_C_Val1_1_3_cnt = 22 Then
-			Call PutTeki1_1_55_C_Val1_1_3(ch_Jiki1_1_Bkf1_1_MAX)
+			Call PutTeki1_1_55_C_Val1_1_3(10)
 		End If
 		
 		If ch_Teki1_1_55_C_Val1_1_3_cnt = 24 Then
@@ -420,7 +420,7 @@ Partial Public Class Form1
 			Call PutTeki1_1_55_C_Val1_1_4(3)
 		End If
 		
-		If ch_Teki1_1_55_C_Val1_1_4_cnt = ch_Jiki1_1_Bkf1_1_MAX Then
+		If ch_Teki1_1_55_C_Val1_1_4_cnt = 10 Then
 			Call PutTeki1_1_55_C_Val1_1_4(4)
 		End If
 		
@@ -445,7 +445,7 @@ Partial Public Class Form1
 		End If
 		
 		If ch_Teki1_1_55_C_Val1_1_4_cnt = 22 Then
-			Call PutTeki1_1_55_C_Val1_1_4(ch_Jiki1_1_Bkf1_1_MAX)
+			Call PutTeki1_1_55_C_Val1_1_4(10)
 		End If
 		
 		If ch_Teki1_1_55_C_Val1_1_4_cnt = 24 Then
@@ -575,7 +575,7 @@ Partial Public Class Form1
 			Call PutTeki1_1_55_C_Val1_1_5(3)
 		End If
 		
-		If ch_Teki1_1_55_C_Val1_1_5_cnt = ch_Jiki1_1_Bkf1_1_MAX Then
+		If ch_Teki1_1_55_C_Val1_1_5_cnt = 10 Then
 			Call PutTeki1_1_55_C_Val1_1_5(4)
 		End If
 		
@@ -600,7 +600,7 @@ Partial Public Class Form1
 		End If
 		
 		If ch_Teki1_1_55_C_Val1_1_5_cnt = 22 Then
-			Call PutTeki1_1_55_C_Val1_1_5(ch_Jiki1_1_Bkf1_1_MAX)
+			Call PutTeki1_1_55_C_Val1_1_5(10)
 		End If
 		
 		If ch_Teki1_1_55_C_Val1_1_5_cnt = 24 Then

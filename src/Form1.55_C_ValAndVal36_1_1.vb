@@ -46,13 +46,13 @@ Partial Public Class Form1
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 4 Then : PutTeki1_1_55_C_Val1_1_6(1) : End If
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 6 Then : PutTeki1_1_55_C_Val1_1_6(2) : End If
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 8 Then : PutTeki1_1_55_C_Val1_1_6(3) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = ch_Jiki1_1_Bkf1_1_MAX Then : PutTeki1_1_55_C_Val1_1_6(4) : End If
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 10 Then : PutTeki1_1_55_C_Val1_1_6(4) : End If
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 12 Then : PutTeki1_1_55_C_Val1_1_6(5) : End If
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 14 Then : PutTeki1_1_55_C_Val1_1_6(6) : End If
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 16 Then : PutTeki1_1_55_C_Val1_1_6(7) : End If
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 18 Then : PutTeki1_1_55_C_Val1_1_6(8) : End If
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 20 Then : PutTeki1_1_55_C_Val1_1_6(9) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_6(ch_Jiki1_1_Bkf1_1_MAX) : End If
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_6(10) : End If
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 24 Then : PutTeki1_1_55_C_Val1_1_6(11) : End If
         If ch_Teki1_1_55_C_Val1_1_6_cnt = 26 Then : PutTeki1_1_55_C_Val1_1_6(12) : End If
         ' Resetting the counter restarts the launch schedule. Slots are only launched if they were
@@ -179,13 +179,13 @@ Partial Public Class Form1
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 4 Then : PutTeki1_1_55_C_Val1_1_7(1) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 6 Then : PutTeki1_1_55_C_Val1_1_7(2) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 8 Then : PutTeki1_1_55_C_Val1_1_7(3) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = ch_Jiki1_1_Bkf1_1_MAX Then : PutTeki1_1_55_C_Val1_1_7(4) : End If
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 10 Then : PutTeki1_1_55_C_Val1_1_7(4) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 12 Then : PutTeki1_1_55_C_Val1_1_7(5) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 14 Then : PutTeki1_1_55_C_Val1_1_7(6) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 16 Then : PutTeki1_1_55_C_Val1_1_7(7) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 18 Then : PutTeki1_1_55_C_Val1_1_7(8) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 20 Then : PutTeki1_1_55_C_Val1_1_7(9) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_7(ch_Jiki1_1_Bkf1_1_MAX) : End If
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_7(10) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 24 Then : PutTeki1_1_55_C_Val1_1_7(11) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt = 26 Then : PutTeki1_1_55_C_Val1_1_7(12) : End If
         If ch_Teki1_1_55_C_Val1_1_7_cnt >= 580 Then : ch_Teki1_1_55_C_Val1_1_7_cnt = 0 : End If
@@ -286,13 +286,13 @@ Partial Public Class Form1
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 4 Then : PutTeki1_1_55_C_Val1_1_8(1) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 6 Then : PutTeki1_1_55_C_Val1_1_8(2) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 8 Then : PutTeki1_1_55_C_Val1_1_8(3) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = ch_Jiki1_1_Bkf1_1_MAX Then : PutTeki1_1_55_C_Val1_1_8(4) : End If
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 10 Then : PutTeki1_1_55_C_Val1_1_8(4) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 12 Then : PutTeki1_1_55_C_Val1_1_8(5) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 14 Then : PutTeki1_1_55_C_Val1_1_8(6) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 16 Then : PutTeki1_1_55_C_Val1_1_8(7) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 18 Then : PutTeki1_1_55_C_Val1_1_8(8) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 20 Then : PutTeki1_1_55_C_Val1_1_8(9) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_8(ch_Jiki1_1_Bkf1_1_MAX) : End If
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_8(10) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 24 Then : PutTeki1_1_55_C_Val1_1_8(11) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt = 26 Then : PutTeki1_1_55_C_Val1_1_8(12) : End If
         If ch_Teki1_1_55_C_Val1_1_8_cnt >= 580 Then : ch_Teki1_1_55_C_Val1_1_8_cnt = 0 : End If
@@ -389,13 +389,13 @@ Partial Public Class Form1
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 4 Then : PutTeki1_1_55_C_Val1_1_9(1) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 6 Then : PutTeki1_1_55_C_Val1_1_9(2) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 8 Then : PutTeki1_1_55_C_Val1_1_9(3) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = ch_Jiki1_1_Bkf1_1_MAX Then : PutTeki1_1_55_C_Val1_1_9(4) : End If
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 10 Then : PutTeki1_1_55_C_Val1_1_9(4) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 12 Then : PutTeki1_1_55_C_Val1_1_9(5) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 14 Then : PutTeki1_1_55_C_Val1_1_9(6) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 16 Then : PutTeki1_1_55_C_Val1_1_9(7) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 18 Then : PutTeki1_1_55_C_Val1_1_9(8) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 20 Then : PutTeki1_1_55_C_Val1_1_9(9) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_9(ch_Jiki1_1_Bkf1_1_MAX) : End If
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_9(10) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 24 Then : PutTeki1_1_55_C_Val1_1_9(11) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt = 26 Then : PutTeki1_1_55_C_Val1_1_9(12) : End If
         If ch_Teki1_1_55_C_Val1_1_9_cnt >= 580 Then : ch_Teki1_1_55_C_Val1_1_9_cnt = 0 : End If

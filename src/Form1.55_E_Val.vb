@@ -3,7 +3,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Called once per step. A counter drives one volley every 80 calls, putting out slots 0 to 6
-    ''' at counts 2, 4, 6, 8, ch_Jiki1_1_Bkf1_1_MAX, 12 and 14.
+    ''' at counts 2, 4, 6, 8, 10, 12 and 14.
     ''' </summary>
     Sub SetTeki1_1_55_E_Val1_1_4()
 
@@ -12,9 +12,7 @@ Partial Public Class Form1
         If ch_Teki1_1_55_E_Val1_1_4_cnt = 4 Then PutTeki1_1_55_E_Val1_1_4(1)
         If ch_Teki1_1_55_E_Val1_1_4_cnt = 6 Then PutTeki1_1_55_E_Val1_1_4(2)
         If ch_Teki1_1_55_E_Val1_1_4_cnt = 8 Then PutTeki1_1_55_E_Val1_1_4(3)
-        ' Slot 4 follows ch_Jiki1_1_Bkf1_1_MAX instead of a fixed count. With counts running 1 to
-        ' 80, a value outside that range never matches.
-        If ch_Teki1_1_55_E_Val1_1_4_cnt = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1_55_E_Val1_1_4(4)
+        If ch_Teki1_1_55_E_Val1_1_4_cnt = 10 Then PutTeki1_1_55_E_Val1_1_4(4)
         If ch_Teki1_1_55_E_Val1_1_4_cnt = 12 Then PutTeki1_1_55_E_Val1_1_4(5)
         If ch_Teki1_1_55_E_Val1_1_4_cnt = 14 Then PutTeki1_1_55_E_Val1_1_4(6)
         ' This test comes after every firing test, so a slot timed at 80 still fires. Resetting to
@@ -120,8 +118,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same 80-call timing as SetTeki1_1_55_E_Val1_1_4, with slot 4 again waiting for
-    ''' ch_Jiki1_1_Bkf1_1_MAX. All sets fire on the same counts when their counters start together.
+    ''' Same 80-call timing as SetTeki1_1_55_E_Val1_1_4. All sets fire on the same counts when their counters start together.
     ''' </summary>
     Sub SetTeki1_1_55_E_Val1_2_0()
         ch_Teki1_1_55_E_Val1_2_0_cnt = ch_Teki1_1_55_E_Val1_2_0_cnt + 1
@@ -129,7 +126,7 @@ Partial Public Class Form1
         If ch_Teki1_1_55_E_Val1_2_0_cnt = 4 Then PutTeki1_1_55_E_Val1_2_0(1)
         If ch_Teki1_1_55_E_Val1_2_0_cnt = 6 Then PutTeki1_1_55_E_Val1_2_0(2)
         If ch_Teki1_1_55_E_Val1_2_0_cnt = 8 Then PutTeki1_1_55_E_Val1_2_0(3)
-        If ch_Teki1_1_55_E_Val1_2_0_cnt = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1_55_E_Val1_2_0(4)
+        If ch_Teki1_1_55_E_Val1_2_0_cnt = 10 Then PutTeki1_1_55_E_Val1_2_0(4)
         If ch_Teki1_1_55_E_Val1_2_0_cnt = 12 Then PutTeki1_1_55_E_Val1_2_0(5)
         If ch_Teki1_1_55_E_Val1_2_0_cnt = 14 Then PutTeki1_1_55_E_Val1_2_0(6)
         If ch_Teki1_1_55_E_Val1_2_0_cnt >= 80 Then
@@ -212,7 +209,7 @@ Partial Public Class Form1
         If ch_Teki1_1_55_E_Val1_2_1_cnt = 4 Then PutTeki1_1_55_E_Val1_2_1(1)
         If ch_Teki1_1_55_E_Val1_2_1_cnt = 6 Then PutTeki1_1_55_E_Val1_2_1(2)
         If ch_Teki1_1_55_E_Val1_2_1_cnt = 8 Then PutTeki1_1_55_E_Val1_2_1(3)
-        If ch_Teki1_1_55_E_Val1_2_1_cnt = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1_55_E_Val1_2_1(4)
+        If ch_Teki1_1_55_E_Val1_2_1_cnt = 10 Then PutTeki1_1_55_E_Val1_2_1(4)
         If ch_Teki1_1_55_E_Val1_2_1_cnt = 12 Then PutTeki1_1_55_E_Val1_2_1(5)
         If ch_Teki1_1_55_E_Val1_2_1_cnt = 14 Then PutTeki1_1_55_E_Val1_2_1(6)
         If ch_Teki1_1_55_E_Val1_2_1_cnt >= 80 Then
@@ -292,7 +289,7 @@ Partial Public Class Form1
         If ch_Teki1_1_55_E_Val1_2_2_cnt = 4 Then PutTeki1_1_55_E_Val1_2_2(1)
         If ch_Teki1_1_55_E_Val1_2_2_cnt = 6 Then PutTeki1_1_55_E_Val1_2_2(2)
         If ch_Teki1_1_55_E_Val1_2_2_cnt = 8 Then PutTeki1_1_55_E_Val1_2_2(3)
-        If ch_Teki1_1_55_E_Val1_2_2_cnt = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1_55_E_Val1_2_2(4)
+        If ch_Teki1_1_55_E_Val1_2_2_cnt = 10 Then PutTeki1_1_55_E_Val1_2_2(4)
         If ch_Teki1_1_55_E_Val1_2_2_cnt = 12 Then PutTeki1_1_55_E_Val1_2_2(5)
         If ch_Teki1_1_55_E_Val1_2_2_cnt = 14 Then PutTeki1_1_55_E_Val1_2_2(6)
         If ch_Teki1_1_55_E_Val1_2_2_cnt >= 80 Then
@@ -371,7 +368,7 @@ Partial Public Class Form1
         If ch_Teki1_1_55_E_Val1_2_3_cnt = 4 Then PutTeki1_1_55_E_Val1_2_3(1)
         If ch_Teki1_1_55_E_Val1_2_3_cnt = 6 Then PutTeki1_1_55_E_Val1_2_3(2)
         If ch_Teki1_1_55_E_Val1_2_3_cnt = 8 Then PutTeki1_1_55_E_Val1_2_3(3)
-        If ch_Teki1_1_55_E_Val1_2_3_cnt = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1_55_E_Val1_2_3(4)
+        If ch_Teki1_1_55_E_Val1_2_3_cnt = 10 Then PutTeki1_1_55_E_Val1_2_3(4)
         If ch_Teki1_1_55_E_Val1_2_3_cnt = 12 Then PutTeki1_1_55_E_Val1_2_3(5)
         If ch_Teki1_1_55_E_Val1_2_3_cnt = 14 Then PutTeki1_1_55_E_Val1_2_3(6)
         If ch_Teki1_1_55_E_Val1_2_3_cnt >= 80 Then

@@ -18,7 +18,7 @@ Partial Public Class Form1
         If ch_Teki1_1_55_E_Val1_2_4_cnt = 8 Then
             PutTeki1_1_55_E_Val1_2_4(3)
         End If
-        If ch_Teki1_1_55_E_Val1_2_4_cnt = ch_Jiki1_1_Bkf1_1_MAX Then
+        If ch_Teki1_1_55_E_Val1_2_4_cnt = 10 Then
             PutTeki1_1_55_E_Val1_2_4(4)
         End If
         If ch_Teki1_1_55_E_Val1_2_4_cnt = 12 Then
@@ -125,8 +125,8 @@ Partial Public Class Form1
                     ' degrees. Bullets 0 and 36 share a heading. Because x is subtracted, Kazu1 =
                     ' 0 moves left. For Kazu1 = 3 (30 degrees), x -= CInt(14 * 0.866) = 12 and y
                     ' += CInt(14 * 0.5) = 7.
-                    ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) -= CInt(ch_Teki1_1_55_Val36e_1_1_1_dx(Kazu0, Kazu1) * Math.Cos(ch_Jiki1_1_Bkf1_1_MAX * Kazu1 * Math.PI / 180))
-                    ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_55_Val36e_1_1_1_dy(Kazu0, Kazu1) * Math.Sin(ch_Jiki1_1_Bkf1_1_MAX * Kazu1 * Math.PI / 180))
+                    ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) -= CInt(ch_Teki1_1_55_Val36e_1_1_1_dx(Kazu0, Kazu1) * Math.Cos(10 * Kazu1 * Math.PI / 180))
+                    ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_55_Val36e_1_1_1_dy(Kazu0, Kazu1) * Math.Sin(10 * Kazu1 * Math.PI / 180))
                 End If
                 ' Bullets are kept until they are more than 1000 past an edge. A ring can
                 ' therefore leave the screen and still be tracked. For example, x is cleared only
@@ -144,8 +144,8 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
                         ' This tests the bullet point against an offset box, not the full ship. It
                         ' hits when x - Px is 10..30 and y - Py is 10..90.
-                        If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) - ch_Jiki1_1_Px And ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) - ch_Jiki1_1_Px <= 30 Then
-                            If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) - ch_Jiki1_1_Py And ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) - ch_Jiki1_1_Py <= 90 Then
+                        If 10 <= ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) - ch_Jiki1_1_Px And ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) - ch_Jiki1_1_Px <= 30 Then
+                            If 10 <= ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) - ch_Jiki1_1_Py And ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) - ch_Jiki1_1_Py <= 90 Then
                                 ch_Jiki1_1_BonBon = 1
                             End If
                         End If
@@ -208,8 +208,8 @@ Partial Public Class Form1
         For Kazu0 = 0 To 3
             For Kazu1 = 0 To 36
                 If ch_Teki1_1_55_Val36e_1_1_2_active(Kazu0, Kazu1) = 1 Then
-                    ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) -= CInt(ch_Teki1_1_55_Val36e_1_1_2_dx(Kazu0, Kazu1) * Math.Cos(ch_Jiki1_1_Bkf1_1_MAX * Kazu1 * Math.PI / 180))
-                    ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_55_Val36e_1_1_2_dy(Kazu0, Kazu1) * Math.Sin(ch_Jiki1_1_Bkf1_1_MAX * Kazu1 * Math.PI / 180))
+                    ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) -= CInt(ch_Teki1_1_55_Val36e_1_1_2_dx(Kazu0, Kazu1) * Math.Cos(10 * Kazu1 * Math.PI / 180))
+                    ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_55_Val36e_1_1_2_dy(Kazu0, Kazu1) * Math.Sin(10 * Kazu1 * Math.PI / 180))
                 End If
                 If ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) >= B270 + 30 + 1000 Or ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) >= B480 + 30 + 1000 Then
                     ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) = -2550
@@ -220,8 +220,8 @@ Partial Public Class Form1
                 End If
                 If ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) > 0 Then
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
-                        If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) - ch_Jiki1_1_Px And ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) - ch_Jiki1_1_Px <= 30 Then
-                            If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) - ch_Jiki1_1_Py And ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) - ch_Jiki1_1_Py <= 90 Then
+                        If 10 <= ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) - ch_Jiki1_1_Px And ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) - ch_Jiki1_1_Px <= 30 Then
+                            If 10 <= ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) - ch_Jiki1_1_Py And ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) - ch_Jiki1_1_Py <= 90 Then
                                 ch_Jiki1_1_BonBon = 1
                             End If
                         End If
@@ -290,7 +290,7 @@ Partial Public Class Form1
                     ' The collect animation lasts 20 updates. cn1_1 climbs by 2 for updates 1..10,
                     ' reaching 20. It then drops by 4 for updates 11..20, ending at -20.
                     If ch_Item1_1_cnt1_1(Kazu0, Kazu1) >= 0 And ch_Item1_1_cnt1_1(Kazu0, Kazu1) <= 20 Then ch_Item1_1_cnt1_1(Kazu0, Kazu1) += 1
-                    If ch_Item1_1_cnt1_1(Kazu0, Kazu1) >= 1 And ch_Item1_1_cnt1_1(Kazu0, Kazu1) <= ch_Jiki1_1_Bkf1_1_MAX Then ch_Item1_1_cn1_1(Kazu0, Kazu1) += 2
+                    If ch_Item1_1_cnt1_1(Kazu0, Kazu1) >= 1 And ch_Item1_1_cnt1_1(Kazu0, Kazu1) <= 10 Then ch_Item1_1_cn1_1(Kazu0, Kazu1) += 2
                     If ch_Item1_1_cnt1_1(Kazu0, Kazu1) >= 11 And ch_Item1_1_cnt1_1(Kazu0, Kazu1) <= 20 Then ch_Item1_1_cn1_1(Kazu0, Kazu1) -= 2 + 2
                     ' At update 20 the counter is pinned at 21 so it stops advancing. The item is
                     ' parked off-screen, and the count and score (+24) are raised.
@@ -378,7 +378,7 @@ Partial Public Class Form1
                     ch_CoinItem1_1_dx(Kazu0, Kazu1) = 0
                     ch_CoinItem1_1_dy(Kazu0, Kazu1) = 0
                     If ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) >= 0 And ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) <= 20 Then ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) += 1
-                    If ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) >= 1 And ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) <= ch_Jiki1_1_Bkf1_1_MAX Then ch_CoinItem1_1_cn1_1(Kazu0, Kazu1) += 2
+                    If ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) >= 1 And ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) <= 10 Then ch_CoinItem1_1_cn1_1(Kazu0, Kazu1) += 2
                     If ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) >= 11 And ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) <= 20 Then ch_CoinItem1_1_cn1_1(Kazu0, Kazu1) -= 2 + 2
                     ' A collected coin adds 1 coin and 12 points after the same 20-update
                     ' animation used by items.

@@ -29,7 +29,7 @@ Partial Public Class Form1
             ch_Back0_1_Py = ch_Jiki1_1_Py - 10
 
             If ch_Back0_1_BkfCt1_1 >= 0 And ch_Back0_1_BkfCt1_1 <= 20 Then ch_Back0_1_BkfCt1_1 += 1
-            If ch_Back0_1_BkfCt1_1 >= 1 And ch_Back0_1_BkfCt1_1 <= ch_Jiki1_1_Bkf1_1_MAX Then ch_Back0_1_BkfCnt1_1 += 1
+            If ch_Back0_1_BkfCt1_1 >= 1 And ch_Back0_1_BkfCt1_1 <= 10 Then ch_Back0_1_BkfCnt1_1 += 1
             If ch_Back0_1_BkfCt1_1 >= 11 And ch_Back0_1_BkfCt1_1 <= 20 Then ch_Back0_1_BkfCnt1_1 -= 1
             If ch_Back0_1_BkfCt1_1 >= 20 Then ch_Back0_1_BkfCt1_1 = 0
 

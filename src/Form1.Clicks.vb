@@ -167,7 +167,7 @@ Partial Public Class Form1
             End If
         End If
         '--------------------
-        If Click_Shot_No = ch_Jiki1_1_Bkf1_1_MAX Then
+        If Click_Shot_No = 10 Then
             ch_Jiki1_1_Shot1_1_Py_Ft = 1
             ch_Jiki1_1_Shot1_1_No = 9
 

@@ -372,7 +372,7 @@ Partial Class Form1
         Me.picBack0_6_0.Name = "picBack0_6_0"
         Me.picBack0_6_0.Size = New System.Drawing.Size(32, 24)
         Me.picBack0_6_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.picBack0_6_0.TabIndex = ch_Jiki1_1_Bkf1_1_MAX
+        Me.picBack0_6_0.TabIndex = 10
         Me.picBack0_6_0.TabStop = False
         Me.picBack0_6_0.Visible = False
         '

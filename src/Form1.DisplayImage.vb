@@ -64,8 +64,8 @@ Partial Public Class Form1
 
             ' Enemy bullets. The groups that the ship's shots can hit burst and are parked where
             ' their own Move routine parks them.
-            DrawVal(g, picZak52_M1_1_0.Image, ch_Teki1_1_M_Val1_1_0_x, ch_Teki1_1_M_Val1_1_0_y, ch_Teki1_1_M_Val1_1_0_dx, ch_Teki1_1_M_Val1_1_0_dy, ch_Teki1_1_M_Val1_1_0_active, ch_Teki1_1_M_Val1_1_0_bonbon, ch_Teki1_1_M_Val1_1_0_bonbon_cnt, (B270 - ch_Jiki1_1_Bkf1_1_MAX) / 2, B480 + 2550)
-            DrawVal(g, picZak52_M1_1_0.Image, ch_Teki1_1_M_Val1_1_1_x, ch_Teki1_1_M_Val1_1_1_y, ch_Teki1_1_M_Val1_1_1_dx, ch_Teki1_1_M_Val1_1_1_dy, ch_Teki1_1_M_Val1_1_1_active, ch_Teki1_1_M_Val1_1_1_bonbon, ch_Teki1_1_M_Val1_1_1_bonbon_cnt, (B270 - ch_Jiki1_1_Bkf1_1_MAX) / 2, B480 + 2550)
+            DrawVal(g, picZak52_M1_1_0.Image, ch_Teki1_1_M_Val1_1_0_x, ch_Teki1_1_M_Val1_1_0_y, ch_Teki1_1_M_Val1_1_0_dx, ch_Teki1_1_M_Val1_1_0_dy, ch_Teki1_1_M_Val1_1_0_active, ch_Teki1_1_M_Val1_1_0_bonbon, ch_Teki1_1_M_Val1_1_0_bonbon_cnt, (B270 - 10) / 2, B480 + 2550)
+            DrawVal(g, picZak52_M1_1_0.Image, ch_Teki1_1_M_Val1_1_1_x, ch_Teki1_1_M_Val1_1_1_y, ch_Teki1_1_M_Val1_1_1_dx, ch_Teki1_1_M_Val1_1_1_dy, ch_Teki1_1_M_Val1_1_1_active, ch_Teki1_1_M_Val1_1_1_bonbon, ch_Teki1_1_M_Val1_1_1_bonbon_cnt, (B270 - 10) / 2, B480 + 2550)
             DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_0_x, ch_Teki1_1_E_Val1_1_0_y, ch_Teki1_1_E_Val1_1_0_dx, ch_Teki1_1_E_Val1_1_0_dy, ch_Teki1_1_E_Val1_1_0_active, ch_Teki1_1_E_Val1_1_0_bonbon, ch_Teki1_1_E_Val1_1_0_bonbon_cnt, -5550, -5550)
             DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_1_x, ch_Teki1_1_E_Val1_1_1_y, ch_Teki1_1_E_Val1_1_1_dx, ch_Teki1_1_E_Val1_1_1_dy, ch_Teki1_1_E_Val1_1_1_active, ch_Teki1_1_E_Val1_1_1_bonbon, ch_Teki1_1_E_Val1_1_1_bonbon_cnt, -5550, -5550)
             DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_2_x, ch_Teki1_1_E_Val1_1_2_y, ch_Teki1_1_E_Val1_1_2_dx, ch_Teki1_1_E_Val1_1_2_dy, ch_Teki1_1_E_Val1_1_2_active, ch_Teki1_1_E_Val1_1_2_bonbon, ch_Teki1_1_E_Val1_1_2_bonbon_cnt, -5550, -5550)

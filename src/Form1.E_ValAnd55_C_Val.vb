@@ -265,20 +265,18 @@ Partial Public Class Form1
     Public Sub SetTeki1_1_55_C_Val1_1_0()
         ch_Teki1_1_55_C_Val1_1_0_cnt = ch_Teki1_1_55_C_Val1_1_0_cnt + 1
         ' Shots fire on every second call, at counts 2 to 26, and the cycle restarts at 580.
-        ' Unlike the E volleys, Put does not reset this counter. The count for slot 4 and the slot
-        ' fired at count 22 both come from ch_Jiki1_1_Bkf1_1_MAX, which must stay within 0 to 12
-        ' when used as a slot index.
+        ' Unlike the E volleys, Put does not reset this counter.
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 2 Then PutTeki1_1_55_C_Val1_1_0(0)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 4 Then PutTeki1_1_55_C_Val1_1_0(1)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 6 Then PutTeki1_1_55_C_Val1_1_0(2)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 8 Then PutTeki1_1_55_C_Val1_1_0(3)
-        If ch_Teki1_1_55_C_Val1_1_0_cnt = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1_55_C_Val1_1_0(4)
+        If ch_Teki1_1_55_C_Val1_1_0_cnt = 10 Then PutTeki1_1_55_C_Val1_1_0(4)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 12 Then PutTeki1_1_55_C_Val1_1_0(5)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 14 Then PutTeki1_1_55_C_Val1_1_0(6)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 16 Then PutTeki1_1_55_C_Val1_1_0(7)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 18 Then PutTeki1_1_55_C_Val1_1_0(8)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 20 Then PutTeki1_1_55_C_Val1_1_0(9)
-        If ch_Teki1_1_55_C_Val1_1_0_cnt = 22 Then PutTeki1_1_55_C_Val1_1_0(ch_Jiki1_1_Bkf1_1_MAX)
+        If ch_Teki1_1_55_C_Val1_1_0_cnt = 22 Then PutTeki1_1_55_C_Val1_1_0(10)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 24 Then PutTeki1_1_55_C_Val1_1_0(11)
         If ch_Teki1_1_55_C_Val1_1_0_cnt = 26 Then PutTeki1_1_55_C_Val1_1_0(12)
         If ch_Teki1_1_55_C_Val1_1_0_cnt >= 580 Then ch_Teki1_1_55_C_Val1_1_0_cnt = 0
@@ -356,8 +354,7 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Same timing as SetTeki1_1_55_C_Val1_1_0, including the counts and slot tied to
-    ''' ch_Jiki1_1_Bkf1_1_MAX.
+    ''' Same timing as SetTeki1_1_55_C_Val1_1_0.
     ''' </summary>
     Public Sub SetTeki1_1_55_C_Val1_1_1()
         ch_Teki1_1_55_C_Val1_1_1_cnt = ch_Teki1_1_55_C_Val1_1_1_cnt + 1
@@ -365,13 +362,13 @@ Partial Public Class Form1
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 4 Then PutTeki1_1_55_C_Val1_1_1(1)
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 6 Then PutTeki1_1_55_C_Val1_1_1(2)
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 8 Then PutTeki1_1_55_C_Val1_1_1(3)
-        If ch_Teki1_1_55_C_Val1_1_1_cnt = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1_55_C_Val1_1_1(4)
+        If ch_Teki1_1_55_C_Val1_1_1_cnt = 10 Then PutTeki1_1_55_C_Val1_1_1(4)
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 12 Then PutTeki1_1_55_C_Val1_1_1(5)
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 14 Then PutTeki1_1_55_C_Val1_1_1(6)
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 16 Then PutTeki1_1_55_C_Val1_1_1(7)
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 18 Then PutTeki1_1_55_C_Val1_1_1(8)
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 20 Then PutTeki1_1_55_C_Val1_1_1(9)
-        If ch_Teki1_1_55_C_Val1_1_1_cnt = 22 Then PutTeki1_1_55_C_Val1_1_1(ch_Jiki1_1_Bkf1_1_MAX)
+        If ch_Teki1_1_55_C_Val1_1_1_cnt = 22 Then PutTeki1_1_55_C_Val1_1_1(10)
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 24 Then PutTeki1_1_55_C_Val1_1_1(11)
         If ch_Teki1_1_55_C_Val1_1_1_cnt = 26 Then PutTeki1_1_55_C_Val1_1_1(12)
         If ch_Teki1_1_55_C_Val1_1_1_cnt >= 580 Then ch_Teki1_1_55_C_Val1_1_1_cnt = 0

@@ -10,12 +10,11 @@ Partial Public Class Form1
 	Public Sub MoveTeki1_1(ByVal ti1_1 As Integer)
 		If ch_Teki1_1_Active(ti1_1) = 1 Then
 			' Pulse timer runs from 1 to 20 and is reset at 20. BkfCnt1_1 rises for 10 frames and
-			' falls for 10, so it nets zero each cycle. The rising band ends at
-			' ch_Jiki1_1_Bkf1_1_MAX, so that constant must stay 10 to keep the cycle balanced.
+			' falls for 10, so it nets zero each cycle.
 			If (ch_Teki1_1_BkfCt1_1(ti1_1) >= 0) And (ch_Teki1_1_BkfCt1_1(ti1_1) <= 20) Then
 				ch_Teki1_1_BkfCt1_1(ti1_1) = ch_Teki1_1_BkfCt1_1(ti1_1) + 1
 			End If
-			If (ch_Teki1_1_BkfCt1_1(ti1_1) >= 1) And (ch_Teki1_1_BkfCt1_1(ti1_1) <= ch_Jiki1_1_Bkf1_1_MAX) Then
+			If (ch_Teki1_1_BkfCt1_1(ti1_1) >= 1) And (ch_Teki1_1_BkfCt1_1(ti1_1) <= 10) Then
 				ch_Teki1_1_BkfCnt1_1(ti1_1) = ch_Teki1_1_BkfCnt1_1(ti1_1) + 1
 			End If
 			If (ch_Teki1_1_BkfCt1_1(ti1_1) >= 11) And (ch_Teki1_1_BkfCt1_1(ti1_1) <= 20) Then
@@ -31,7 +30,7 @@ Partial Public Class Form1
 				If (ch_Teki1_1_Sxyt1_1(ti1_1) >= 0) And (ch_Teki1_1_Sxyt1_1(ti1_1) <= 40) Then
 					ch_Teki1_1_Sxyt1_1(ti1_1) = ch_Teki1_1_Sxyt1_1(ti1_1) + 1
 				End If
-				If (ch_Teki1_1_Sxyt1_1(ti1_1) >= 1) And (ch_Teki1_1_Sxyt1_1(ti1_1) <= ch_Jiki1_1_Bkf1_1_MAX) Then
+				If (ch_Teki1_1_Sxyt1_1(ti1_1) >= 1) And (ch_Teki1_1_Sxyt1_1(ti1_1) <= 10) Then
 					ch_Teki1_1_Sx1_1(ti1_1) = ch_Teki1_1_Sx1_1(ti1_1) + 2
 					ch_Teki1_1_Sy1_1(ti1_1) = ch_Teki1_1_Sy1_1(ti1_1) + 2
 					ch_Teki1_1_Sx1_2(ti1_1) = ch_Teki1_1_Sx1_2(ti1_1) - 2
@@ -306,8 +305,8 @@ Partial Public Class Form1
 	End Sub
 	''' <summary>
 	''' Parks all 5 shot slots of every enemy from 0 to ch_Teki1_1_MAX inclusive, so the M_Val
-	''' arrays need bounds of (ch_Teki1_1_MAX, 4). Parked x is 2550 past B270. Parked y is centred
-	''' after subtracting ch_Jiki1_1_Bkf1_1_MAX, so changing that constant moves it.
+	''' arrays need bounds of (ch_Teki1_1_MAX, 4). Parked x is 2550 past B270. Parked y is
+	''' (B480 - 10) / 2.
 	''' </summary>
 	Public Sub InitTeki1_1_M_Val1_1_0()
 		Dim Kazu0 As Integer
@@ -316,7 +315,7 @@ Partial Public Class Form1
 		For Kazu0 = 0 To ch_Teki1_1_MAX
 			For Kazu1 = 0 To 4
 				ch_Teki1_1_M_Val1_1_0_x(Kazu0, Kazu1) = B270 + 2550
-				ch_Teki1_1_M_Val1_1_0_y(Kazu0, Kazu1) = CInt((B480 - ch_Jiki1_1_Bkf1_1_MAX) / 2)
+				ch_Teki1_1_M_Val1_1_0_y(Kazu0, Kazu1) = CInt((B480 - 10) / 2)
 				ch_Teki1_1_M_Val1_1_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_M_Val1_1_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_M_Val1_1_0_dr(Kazu0, Kazu1) = 0
@@ -369,12 +368,12 @@ Partial Public Class Form1
 
 	End Sub
 	''' <summary>
-	''' Volley schedule: counts of 10 (ch_Jiki1_1_Bkf1_1_MAX), 20, 30, 40 and 50 fill slots 0 to 4
+	''' Volley schedule: counts of 10, 20, 30, 40 and 50 fill slots 0 to 4
 	''' through both Put routines, and the count wraps at 780.
 	''' </summary>
 	Public Sub SetTeki1_1_M_Val1_1_0(ByVal Kazu0 As Integer)
 		ch_Teki1_1_M_Val1_1_0_cnt(Kazu0) = ch_Teki1_1_M_Val1_1_0_cnt(Kazu0) + 1
-		If ch_Teki1_1_M_Val1_1_0_cnt(Kazu0) = ch_Jiki1_1_Bkf1_1_MAX Then
+		If ch_Teki1_1_M_Val1_1_0_cnt(Kazu0) = 10 Then
 			Call PutTeki1_1_M_Val1_1_0(Kazu0, 0)
 			Call PutTeki1_1_M_Val1_1_1(Kazu0, 0)
 		End If

@@ -72,88 +72,81 @@ Partial Public Class Form1
     Dim m_Version_No As Integer = 0
 
 
-    ''' <summary>
-    ''' In VB the number in a declaration is the upper bound, not the length, so these arrays hold
-    ''' 11 slots, 0 to 10. Their size is fixed here and does not follow ch_Jiki1_1_Bkf1_1_MAX, which
-    ''' sizes the shot arrays below.
-    ''' </summary>
-    Public ch_Jiki1_1_Bkf1_1_Px(10) As Integer
-    Public ch_Jiki1_1_Bkf1_1_Py(10) As Integer
-    Public ch_Jiki1_1_Bkf1_1_Dx(10) As Integer
-    Public ch_Jiki1_1_Bkf1_1_Dy(10) As Integer
-    Public ch_Jiki1_1_Bkf1_1_Active(10) As Integer
+    Public ch_Jiki1_1_Bkf1_1_Px(ch_Jiki1_1_Bkf1_1_MAX) As Integer
+    Public ch_Jiki1_1_Bkf1_1_Py(ch_Jiki1_1_Bkf1_1_MAX) As Integer
+    Public ch_Jiki1_1_Bkf1_1_Dx(ch_Jiki1_1_Bkf1_1_MAX) As Integer
+    Public ch_Jiki1_1_Bkf1_1_Dy(ch_Jiki1_1_Bkf1_1_MAX) As Integer
+    Public ch_Jiki1_1_Bkf1_1_Active(ch_Jiki1_1_Bkf1_1_MAX) As Integer
 
     ''' <summary>
-    ''' Each shot array has upper bound ch_Jiki1_1_Bkf1_1_MAX - 1, so it holds exactly
-    ''' ch_Jiki1_1_Bkf1_1_MAX slots, indexed from 0. A loop that runs up to ch_Jiki1_1_Bkf1_1_MAX
-    ''' itself steps one past the end and throws IndexOutOfRangeException. Px, Py, Dx, Dy, Active,
+    ''' Each shot array has upper bound 9, so it holds 10 slots, indexed from 0. A loop
+    ''' that runs up to 10 steps one past the end and throws IndexOutOfRangeException. Px, Py, Dx, Dy, Active,
     ''' Acnt, Stf and Stb share that index, so their bounds have to stay equal.
     ''' </summary>
-    Public ch_Jiki1_1_Shot1_1_Px(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Shot1_1_Py(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Shot1_1_Dx(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Shot1_1_Dy(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Shot1_1_Active(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Shot1_1_Acnt(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Shot1_1_Stf(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
+    Public ch_Jiki1_1_Shot1_1_Px(9) As Integer
+    Public ch_Jiki1_1_Shot1_1_Py(9) As Integer
+    Public ch_Jiki1_1_Shot1_1_Dx(9) As Integer
+    Public ch_Jiki1_1_Shot1_1_Dy(9) As Integer
+    Public ch_Jiki1_1_Shot1_1_Active(9) As Integer
+    Public ch_Jiki1_1_Shot1_1_Acnt(9) As Integer
+    Public ch_Jiki1_1_Shot1_1_Stf(9) As Integer
     ''' <summary>
     ''' The second index runs 0 to 125, the same range as the ch_Teki1_1 and lock-on arrays declared
     ''' with bound 125. The shot index comes first.
     ''' </summary>
-    Public ch_Jiki1_1_Shot1_1_Stb(ch_Jiki1_1_Bkf1_1_MAX - 1, 125) As Integer
+    Public ch_Jiki1_1_Shot1_1_Stb(9, 125) As Integer
     Public ch_Jiki1_1_Shot1_1_No As Integer = 1
     Public ch_Jiki1_2_Shot1_1_No As Integer = 1
 
 
     ''' <summary>
-    ''' The four Op1_1 to Op1_4 blocks copy the layout of the player shot block above. They share
-    ''' ch_Jiki1_1_Bkf1_1_MAX, so changing it resizes all five groups at once. The 125 bound on each
-    ''' Stb is a literal and has to be changed in every group by hand.
+    ''' The four Op1_1 to Op1_4 blocks copy the layout of the player shot block above. Their bounds
+    ''' are literals and have to be changed in every group by hand.
     ''' </summary>
-    Public ch_Jiki1_1_Op1_1_Shot1_1_Px(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_1_Shot1_1_Py(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_1_Shot1_1_Dx(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_1_Shot1_1_Dy(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_1_Shot1_1_Active(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_1_Shot1_1_Acnt(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_1_Shot1_1_Stf(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_1_Shot1_1_Stb(ch_Jiki1_1_Bkf1_1_MAX - 1, 125) As Integer
+    Public ch_Jiki1_1_Op1_1_Shot1_1_Px(9) As Integer
+    Public ch_Jiki1_1_Op1_1_Shot1_1_Py(9) As Integer
+    Public ch_Jiki1_1_Op1_1_Shot1_1_Dx(9) As Integer
+    Public ch_Jiki1_1_Op1_1_Shot1_1_Dy(9) As Integer
+    Public ch_Jiki1_1_Op1_1_Shot1_1_Active(9) As Integer
+    Public ch_Jiki1_1_Op1_1_Shot1_1_Acnt(9) As Integer
+    Public ch_Jiki1_1_Op1_1_Shot1_1_Stf(9) As Integer
+    Public ch_Jiki1_1_Op1_1_Shot1_1_Stb(9, 125) As Integer
     Public ch_Jiki1_1_Op1_1_Shot1_1_No As Integer = 1
     Public ch_Jiki1_2_Op1_1_Shot1_1_No As Integer = 1
 
 
-    Public ch_Jiki1_1_Op1_2_Shot1_1_Px(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_2_Shot1_1_Py(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_2_Shot1_1_Dx(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_2_Shot1_1_Dy(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_2_Shot1_1_Active(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_2_Shot1_1_Acnt(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_2_Shot1_1_Stf(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_2_Shot1_1_Stb(ch_Jiki1_1_Bkf1_1_MAX - 1, 125) As Integer
+    Public ch_Jiki1_1_Op1_2_Shot1_1_Px(9) As Integer
+    Public ch_Jiki1_1_Op1_2_Shot1_1_Py(9) As Integer
+    Public ch_Jiki1_1_Op1_2_Shot1_1_Dx(9) As Integer
+    Public ch_Jiki1_1_Op1_2_Shot1_1_Dy(9) As Integer
+    Public ch_Jiki1_1_Op1_2_Shot1_1_Active(9) As Integer
+    Public ch_Jiki1_1_Op1_2_Shot1_1_Acnt(9) As Integer
+    Public ch_Jiki1_1_Op1_2_Shot1_1_Stf(9) As Integer
+    Public ch_Jiki1_1_Op1_2_Shot1_1_Stb(9, 125) As Integer
     Public ch_Jiki1_1_Op1_2_Shot1_1_No As Integer = 1
     Public ch_Jiki1_2_Op1_2_Shot1_1_No As Integer = 1
 
 
-    Public ch_Jiki1_1_Op1_3_Shot1_1_Px(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_3_Shot1_1_Py(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_3_Shot1_1_Dx(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_3_Shot1_1_Dy(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_3_Shot1_1_Active(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_3_Shot1_1_Acnt(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_3_Shot1_1_Stf(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_3_Shot1_1_Stb(ch_Jiki1_1_Bkf1_1_MAX - 1, 125) As Integer
+    Public ch_Jiki1_1_Op1_3_Shot1_1_Px(9) As Integer
+    Public ch_Jiki1_1_Op1_3_Shot1_1_Py(9) As Integer
+    Public ch_Jiki1_1_Op1_3_Shot1_1_Dx(9) As Integer
+    Public ch_Jiki1_1_Op1_3_Shot1_1_Dy(9) As Integer
+    Public ch_Jiki1_1_Op1_3_Shot1_1_Active(9) As Integer
+    Public ch_Jiki1_1_Op1_3_Shot1_1_Acnt(9) As Integer
+    Public ch_Jiki1_1_Op1_3_Shot1_1_Stf(9) As Integer
+    Public ch_Jiki1_1_Op1_3_Shot1_1_Stb(9, 125) As Integer
     Public ch_Jiki1_1_Op1_3_Shot1_1_No As Integer = 1
     Public ch_Jiki1_2_Op1_3_Shot1_1_No As Integer = 1
 
 
-    Public ch_Jiki1_1_Op1_4_Shot1_1_Px(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_4_Shot1_1_Py(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_4_Shot1_1_Dx(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_4_Shot1_1_Dy(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_4_Shot1_1_Active(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_4_Shot1_1_Acnt(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_4_Shot1_1_Stf(ch_Jiki1_1_Bkf1_1_MAX - 1) As Integer
-    Public ch_Jiki1_1_Op1_4_Shot1_1_Stb(ch_Jiki1_1_Bkf1_1_MAX - 1, 125) As Integer
+    Public ch_Jiki1_1_Op1_4_Shot1_1_Px(9) As Integer
+    Public ch_Jiki1_1_Op1_4_Shot1_1_Py(9) As Integer
+    Public ch_Jiki1_1_Op1_4_Shot1_1_Dx(9) As Integer
+    Public ch_Jiki1_1_Op1_4_Shot1_1_Dy(9) As Integer
+    Public ch_Jiki1_1_Op1_4_Shot1_1_Active(9) As Integer
+    Public ch_Jiki1_1_Op1_4_Shot1_1_Acnt(9) As Integer
+    Public ch_Jiki1_1_Op1_4_Shot1_1_Stf(9) As Integer
+    Public ch_Jiki1_1_Op1_4_Shot1_1_Stb(9, 125) As Integer
     Public ch_Jiki1_1_Op1_4_Shot1_1_No As Integer = 1
     Public ch_Jiki1_2_Op1_4_Shot1_1_No As Integer = 1
 

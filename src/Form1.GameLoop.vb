@@ -184,7 +184,7 @@ Partial Public Class Form1
 			PutTeki1_1p(16, CInt((B270 - 30) / 2), -310, 4, 4)
 		End If
 		If m_GameTime = 1210 Then
-			PutTeki1_1p(ch_Jiki1_1_Bkf1_1_MAX, CInt((B270 - 30) / 2 - 105), -310, 4, 4)
+			PutTeki1_1p(10, CInt((B270 - 30) / 2 - 105), -310, 4, 4)
 		End If
 		If m_GameTime = 1220 Then
 			PutTeki1_1p(11, CInt((B270 - 30) / 2 + 105), -310, 4, 4)

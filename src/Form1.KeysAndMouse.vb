@@ -21,7 +21,7 @@ Partial Public Class Form1
                     ' Growth stops once the value passes the cap, not at it. From 0, Sx goes 4, 8,
                     ' 12 and stops at 12 (12 > 10); Sy goes 5, 10, 15, 20 and stops at 20 (20 >
                     ' 16). A negative value never grows.
-                    If ch_Jiki1_1_Sx1_2 >= 0 And ch_Jiki1_1_Sx1_2 <= ch_Jiki1_1_Bkf1_1_MAX Then ch_Jiki1_1_Sx1_2 += 4
+                    If ch_Jiki1_1_Sx1_2 >= 0 And ch_Jiki1_1_Sx1_2 <= 10 Then ch_Jiki1_1_Sx1_2 += 4
                     If ch_Jiki1_1_Sy1_2 >= 0 And ch_Jiki1_1_Sy1_2 <= 16 Then ch_Jiki1_1_Sy1_2 += 5
                 Else
                     ch_Jiki1_1_Dy = -8
@@ -29,7 +29,7 @@ Partial Public Class Form1
             Case Keys.Down
                 If igs1_1 = 2 Then
                     ch_Jiki1_1_Dx = 8
-                    If ch_Jiki1_1_Sx1_1 >= 0 And ch_Jiki1_1_Sx1_1 <= ch_Jiki1_1_Bkf1_1_MAX Then ch_Jiki1_1_Sx1_1 += 4
+                    If ch_Jiki1_1_Sx1_1 >= 0 And ch_Jiki1_1_Sx1_1 <= 10 Then ch_Jiki1_1_Sx1_1 += 4
                     If ch_Jiki1_1_Sy1_1 >= 0 And ch_Jiki1_1_Sy1_1 <= 16 Then ch_Jiki1_1_Sy1_1 += 5
                 Else
                     ch_Jiki1_1_Dy = 8
@@ -39,7 +39,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Dy = 8
                 Else
                     ch_Jiki1_1_Dx = -8
-                    If ch_Jiki1_1_Sx1_2 >= 0 And ch_Jiki1_1_Sx1_2 <= ch_Jiki1_1_Bkf1_1_MAX Then ch_Jiki1_1_Sx1_2 += 4
+                    If ch_Jiki1_1_Sx1_2 >= 0 And ch_Jiki1_1_Sx1_2 <= 10 Then ch_Jiki1_1_Sx1_2 += 4
                     If ch_Jiki1_1_Sy1_2 >= 0 And ch_Jiki1_1_Sy1_2 <= 16 Then ch_Jiki1_1_Sy1_2 += 5
                 End If
             Case Keys.Right
@@ -47,7 +47,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Dy = -8
                 Else
                     ch_Jiki1_1_Dx = 8
-                    If ch_Jiki1_1_Sx1_1 >= 0 And ch_Jiki1_1_Sx1_1 <= ch_Jiki1_1_Bkf1_1_MAX Then ch_Jiki1_1_Sx1_1 += 4
+                    If ch_Jiki1_1_Sx1_1 >= 0 And ch_Jiki1_1_Sx1_1 <= 10 Then ch_Jiki1_1_Sx1_1 += 4
                     If ch_Jiki1_1_Sy1_1 >= 0 And ch_Jiki1_1_Sy1_1 <= 16 Then ch_Jiki1_1_Sy1_1 += 5
                 End If
             Case Keys.Space
@@ -173,18 +173,16 @@ Partial Public Class Form1
                 End If
             Case Keys.H
                 ch_Jiki1_1_Shot1_1_Py_Ft = 1
-                ' Uses the constant to fill slot 10 in the 1 to 13 sequence. It stays in step only
-                ' while ch_Jiki1_1_Bkf1_1_MAX is 10.
-                ch_Jiki1_1_Shot1_1_No = ch_Jiki1_1_Bkf1_1_MAX
+                ch_Jiki1_1_Shot1_1_No = 10
                 If m_Jiki_No = 2 Then
                     ch_Jiki1_1_Op1_1_Shot1_1_Py_Ft = 1
-                    ch_Jiki1_1_Op1_1_Shot1_1_No = ch_Jiki1_1_Bkf1_1_MAX
+                    ch_Jiki1_1_Op1_1_Shot1_1_No = 10
                     ch_Jiki1_1_Op1_2_Shot1_1_Py_Ft = 1
-                    ch_Jiki1_1_Op1_2_Shot1_1_No = ch_Jiki1_1_Bkf1_1_MAX
+                    ch_Jiki1_1_Op1_2_Shot1_1_No = 10
                     ch_Jiki1_1_Op1_3_Shot1_1_Py_Ft = 1
-                    ch_Jiki1_1_Op1_3_Shot1_1_No = ch_Jiki1_1_Bkf1_1_MAX
+                    ch_Jiki1_1_Op1_3_Shot1_1_No = 10
                     ch_Jiki1_1_Op1_4_Shot1_1_Py_Ft = 1
-                    ch_Jiki1_1_Op1_4_Shot1_1_No = ch_Jiki1_1_Bkf1_1_MAX
+                    ch_Jiki1_1_Op1_4_Shot1_1_No = 10
                 End If
             Case Keys.J
                 ch_Jiki1_1_Shot1_1_Py_Ft = 1

@@ -34,9 +34,9 @@ Partial Public Class Form1
                 If ((ch_Teki1_1_Py(i) >= -25) And (bl_Ray2_ww1_Set_Active(i) = 0)) Then
                     ' Even beams leave from the left muzzle (ship X + 10), odd beams from the
                     ' right muzzle (ship X + 38).
-                    If ((i = 0) Or (i = 2) Or (i = 4) Or (i = 6) Or (i = 8) Or (i = ch_Jiki1_1_Bkf1_1_MAX) Or (i = 12) Or (i = 14) Or (i = 16) Or (i = 18) Or (i = 20) Or (i = 22) Or (i = 24) Or (i = 26) Or (i = 28) Or (i = 30) Or (i = 32) Or (i = 34) Or (i = 36) Or (i = 38) Or (i = 40) Or (i = 42) Or (i = 44) Or (i = 46) Or (i = 48) Or (i = 50) Or (i = 52) Or (i = 54)) Then
+                    If ((i = 0) Or (i = 2) Or (i = 4) Or (i = 6) Or (i = 8) Or (i = 10) Or (i = 12) Or (i = 14) Or (i = 16) Or (i = 18) Or (i = 20) Or (i = 22) Or (i = 24) Or (i = 26) Or (i = 28) Or (i = 30) Or (i = 32) Or (i = 34) Or (i = 36) Or (i = 38) Or (i = 40) Or (i = 42) Or (i = 44) Or (i = 46) Or (i = 48) Or (i = 50) Or (i = 52) Or (i = 54)) Then
 
-                        ch_jiki1_Ray2_ww1_x(i) = ch_Jiki1_1_Px + ch_Jiki1_1_Bkf1_1_MAX
+                        ch_jiki1_Ray2_ww1_x(i) = ch_Jiki1_1_Px + 10
                         ch_jiki1_Ray2_ww1_y(i) = ch_Jiki1_1_Py + 90
 
                     End If
@@ -81,9 +81,9 @@ Partial Public Class Form1
                     ' there.
                     If (bl_Ray2_ww1_St(i) = 0) Then
 
-                        If ((i = 0) Or (i = 2) Or (i = 4) Or (i = 6) Or (i = 8) Or (i = ch_Jiki1_1_Bkf1_1_MAX) Or (i = 12) Or (i = 14) Or (i = 16) Or (i = 18) Or (i = 20) Or (i = 22) Or (i = 24) Or (i = 26) Or (i = 28) Or (i = 30) Or (i = 32) Or (i = 34) Or (i = 36) Or (i = 38) Or (i = 40) Or (i = 42) Or (i = 44) Or (i = 46) Or (i = 48) Or (i = 50) Or (i = 52) Or (i = 54)) Then
+                        If ((i = 0) Or (i = 2) Or (i = 4) Or (i = 6) Or (i = 8) Or (i = 10) Or (i = 12) Or (i = 14) Or (i = 16) Or (i = 18) Or (i = 20) Or (i = 22) Or (i = 24) Or (i = 26) Or (i = 28) Or (i = 30) Or (i = 32) Or (i = 34) Or (i = 36) Or (i = 38) Or (i = 40) Or (i = 42) Or (i = 44) Or (i = 46) Or (i = 48) Or (i = 50) Or (i = 52) Or (i = 54)) Then
 
-                            ch_jiki1_Ray2_ww1_x(i) = ch_Jiki1_1_Px + ch_Jiki1_1_Bkf1_1_MAX
+                            ch_jiki1_Ray2_ww1_x(i) = ch_Jiki1_1_Px + 10
                             ch_jiki1_Ray2_ww1_y(i) = ch_Jiki1_1_Py + 90
 
                         End If
@@ -150,7 +150,7 @@ Partial Public Class Form1
                             If ((i = 1) Or (i = 3) Or (i = 5) Or (i = 7) Or (i = 9) Or (i = 11) Or (i = 13) Or (i = 15) Or (i = 17) Or (i = 19) Or (i = 21) Or (i = 23) Or (i = 25) Or (i = 27) Or (i = 29) Or (i = 31) Or (i = 33) Or (i = 35) Or (i = 37) Or (i = 39) Or (i = 41) Or (i = 43) Or (i = 45) Or (i = 47) Or (i = 49) Or (i = 51) Or (i = 53) Or (i = 55)) Then
                                 bl_Ray2_ww1_Dr(i, i2) = bl_Ray2_ww1_Dr(i, i2) + (-1.4959965017094254 / 10)
                             End If
-                            If ((i = 0) Or (i = 2) Or (i = 4) Or (i = 6) Or (i = 8) Or (i = ch_Jiki1_1_Bkf1_1_MAX) Or (i = 12) Or (i = 14) Or (i = 16) Or (i = 18) Or (i = 20) Or (i = 22) Or (i = 24) Or (i = 26) Or (i = 28) Or (i = 30) Or (i = 32) Or (i = 34) Or (i = 36) Or (i = 38) Or (i = 40) Or (i = 42) Or (i = 44) Or (i = 46) Or (i = 48) Or (i = 50) Or (i = 52) Or (i = 54)) Then
+                            If ((i = 0) Or (i = 2) Or (i = 4) Or (i = 6) Or (i = 8) Or (i = 10) Or (i = 12) Or (i = 14) Or (i = 16) Or (i = 18) Or (i = 20) Or (i = 22) Or (i = 24) Or (i = 26) Or (i = 28) Or (i = 30) Or (i = 32) Or (i = 34) Or (i = 36) Or (i = 38) Or (i = 40) Or (i = 42) Or (i = 44) Or (i = 46) Or (i = 48) Or (i = 50) Or (i = 52) Or (i = 54)) Then
                                 bl_Ray2_ww1_Dr(i, i2) = bl_Ray2_ww1_Dr(i, i2) + (1.4959965017094254 / 10)
                             End If
 

@@ -84,7 +84,7 @@ Partial Public Class Form1
                    ch_Teki1_1_M_Val1_1_0_y(cnt0, cnt2) >= B480 + (6 * 10) Then
                     ' 初期位置の設定
                     ch_Teki1_1_M_Val1_1_0_x( _
-                        cnt0, cnt2) = (B270 - ch_Jiki1_1_Bkf1_1_MAX) / 2
+                        cnt0, cnt2) = (B270 - 10) / 2
                     ' The bounds check runs for inactive slots too. The parked y is 2550 below
                     ' B480, far past the B480 + 60 bound, so a parked slot is caught again every
                     ' frame. With dx and dy at 0 and active at 0 it stays out of play.
@@ -145,7 +145,7 @@ Partial Public Class Form1
                 ' catches every slot in the bounds check and parks it.
                 ch_Teki1_1_M_Val1_1_1_x(cnt0, cnt2) = (B270 + (255 * 10))
                 ch_Teki1_1_M_Val1_1_1_y(cnt0, cnt2) = _
-                    (B480 - ch_Jiki1_1_Bkf1_1_MAX) / 2
+                    (B480 - 10) / 2
                 ch_Teki1_1_M_Val1_1_1_dx(cnt0, cnt2) = 0
                 ch_Teki1_1_M_Val1_1_1_dy(cnt0, cnt2) = 0
                 ch_Teki1_1_M_Val1_1_1_dr(cnt0, cnt2) = 0
@@ -250,7 +250,7 @@ Partial Public Class Form1
         '===============
         ' 上側
         '===============
-        If ch_Teki1_1_M_Val1_1_0_cnt(Kazu0) = (1 * ch_Jiki1_1_Bkf1_1_MAX) Then
+        If ch_Teki1_1_M_Val1_1_0_cnt(Kazu0) = 10 Then
         End If
         If ch_Teki1_1_M_Val1_1_0_cnt(Kazu0) = (1 * 20) Then
         End If
@@ -351,7 +351,7 @@ Partial Public Class Form1
                    ch_Teki1_1_M_Val1_1_1_y(cnt0, cnt2) >= B480 + (6 * 10) Then
                     ' 初期位置の設定
                     ch_Teki1_1_M_Val1_1_1_x( _
-                        cnt0, cnt2) = (B270 - ch_Jiki1_1_Bkf1_1_MAX) / 2
+                        cnt0, cnt2) = (B270 - 10) / 2
                     ' The parked y of B480 + 2550 is past the bound, so a parked slot keeps being
                     ' caught by the check each frame while it stays inactive and motionless.
                     ch_Teki1_1_M_Val1_1_1_y( _

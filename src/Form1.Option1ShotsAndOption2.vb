@@ -174,12 +174,11 @@ Partial Public Class Form1
                         ' Any enemy whose y has reached -120 consumes the shot and records the
                         ' pair in Stb. The loop keeps going after that, so one shot can mark
                         ' several enemies in the same tick. The shot's height here is
-                        ' ch_Jiki1_1_Bkf1_1_MAX, so changing that constant also changes this
-                        ' hitbox.
+                        ' 10.
                         If (ch_Teki1_1_Py(lp2_1) >= -120) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= ch_Teki1_1_Px(lp2_1)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_Px(lp2_1) + 30)) And _
-                        ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + ch_Jiki1_1_Bkf1_1_MAX) >= ch_Teki1_1_Py(lp2_1)) And _
+                        ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 10) >= ch_Teki1_1_Py(lp2_1)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) <= (ch_Teki1_1_Py(lp2_1) + 40)) Then
                             '使える属性
                             ch_Jiki1_1_Op1_1_Shot1_1_Active(lp1) = 0
@@ -191,10 +190,10 @@ Partial Public Class Form1
                 For lp2_2 = 0 To ch_Teki1_1_MAX
                     For lp3 = 0 To 4
                         ' A target counts only once its y reaches B480 - 500. Horizontally the
-                        ' target spans x - ch_Jiki1_1_Bkf1_1_MAX to x + 30. Columns run 0..4 here
+                        ' target spans x - 10 to x + 30. Columns run 0..4 here
                         ' and 0..5 for M_Val1_1_1, so the arrays must be at least that wide.
                         If (ch_Teki1_1_M_Val1_1_0_y(lp2_2, lp3) >= (B480 - 500)) And _
-                        ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_M_Val1_1_0_x(lp2_2, lp3) - ch_Jiki1_1_Bkf1_1_MAX)) And _
+                        ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_M_Val1_1_0_x(lp2_2, lp3) - 10)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_M_Val1_1_0_x(lp2_2, lp3) + 30)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= ch_Teki1_1_M_Val1_1_0_y(lp2_2, lp3)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) <= (ch_Teki1_1_M_Val1_1_0_y(lp2_2, lp3) + 40)) Then
@@ -207,7 +206,7 @@ Partial Public Class Form1
                 For lp2_3 = 0 To ch_Teki1_1_MAX
                     For lp3 = 0 To 5
                         If (ch_Teki1_1_M_Val1_1_1_y(lp2_3, lp3) >= (B480 - 500)) And _
-                        ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_M_Val1_1_1_x(lp2_3, lp3) - ch_Jiki1_1_Bkf1_1_MAX)) And _
+                        ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_M_Val1_1_1_x(lp2_3, lp3) - 10)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_M_Val1_1_1_x(lp2_3, lp3) + 30)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= ch_Teki1_1_M_Val1_1_1_y(lp2_3, lp3)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) <= (ch_Teki1_1_M_Val1_1_1_y(lp2_3, lp3) + 40)) Then
@@ -428,14 +427,12 @@ Partial Public Class Form1
 
                 ' BkfCt steps through 1..20 and resets to 0 on the tick it reaches 20, so one
                 ' cycle is 20 ticks. BkfCnt rises by 1 on counts 1..10 and falls by 1 on counts
-                ' 11..20, so it swings by 10 and ends each cycle where it began. The rise stops at
-                ' ch_Jiki1_1_Bkf1_1_MAX, so any value other than 10 makes the rise and the fall
-                ' unequal, and BkfCnt then drifts every cycle. A BkfCt outside 0..20 is never
+                ' 11..20, so it swings by 10 and ends each cycle where it began. A BkfCt outside 0..20 is never
                 ' stepped.
                 If (ch_Jiki1_1_Op1_2_BkfCt1_1 >= 0) And (ch_Jiki1_1_Op1_2_BkfCt1_1 <= 20) Then
                     ch_Jiki1_1_Op1_2_BkfCt1_1 += 1
                 End If
-                If (ch_Jiki1_1_Op1_2_BkfCt1_1 >= 1) And (ch_Jiki1_1_Op1_2_BkfCt1_1 <= ch_Jiki1_1_Bkf1_1_MAX) Then
+                If (ch_Jiki1_1_Op1_2_BkfCt1_1 >= 1) And (ch_Jiki1_1_Op1_2_BkfCt1_1 <= 10) Then
                     ch_Jiki1_1_Op1_2_BkfCnt1_1 += 1
                 End If
                 If (ch_Jiki1_1_Op1_2_BkfCt1_1 >= 11) And (ch_Jiki1_1_Op1_2_BkfCt1_1 <= 20) Then

@@ -65,14 +65,14 @@ Partial Public Class Form1
                             ch_Teki1_1_BonBon(i_Teki1_1) = 1
                         End If
                     End If
-                    ' This condition is always true inside the loop. Bkf1_1_MAX (10) serves as the
+                    ' This condition is always true inside the loop. 10 serves as the
                     ' shot height: an enemy at Py 200 is hit by a shot with Py 190 to 240.
                     ' Horizontally the shot Px must be within 30 of the enemy Px on either side.
                     If i_Teki1_1 >= 0 And i_Teki1_1 <= ch_Teki1_1_MAX Then
                         If ch_Teki1_1_Py(i_Teki1_1) >= -120 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Px(i_Teki1_1) And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_Px(i_Teki1_1) + 30 And _
-                            ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + ch_Jiki1_1_Bkf1_1_MAX >= ch_Teki1_1_Py(i_Teki1_1) And _
+                            ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 10 >= ch_Teki1_1_Py(i_Teki1_1) And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) <= ch_Teki1_1_Py(i_Teki1_1) + 40 Then
                             ch_Jiki1_1_Op1_2_Shot1_1_Active(i_Op1_2_Shot1_1) = 0
                             ' Stb is indexed by shot slot, then enemy index, so it needs at least
@@ -84,11 +84,11 @@ Partial Public Class Form1
                 For i_Teki1_1_M_Val1_1_0_x As Integer = 0 To ch_Teki1_1_MAX
                     ' This group is scanned only to index 4, while the other groups go to 5.
                     For i_Teki1_1_M_Val1_1_0 As Integer = 0 To 4
-                        ' Bullets above row B480 - 500 are skipped. Subtracting Bkf1_1_MAX from
+                        ' Bullets above row B480 - 500 are skipped. Subtracting 10 from
                         ' the bullet x widens the box on the right: with shot Px 100, a bullet x
                         ' from 70 to 140 counts, and y from shot Py - 40 to Py + 30.
                         If ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) >= B480 - 500 And _
-                            ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) - ch_Jiki1_1_Bkf1_1_MAX And _
+                            ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) - 10 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) + 30 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) + 40 Then
@@ -99,7 +99,7 @@ Partial Public Class Form1
                 For i_Teki1_1_M_Val1_1_1_x As Integer = 0 To ch_Teki1_1_MAX
                     For i_Teki1_1_M_Val1_1_1 As Integer = 0 To 5
                         If ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) >= B480 - 500 And _
-                            ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) - ch_Jiki1_1_Bkf1_1_MAX And _
+                            ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) - 10 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) + 30 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) + 40 Then
@@ -276,11 +276,8 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Op1_3_BkfCt1_1 >= 0 And ch_Jiki1_1_Op1_3_BkfCt1_1 <= 20 Then
                     ch_Jiki1_1_Op1_3_BkfCt1_1 += 1
                 End If
-                If ch_Jiki1_1_Op1_3_BkfCt1_1 >= 1 And ch_Jiki1_1_Op1_3_BkfCt1_1 <= ch_Jiki1_1_Bkf1_1_MAX Then ch_Jiki1_1_Op1_3_BkfCnt1_1 += 1
+                If ch_Jiki1_1_Op1_3_BkfCt1_1 >= 1 And ch_Jiki1_1_Op1_3_BkfCt1_1 <= 10 Then ch_Jiki1_1_Op1_3_BkfCnt1_1 += 1
                 If ch_Jiki1_1_Op1_3_BkfCt1_1 >= 11 And ch_Jiki1_1_Op1_3_BkfCt1_1 <= 20 Then ch_Jiki1_1_Op1_3_BkfCnt1_1 -= 1
-                ' BkfCnt rises on counts 1 to Bkf1_1_MAX but falls on the fixed counts 11 to 20.
-                ' The two balance only while the constant is 10; with any other value BkfCnt
-                ' drifts in every 20-frame cycle.
                 If ch_Jiki1_1_Op1_3_BkfCt1_1 >= 20 Then ch_Jiki1_1_Op1_3_BkfCt1_1 = 0
             End If
         End If

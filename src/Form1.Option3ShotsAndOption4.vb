@@ -129,8 +129,8 @@ Partial Public Class Form1
                     ' Any enemy at or below y = -120 stops the shot and records the pair in Stb.
                     ' The loop does not exit once the shot is cleared, so one shot can mark every
                     ' enemy it overlaps this frame, and the bullet tests below still run for it.
-                    ' The shot's height here is ch_Jiki1_1_Bkf1_1_MAX, not 30.
-                    If ch_Teki1_1_Py(i_Teki1_1) >= -120 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Px(i_Teki1_1) And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Px(i_Teki1_1) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + ch_Jiki1_1_Bkf1_1_MAX >= ch_Teki1_1_Py(i_Teki1_1) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Py(i_Teki1_1) + 40 Then
+                    ' The shot's height here is 10, not 30.
+                    If ch_Teki1_1_Py(i_Teki1_1) >= -120 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Px(i_Teki1_1) And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Px(i_Teki1_1) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 10 >= ch_Teki1_1_Py(i_Teki1_1) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Py(i_Teki1_1) + 40 Then
                         ch_Jiki1_1_Op1_3_Shot1_1_Active(i_Shot1_1) = 0
                         ch_Jiki1_1_Op1_3_Shot1_1_Stb(i_Shot1_1, i_Teki1_1) = 1
 
@@ -144,10 +144,10 @@ Partial Public Class Form1
             For i_Teki1_1_M_Val1_1_0_Queue1 = 0 To ch_Teki1_1_MAX
                 For i_Teki1_1_M_Val1_1_0_1_Queue1_No = 0 To 5 - 1
                     ' Bullets above y = B480 - 500 are skipped. The x window reaches
-                    ' ch_Jiki1_1_Bkf1_1_MAX pixels further to the left: a shot at Px = 100 matches
+                    ' 10 pixels further to the left: a shot at Px = 100 matches
                     ' bullet x from 70 to 140. Setting bonbon does not stop the shot, so it passes
                     ' through and marks every bullet it touches.
-                    If ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) - ch_Jiki1_1_Bkf1_1_MAX And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) + 40 Then
+                    If ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) - 10 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) + 40 Then
                         ch_Teki1_1_M_Val1_1_0_bonbon(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) = 1
                     End If
                 Next i_Teki1_1_M_Val1_1_0_1_Queue1_No
@@ -158,7 +158,7 @@ Partial Public Class Form1
 
             For i_Teki1_1_M_Val1_1_1_Queue1 = 0 To ch_Teki1_1_MAX
                 For i_Teki1_1_M_Val1_1_1_1_Queue1_No = 0 To 6 - 1
-                    If ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) - ch_Jiki1_1_Bkf1_1_MAX And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) + 40 Then
+                    If ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) - 10 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) + 40 Then
                         ch_Teki1_1_M_Val1_1_1_bonbon(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) = 1
                     End If
                 Next i_Teki1_1_M_Val1_1_1_1_Queue1_No
@@ -318,11 +318,10 @@ J1_3_Shot1_1:
                 ' BkfCt1_1 counts from 1 to 20 and is reset to 0 on the tick it reaches 20, so a
                 ' cycle lasts 20 calls. This only happens in the circling phase.
                 If ch_Jiki1_1_Op1_4_BkfCt1_1 >= 0 And ch_Jiki1_1_Op1_4_BkfCt1_1 <= 20 Then ch_Jiki1_1_Op1_4_BkfCt1_1 += 1
-                If ch_Jiki1_1_Op1_4_BkfCt1_1 >= 1 And ch_Jiki1_1_Op1_4_BkfCt1_1 <= ch_Jiki1_1_Bkf1_1_MAX Then ch_Jiki1_1_Op1_4_BkfCnt1_1 += 1
-                ' The rise and fall balance only while ch_Jiki1_1_Bkf1_1_MAX is 10. Ticks 1 to 10
+                If ch_Jiki1_1_Op1_4_BkfCt1_1 >= 1 And ch_Jiki1_1_Op1_4_BkfCt1_1 <= 10 Then ch_Jiki1_1_Op1_4_BkfCnt1_1 += 1
+                ' Ticks 1 to 10
                 ' add one and ticks 11 to 20 subtract one, so BkfCnt1_1 climbs by 10 and returns
-                ' to its start every 20 ticks. With a maximum of 12, ticks 11 and 12 would both
-                ' add and subtract, and BkfCnt1_1 would gain 2 per cycle.
+                ' to its start every 20 ticks.
                 If ch_Jiki1_1_Op1_4_BkfCt1_1 >= 11 And ch_Jiki1_1_Op1_4_BkfCt1_1 <= 20 Then ch_Jiki1_1_Op1_4_BkfCnt1_1 -= 1
                 If ch_Jiki1_1_Op1_4_BkfCt1_1 >= 20 Then ch_Jiki1_1_Op1_4_BkfCt1_1 = 0
             End If

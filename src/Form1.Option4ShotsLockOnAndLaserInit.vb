@@ -76,14 +76,14 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    'ch_Jiki1_1_Bkf1_1_MAX 'ちくわちゃんブロキャ・本体ヒット当たり判定値
+                    '10 'ちくわちゃんブロキャ・本体ヒット当たり判定値
                     If j >= 0 And j <= ch_Teki1_1_MAX Then
                         If ch_Teki1_1_Py(j) >= -120 Then  'スクロールしてたら
-                            ' The shot's reach downward is only ch_Jiki1_1_Bkf1_1_MAX (10) here,
+                            ' The shot's reach downward is only 10 here,
                             ' against the enemy's 40; the enemy's 30 by 30 width is unchanged.
                             If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Px(j) And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_Px(j) + 30 And _
-                               ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + ch_Jiki1_1_Bkf1_1_MAX >= ch_Teki1_1_Py(j) And _
+                               ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 10 >= ch_Teki1_1_Py(j) And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) <= ch_Teki1_1_Py(j) + 40 Then
                                 ' Clearing Active does not stop this frame's remaining checks, so
                                 ' other enemies under the same box are still marked in Stb.
@@ -102,9 +102,9 @@ Partial Public Class Form1
                         ' The row counts once its y reaches B480 - 500; with B480 at 480 that is
                         ' -20.
                         If ch_Teki1_1_M_Val1_1_0_y(j, k) >= B480 - 500 Then  'スクロールしてたら
-                            ' The left edge is widened by ch_Jiki1_1_Bkf1_1_MAX, so a micro enemy
+                            ' The left edge is widened by 10, so a micro enemy
                             ' is hit from 10 pixels further left than a plain 30 by 30 overlap.
-                            If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_0_x(j, k) - ch_Jiki1_1_Bkf1_1_MAX And _
+                            If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_0_x(j, k) - 10 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_M_Val1_1_0_x(j, k) + 30 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_0_y(j, k) And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) <= ch_Teki1_1_M_Val1_1_0_y(j, k) + 40 Then
@@ -121,7 +121,7 @@ Partial Public Class Form1
                     ' second dimension must reach its own bound.
                     For k = 0 To 5
                         If ch_Teki1_1_M_Val1_1_1_y(j, k) >= B480 - 500 Then  'スクロールしてたら
-                            If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(j, k) - ch_Jiki1_1_Bkf1_1_MAX And _
+                            If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(j, k) - 10 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_M_Val1_1_1_x(j, k) + 30 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_1_y(j, k) And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) <= ch_Teki1_1_M_Val1_1_1_y(j, k) + 40 Then

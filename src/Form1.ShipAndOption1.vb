@@ -65,9 +65,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_BkfCt1_1 += 1
             End If
             ' Over one 20-frame cycle Ct takes each value 1..20 once. BkfCnt rises once per frame
-            ' for Ct 1..Bkf1_1_MAX and falls for Ct 11..20, so the net change per cycle is
-            ' Bkf1_1_MAX - 10 (for a MAX up to 20).
-            If ch_Jiki1_1_BkfCt1_1 >= 1 And ch_Jiki1_1_BkfCt1_1 <= ch_Jiki1_1_Bkf1_1_MAX Then
+            ' for Ct 1..10 and falls for Ct 11..20, so it nets zero each cycle.
+            If ch_Jiki1_1_BkfCt1_1 >= 1 And ch_Jiki1_1_BkfCt1_1 <= 10 Then
                 ch_Jiki1_1_BkfCnt1_1 += 1
             End If
             If ch_Jiki1_1_BkfCt1_1 >= 11 And ch_Jiki1_1_BkfCt1_1 <= 20 Then
@@ -133,9 +132,9 @@ Partial Public Class Form1
         Else
             ch_Jiki1_1_Bkf1_1_Rt = 0
         End If
-        ' A flame falls straight down at Bkf1_1_MAX pixels per frame.
+        ' A flame falls straight down at 10 pixels per frame.
         ch_Jiki1_1_Bkf1_1_Dx(Kazu) = 0
-        ch_Jiki1_1_Bkf1_1_Dy(Kazu) = ch_Jiki1_1_Bkf1_1_MAX
+        ch_Jiki1_1_Bkf1_1_Dy(Kazu) = 10
         ch_Jiki1_1_Bkf1_1_Active(Kazu) = 1
     End Sub
 
@@ -143,7 +142,7 @@ Partial Public Class Form1
         '自機が現れたら
         If ((m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Or m_Back_No = 9) _
             And m_GameTime >= 251) _
-             Or ((m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = ch_Jiki1_1_Bkf1_1_MAX) _
+             Or ((m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10) _
              And m_GameTime >= 201) Then
 
             ' St is raised before the tests and wraps after 30. Every third frame places the next
@@ -276,7 +275,7 @@ Partial Public Class Form1
                     If ch_Teki1_1_Py(bbb) >= -120 Then
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_Px(bbb) Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_Px(bbb) + 30 Then
-                                If ch_Jiki1_1_Shot1_1_Py(aaa) + ch_Jiki1_1_Bkf1_1_MAX >= ch_Teki1_1_Py(bbb) Then
+                                If ch_Jiki1_1_Shot1_1_Py(aaa) + 10 >= ch_Teki1_1_Py(bbb) Then
                                     If ch_Jiki1_1_Shot1_1_Py(aaa) <= ch_Teki1_1_Py(bbb) + 40 Then
                                         '当たった場合の処理
                                         ch_Jiki1_1_Shot1_1_Active(aaa) = 0
@@ -295,10 +294,10 @@ Partial Public Class Form1
             For aa1 = 0 To ch_Teki1_1_MAX
                 For bb1 = 0 To 4
                     ' Targets are only tested once their y reaches B480 - 500. x may reach
-                    ' Bkf1_1_MAX further left than in the other tests. A hit sets the target's
+                    ' 10 further left than in the other tests. A hit sets the target's
                     ' bonbon flag but leaves the shot flying.
                     If ch_Teki1_1_M_Val1_1_0_y(aa1, bb1) >= B480 - 500 Then
-                        If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_M_Val1_1_0_x(aa1, bb1) - ch_Jiki1_1_Bkf1_1_MAX Then
+                        If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_M_Val1_1_0_x(aa1, bb1) - 10 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_M_Val1_1_0_x(aa1, bb1) + 30 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_M_Val1_1_0_y(aa1, bb1) Then
                                     If ch_Jiki1_1_Shot1_1_Py(aaa) <= ch_Teki1_1_M_Val1_1_0_y(aa1, bb1) + 40 Then
@@ -319,7 +318,7 @@ Partial Public Class Form1
             For aa2 = 0 To ch_Teki1_1_MAX
                 For bb2 = 0 To 5
                     If ch_Teki1_1_M_Val1_1_1_y(aa2, bb2) >= B480 - 500 Then
-                        If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_M_Val1_1_1_x(aa2, bb2) - ch_Jiki1_1_Bkf1_1_MAX Then
+                        If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_M_Val1_1_1_x(aa2, bb2) - 10 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_M_Val1_1_1_x(aa2, bb2) + 30 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_M_Val1_1_1_y(aa2, bb2) Then
                                     If ch_Jiki1_1_Shot1_1_Py(aaa) <= ch_Teki1_1_M_Val1_1_1_y(aa2, bb2) + 40 Then
@@ -571,7 +570,7 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Op1_1_BkfCt1_1 >= 0 And ch_Jiki1_1_Op1_1_BkfCt1_1 <= 20 Then
                     ch_Jiki1_1_Op1_1_BkfCt1_1 += 1
                 End If
-                If ch_Jiki1_1_Op1_1_BkfCt1_1 >= 1 And ch_Jiki1_1_Op1_1_BkfCt1_1 <= ch_Jiki1_1_Bkf1_1_MAX Then
+                If ch_Jiki1_1_Op1_1_BkfCt1_1 >= 1 And ch_Jiki1_1_Op1_1_BkfCt1_1 <= 10 Then
                     ch_Jiki1_1_Op1_1_BkfCnt1_1 += 1
                 End If
                 If ch_Jiki1_1_Op1_1_BkfCt1_1 >= 11 And ch_Jiki1_1_Op1_1_BkfCt1_1 <= 20 Then

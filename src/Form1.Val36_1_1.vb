@@ -21,7 +21,7 @@ Partial Public Class Form1
         If ch_Teki1_1_Val36_1_1_1_cnt(Kazu0) = 8 Then PutTeki1_1Val36_1_1_1(Kazu0, 4)
         ' The constant 10 is used as a count here, so this lines up with slot 5 only while that
         ' constant stays 10.
-        If ch_Teki1_1_Val36_1_1_1_cnt(Kazu0) = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1Val36_1_1_1(Kazu0, 5)
+        If ch_Teki1_1_Val36_1_1_1_cnt(Kazu0) = 10 Then PutTeki1_1Val36_1_1_1(Kazu0, 5)
         If ch_Teki1_1_Val36_1_1_1_cnt(Kazu0) = 12 Then PutTeki1_1Val36_1_1_1(Kazu0, 6)
         If ch_Teki1_1_Val36_1_1_1_cnt(Kazu0) = 14 Then PutTeki1_1Val36_1_1_1(Kazu0, 7)
         If ch_Teki1_1_Val36_1_1_1_cnt(Kazu0) = 16 Then PutTeki1_1Val36_1_1_1(Kazu0, 8)
@@ -77,16 +77,16 @@ Partial Public Class Form1
                         ' The cosine and sine are rounded to -1, 0 or 1 before scaling, so on this
                         ' background a bullet moves a whole dx or dy on each axis or not at all;
                         ' for k = 4 (40°) both round to 1.
-                        ch_Teki1_1_Val36_1_1_1_x(i, k) = ch_Teki1_1_Val36_1_1_1_x(i, k) - ch_Teki1_1_Val36_1_1_1_dx(i, k) * CInt(Math.Cos(ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_1_y(i, k) = ch_Teki1_1_Val36_1_1_1_y(i, k) + ch_Teki1_1_Val36_1_1_1_dy(i, k) * CInt(Math.Sin(ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_1_x(i, k) = ch_Teki1_1_Val36_1_1_1_x(i, k) - ch_Teki1_1_Val36_1_1_1_dx(i, k) * CInt(Math.Cos(10 * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_1_y(i, k) = ch_Teki1_1_Val36_1_1_1_y(i, k) + ch_Teki1_1_Val36_1_1_1_dy(i, k) * CInt(Math.Sin(10 * k * Math.PI / 180))
                     End If
                     ' This chain is true for every value from 1 up, so a negative background
                     ' number leaves these bullets in place.
                     If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No >= 5 Then
                         ' Here the product is rounded instead, which keeps the angle: with a step
                         ' of 16 and k = 4, x drops by 12 and y rises by 10 each frame.
-                        ch_Teki1_1_Val36_1_1_1_x(i, k) = ch_Teki1_1_Val36_1_1_1_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_1_dx(i, k) * Math.Cos(ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_1_y(i, k) = ch_Teki1_1_Val36_1_1_1_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_1_dy(i, k) * Math.Sin(ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_1_x(i, k) = ch_Teki1_1_Val36_1_1_1_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_1_dx(i, k) * Math.Cos(10 * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_1_y(i, k) = ch_Teki1_1_Val36_1_1_1_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_1_dy(i, k) * Math.Sin(10 * k * Math.PI / 180))
                     End If
 
                 End If
@@ -107,8 +107,8 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
                         ' The hit box spans offsets 10 to 30 from the ship position on each axis,
                         ' both ends included, so it is 21 values wide.
-                        If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_1_1_x(i, k) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_1_1_x(i, k) - ch_Jiki1_1_Px <= 30 Then
-                            If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_1_1_y(i, k) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_1_1_y(i, k) - ch_Jiki1_1_Py <= 30 Then
+                        If 10 <= ch_Teki1_1_Val36_1_1_1_x(i, k) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_1_1_x(i, k) - ch_Jiki1_1_Px <= 30 Then
+                            If 10 <= ch_Teki1_1_Val36_1_1_1_y(i, k) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_1_1_y(i, k) - ch_Jiki1_1_Py <= 30 Then
                                 ' This routine only ever sets the flag and never clears it.
                                 ch_Jiki1_1_BonBon = 1
                             End If
@@ -158,7 +158,7 @@ Partial Public Class Form1
         If ch_Teki1_1_Val36_1_1_2_cnt(Kazu0) = 4 Then PutTeki1_1Val36_1_1_2(Kazu0, 2)
         If ch_Teki1_1_Val36_1_1_2_cnt(Kazu0) = 6 Then PutTeki1_1Val36_1_1_2(Kazu0, 3)
         If ch_Teki1_1_Val36_1_1_2_cnt(Kazu0) = 8 Then PutTeki1_1Val36_1_1_2(Kazu0, 4)
-        If ch_Teki1_1_Val36_1_1_2_cnt(Kazu0) = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1Val36_1_1_2(Kazu0, 5)
+        If ch_Teki1_1_Val36_1_1_2_cnt(Kazu0) = 10 Then PutTeki1_1Val36_1_1_2(Kazu0, 5)
         If ch_Teki1_1_Val36_1_1_2_cnt(Kazu0) = 12 Then PutTeki1_1Val36_1_1_2(Kazu0, 6)
         If ch_Teki1_1_Val36_1_1_2_cnt(Kazu0) = 14 Then PutTeki1_1Val36_1_1_2(Kazu0, 7)
         If ch_Teki1_1_Val36_1_1_2_cnt(Kazu0) = 16 Then PutTeki1_1Val36_1_1_2(Kazu0, 8)
@@ -206,20 +206,20 @@ Partial Public Class Form1
                     ' it; on 1 the cosine and sine are rounded before scaling, as in set 1 on
                     ' background 0.
                     If m_Back_No = 1 Then
-                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - ch_Teki1_1_Val36_1_1_2_dx(i, k) * CInt(Math.Cos(ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + ch_Teki1_1_Val36_1_1_2_dy(i, k) * CInt(Math.Sin(ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - ch_Teki1_1_Val36_1_1_2_dx(i, k) * CInt(Math.Cos(10 * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + ch_Teki1_1_Val36_1_1_2_dy(i, k) * CInt(Math.Sin(10 * k * Math.PI / 180))
                     End If
                     If m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No >= 5 Then
                         ' The added constant is π/2, which turns the whole ring by 90°.
-                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_2_dx(i, k) * Math.Cos(1.5707963267948966 + ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_2_dy(i, k) * Math.Sin(1.5707963267948966 + ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_2_dx(i, k) * Math.Cos(1.5707963267948966 + 10 * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_2_dy(i, k) * Math.Sin(1.5707963267948966 + 10 * k * Math.PI / 180))
                     End If
                     ' A value of 50 or more also passes the test above, so both updates run in one
                     ' frame and the bullet moves by the sum of the 90° and 120° offset steps.
                     If 50 <= m_Back_No Then
                         ' The added constant is 2π/3, a 120° turn.
-                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_2_dx(i, k) * Math.Cos(2.0943951023931953 + ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_2_dy(i, k) * Math.Sin(2.0943951023931953 + ch_Jiki1_1_Bkf1_1_MAX * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_2_dx(i, k) * Math.Cos(2.0943951023931953 + 10 * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_2_dy(i, k) * Math.Sin(2.0943951023931953 + 10 * k * Math.PI / 180))
                     End If
 
                 End If
@@ -235,8 +235,8 @@ Partial Public Class Form1
                 '自機に当たった
                 If ch_Teki1_1_Val36_1_1_2_x(i, k) > 0 Then
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
-                        If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_1_2_x(i, k) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_1_2_x(i, k) - ch_Jiki1_1_Px <= 30 Then
-                            If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_1_2_y(i, k) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_1_2_y(i, k) - ch_Jiki1_1_Py <= 30 Then
+                        If 10 <= ch_Teki1_1_Val36_1_1_2_x(i, k) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_1_2_x(i, k) - ch_Jiki1_1_Px <= 30 Then
+                            If 10 <= ch_Teki1_1_Val36_1_1_2_y(i, k) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_1_2_y(i, k) - ch_Jiki1_1_Py <= 30 Then
                                 ch_Jiki1_1_BonBon = 1
                             End If
                         End If
@@ -277,7 +277,7 @@ Partial Public Class Form1
         If ch_Teki1_1_Val36_1_1_3_cnt(Kazu0) = 4 Then PutTeki1_1Val36_1_1_3(Kazu0, 2)
         If ch_Teki1_1_Val36_1_1_3_cnt(Kazu0) = 6 Then PutTeki1_1Val36_1_1_3(Kazu0, 3)
         If ch_Teki1_1_Val36_1_1_3_cnt(Kazu0) = 8 Then PutTeki1_1Val36_1_1_3(Kazu0, 4)
-        If ch_Teki1_1_Val36_1_1_3_cnt(Kazu0) = ch_Jiki1_1_Bkf1_1_MAX Then PutTeki1_1Val36_1_1_3(Kazu0, 5)
+        If ch_Teki1_1_Val36_1_1_3_cnt(Kazu0) = 10 Then PutTeki1_1Val36_1_1_3(Kazu0, 5)
         If ch_Teki1_1_Val36_1_1_3_cnt(Kazu0) = 12 Then PutTeki1_1Val36_1_1_3(Kazu0, 6)
         If ch_Teki1_1_Val36_1_1_3_cnt(Kazu0) = 14 Then PutTeki1_1Val36_1_1_3(Kazu0, 7)
         If ch_Teki1_1_Val36_1_1_3_cnt(Kazu0) = 16 Then PutTeki1_1Val36_1_1_3(Kazu0, 8)

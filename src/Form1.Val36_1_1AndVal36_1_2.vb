@@ -23,8 +23,8 @@ Partial Public Class Form1
                         ' stage 1 a bullet steps by 0 or a whole dx per axis, not along the true
                         ' ring angle. For i = 3 (30°), cos 0.866 gives 1 and sin 0.5 gives 0 under
                         ' banker's rounding, so x drops by 16 and y stays put.
-                        ch_Teki1_1_Val36_1_1_3_x(i2, i) = ch_Teki1_1_Val36_1_1_3_x(i2, i) - ch_Teki1_1_Val36_1_1_3_dx(i2, i) * CInt(Math.Cos(ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_3_y(i2, i) = ch_Teki1_1_Val36_1_1_3_y(i2, i) + ch_Teki1_1_Val36_1_1_3_dy(i2, i) * CInt(Math.Sin(ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_3_x(i2, i) = ch_Teki1_1_Val36_1_1_3_x(i2, i) - ch_Teki1_1_Val36_1_1_3_dx(i2, i) * CInt(Math.Cos(10 * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_3_y(i2, i) = ch_Teki1_1_Val36_1_1_3_y(i2, i) + ch_Teki1_1_Val36_1_1_3_dy(i2, i) * CInt(Math.Sin(10 * i * Math.PI / 180))
                     End If
                     ' These tests together mean m_Back_No >= 2. A value of 0 or below leaves the
                     ' bullet where it is.
@@ -32,14 +32,14 @@ Partial Public Class Form1
                         ' Here the product is rounded, not the cosine, so every angle gives a
                         ' distinct step. For i = 3, cos 210° is -0.866 and 16 × -0.866 rounds to
                         ' -14, so x grows by 14. Sin 210° is -0.5, so y changes by -8.
-                        ch_Teki1_1_Val36_1_1_3_x(i2, i) = ch_Teki1_1_Val36_1_1_3_x(i2, i) - CInt(ch_Teki1_1_Val36_1_1_3_dx(i2, i) * Math.Cos((Math.PI) + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_3_y(i2, i) = ch_Teki1_1_Val36_1_1_3_y(i2, i) + CInt(ch_Teki1_1_Val36_1_1_3_dy(i2, i) * Math.Sin((Math.PI) + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_3_x(i2, i) = ch_Teki1_1_Val36_1_1_3_x(i2, i) - CInt(ch_Teki1_1_Val36_1_1_3_dx(i2, i) * Math.Cos((Math.PI) + 10 * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_3_y(i2, i) = ch_Teki1_1_Val36_1_1_3_y(i2, i) + CInt(ch_Teki1_1_Val36_1_1_3_dy(i2, i) * Math.Sin((Math.PI) + 10 * i * Math.PI / 180))
                     End If
                     ' A value of 50 or more also passes the >= 5 test above, so those stages apply
                     ' both steps in one call: the 180° step and then the 240° step.
                     If m_Back_No >= 50 Then
-                        ch_Teki1_1_Val36_1_1_3_x(i2, i) = ch_Teki1_1_Val36_1_1_3_x(i2, i) - CInt(ch_Teki1_1_Val36_1_1_3_dx(i2, i) * Math.Cos((Math.PI * 2 / 3 * 2) + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_3_y(i2, i) = ch_Teki1_1_Val36_1_1_3_y(i2, i) + CInt(ch_Teki1_1_Val36_1_1_3_dy(i2, i) * Math.Sin((Math.PI * 2 / 3 * 2) + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_3_x(i2, i) = ch_Teki1_1_Val36_1_1_3_x(i2, i) - CInt(ch_Teki1_1_Val36_1_1_3_dx(i2, i) * Math.Cos((Math.PI * 2 / 3 * 2) + 10 * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_3_y(i2, i) = ch_Teki1_1_Val36_1_1_3_y(i2, i) + CInt(ch_Teki1_1_Val36_1_1_3_dy(i2, i) * Math.Sin((Math.PI * 2 / 3 * 2) + 10 * i * Math.PI / 180))
                     End If
                 End If
                 ' The bullet is cleared once it is 30 pixels past any edge of the 0..B270 by
@@ -64,8 +64,8 @@ Partial Public Class Form1
                         ' A hit needs the bullet to be 10 to 30 pixels right of and below the
                         ' ship's origin on both axes. The lower bound is the constant 10, so a
                         ' bullet exactly on the origin does not count.
-                        If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_1_3_x(i2, i) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_1_3_x(i2, i) - ch_Jiki1_1_Px <= 30 Then
-                            If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_1_3_y(i2, i) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_1_3_y(i2, i) - ch_Jiki1_1_Py <= 30 Then
+                        If 10 <= ch_Teki1_1_Val36_1_1_3_x(i2, i) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_1_3_x(i2, i) - ch_Jiki1_1_Px <= 30 Then
+                            If 10 <= ch_Teki1_1_Val36_1_1_3_y(i2, i) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_1_3_y(i2, i) - ch_Jiki1_1_Py <= 30 Then
                                 ' The flag is only ever set here, never cleared, so several hits
                                 ' in one frame leave it at 1.
                                 ch_Jiki1_1_BonBon = 1
@@ -120,7 +120,7 @@ Partial Public Class Form1
         End If
         ' The constant is 10 here, which is the slot 5 step. Changing the constant shifts this
         ' slot's timing too.
-        If ch_Teki1_1_Val36_1_1_4_cnt(Kazu0) = ch_Jiki1_1_Bkf1_1_MAX Then
+        If ch_Teki1_1_Val36_1_1_4_cnt(Kazu0) = 10 Then
             PutTeki1_1Val36_1_1_4(Kazu0, 5)
         End If
         If ch_Teki1_1_Val36_1_1_4_cnt(Kazu0) = 12 Then
@@ -229,14 +229,14 @@ Partial Public Class Form1
 			For i = 0 To 36
 				If ch_Teki1_1_Val36_1_1_4_active(i2, i) = 1 Then 
 					If m_Back_No = 1 Then
-						ch_Teki1_1_Val36_1_1_4_x(i2, i) = ch_Teki1_1_Val36_1_1_4_x(i2, i) - ch_Teki1_1_Val36_1_1_4_dx(i2, i) * CInt(Math.Cos(ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
-						ch_Teki1_1_Val36_1_1_4_y(i2, i) = ch_Teki1_1_Val36_1_1_4_y(i2, i) + ch_Teki1_1_Val36_1_1_4_dy(i2, i) * CInt(Math.Sin(ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
+						ch_Teki1_1_Val36_1_1_4_x(i2, i) = ch_Teki1_1_Val36_1_1_4_x(i2, i) - ch_Teki1_1_Val36_1_1_4_dx(i2, i) * CInt(Math.Cos(10 * i * Math.PI / 180))
+						ch_Teki1_1_Val36_1_1_4_y(i2, i) = ch_Teki1_1_Val36_1_1_4_y(i2, i) + ch_Teki1_1_Val36_1_1_4_dy(i2, i) * CInt(Math.Sin(10 * i * Math.PI / 180))
 					End If
 					If m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No >= 5 Then
 						' The 270° offset turns slot 0 to straight up. The cosine is about 0, so x
 						' holds, and sin -1 gives y a step of -16.
-						ch_Teki1_1_Val36_1_1_4_x(i2, i) = ch_Teki1_1_Val36_1_1_4_x(i2, i) - CInt(ch_Teki1_1_Val36_1_1_4_dx(i2, i) * Math.Cos((Math.PI * 3 / 2) + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
-						ch_Teki1_1_Val36_1_1_4_y(i2, i) = ch_Teki1_1_Val36_1_1_4_y(i2, i) + CInt(ch_Teki1_1_Val36_1_1_4_dy(i2, i) * Math.Sin((Math.PI * 3 / 2) + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
+						ch_Teki1_1_Val36_1_1_4_x(i2, i) = ch_Teki1_1_Val36_1_1_4_x(i2, i) - CInt(ch_Teki1_1_Val36_1_1_4_dx(i2, i) * Math.Cos((Math.PI * 3 / 2) + 10 * i * Math.PI / 180))
+						ch_Teki1_1_Val36_1_1_4_y(i2, i) = ch_Teki1_1_Val36_1_1_4_y(i2, i) + CInt(ch_Teki1_1_Val36_1_1_4_dy(i2, i) * Math.Sin((Math.PI * 3 / 2) + 10 * i * Math.PI / 180))
 					End If
 				End If 
 				' Same clear rule as the first ring: 30 pixels past the edges, then parked outside
@@ -250,8 +250,8 @@ Partial Public Class Form1
 				End If 
 				If ch_Teki1_1_Val36_1_1_4_x(i2, i) > 0 Then 
 					If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then 
-						If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_1_4_x(i2, i) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_1_4_x(i2, i) - ch_Jiki1_1_Px <= 30 Then 
-							If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_1_4_y(i2, i) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_1_4_y(i2, i) - ch_Jiki1_1_Py <= 30 Then 
+						If 10 <= ch_Teki1_1_Val36_1_1_4_x(i2, i) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_1_4_x(i2, i) - ch_Jiki1_1_Px <= 30 Then 
+							If 10 <= ch_Teki1_1_Val36_1_1_4_y(i2, i) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_1_4_y(i2, i) - ch_Jiki1_1_Py <= 30 Then 
 								ch_Jiki1_1_BonBon = 1
                             End If
 						End If
@@ -295,7 +295,7 @@ Partial Public Class Form1
         If ch_Teki1_1_Val36_1_2_1_cnt(Kazu0) = 8 Then
             PutTeki1_1Val36_1_2_1(Kazu0, 4)
         End If
-        If ch_Teki1_1_Val36_1_2_1_cnt(Kazu0) = ch_Jiki1_1_Bkf1_1_MAX Then
+        If ch_Teki1_1_Val36_1_2_1_cnt(Kazu0) = 10 Then
             PutTeki1_1Val36_1_2_1(Kazu0, 5)
         End If
         If ch_Teki1_1_Val36_1_2_1_cnt(Kazu0) = 12 Then
@@ -405,15 +405,15 @@ Partial Public Class Form1
                     ' Stage 0 snaps the cosine and sine to -1, 0 or 1 before scaling, as in the
                     ' stage 1 code of the other rings.
                     If m_Back_No = 0 Then
-                        ch_Teki1_1_Val36_1_2_1_x(i2, i) = ch_Teki1_1_Val36_1_2_1_x(i2, i) - ch_Teki1_1_Val36_1_2_1_dx(i2, i) * CInt(Math.Cos(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_2_1_x(i2, i) = ch_Teki1_1_Val36_1_2_1_x(i2, i) - ch_Teki1_1_Val36_1_2_1_dx(i2, i) * CInt(Math.Cos(Math.PI + 10 * i * Math.PI / 180))
                         ' Y is reduced by the sine here, not raised, so this ring turns the
                         ' opposite way to the left-hand rings.
-                        ch_Teki1_1_Val36_1_2_1_y(i2, i) = ch_Teki1_1_Val36_1_2_1_y(i2, i) - ch_Teki1_1_Val36_1_2_1_dy(i2, i) * CInt(Math.Sin(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_2_1_y(i2, i) = ch_Teki1_1_Val36_1_2_1_y(i2, i) - ch_Teki1_1_Val36_1_2_1_dy(i2, i) * CInt(Math.Sin(Math.PI + 10 * i * Math.PI / 180))
                     End If
                     ' These tests together mean m_Back_No >= 1.
                     If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No >= 5 Then
-                        ch_Teki1_1_Val36_1_2_1_x(i2, i) = ch_Teki1_1_Val36_1_2_1_x(i2, i) - CInt(ch_Teki1_1_Val36_1_2_1_dx(i2, i) * Math.Cos(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_2_1_y(i2, i) = ch_Teki1_1_Val36_1_2_1_y(i2, i) - CInt(ch_Teki1_1_Val36_1_2_1_dy(i2, i) * Math.Sin(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_2_1_x(i2, i) = ch_Teki1_1_Val36_1_2_1_x(i2, i) - CInt(ch_Teki1_1_Val36_1_2_1_dx(i2, i) * Math.Cos(Math.PI + 10 * i * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_2_1_y(i2, i) = ch_Teki1_1_Val36_1_2_1_y(i2, i) - CInt(ch_Teki1_1_Val36_1_2_1_dy(i2, i) * Math.Sin(Math.PI + 10 * i * Math.PI / 180))
                     End If
                 End If
                 If ch_Teki1_1_Val36_1_2_1_x(i2, i) <= -30 Or ch_Teki1_1_Val36_1_2_1_x(i2, i) >= B270 + 30 Or ch_Teki1_1_Val36_1_2_1_y(i2, i) <= -30 Or ch_Teki1_1_Val36_1_2_1_y(i2, i) >= B480 + 30 Then
@@ -425,8 +425,8 @@ Partial Public Class Form1
                 End If
                 If ch_Teki1_1_Val36_1_2_1_x(i2, i) > 0 Then
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
-                        If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_2_1_x(i2, i) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_2_1_x(i2, i) - ch_Jiki1_1_Px <= 30 Then
-                            If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_2_1_y(i2, i) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_2_1_y(i2, i) - ch_Jiki1_1_Py <= 30 Then
+                        If 10 <= ch_Teki1_1_Val36_1_2_1_x(i2, i) - ch_Jiki1_1_Px And ch_Teki1_1_Val36_1_2_1_x(i2, i) - ch_Jiki1_1_Px <= 30 Then
+                            If 10 <= ch_Teki1_1_Val36_1_2_1_y(i2, i) - ch_Jiki1_1_Py And ch_Teki1_1_Val36_1_2_1_y(i2, i) - ch_Jiki1_1_Py <= 30 Then
                                 ch_Jiki1_1_BonBon = 1
                             End If
                         End If

@@ -16,12 +16,12 @@ Partial Public Class Form1
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 4 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 2)
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 6 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 3)
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 8 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 4)
-        If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = ch_Jiki1_1_Bkf1_1_MAX Then Call PutTeki1_1Val36_1_2_2(Kazu0, 5)
+        If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 10 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 5)
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 12 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 6)
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 14 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 7)
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 16 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 8)
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 18 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 9)
-        If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 20 Then Call PutTeki1_1Val36_1_2_2(Kazu0, ch_Jiki1_1_Bkf1_1_MAX)
+        If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 20 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 10)
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 22 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 11)
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 24 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 12)
         If ch_Teki1_1_Val36_1_2_2_cnt(Kazu0) = 26 Then Call PutTeki1_1Val36_1_2_2(Kazu0, 13)
@@ -74,21 +74,21 @@ Partial Public Class Form1
                     ' always 1 or -1, so no bullet stands still. For slot 0, Cos(180 degrees)
                     ' gives -1, so x grows by 16 and y does not change.
                     If m_Back_No = 0 Then
-                        ch_Teki1_1_Val36_1_2_2_x(n, m) -= ch_Teki1_1_Val36_1_2_2_dx(n, m) * CInt(Math.Cos(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
-                        ch_Teki1_1_Val36_1_2_2_y(n, m) -= ch_Teki1_1_Val36_1_2_2_dy(n, m) * CInt(Math.Sin(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_2_x(n, m) -= ch_Teki1_1_Val36_1_2_2_dx(n, m) * CInt(Math.Cos(Math.PI + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_2_y(n, m) -= ch_Teki1_1_Val36_1_2_2_dy(n, m) * CInt(Math.Sin(Math.PI + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
                     End If
                     ' This is true for any stage of 1 or more. From stage 50 the next block runs
                     ' as well, so the bullet takes two steps in one call.
                     If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No >= 5 Then
                         ' Angle is 270 degrees plus 10 per slot. For slot 0, Cos is 0 and Sin is
                         ' -1, so y grows by 16 each call.
-                        ch_Teki1_1_Val36_1_2_2_x(n, m) -= CInt(ch_Teki1_1_Val36_1_2_2_dx(n, m) * Math.Cos(Math.PI * 1.5 + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
-                        ch_Teki1_1_Val36_1_2_2_y(n, m) -= CInt(ch_Teki1_1_Val36_1_2_2_dy(n, m) * Math.Sin(Math.PI * 1.5 + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_2_x(n, m) -= CInt(ch_Teki1_1_Val36_1_2_2_dx(n, m) * Math.Cos(Math.PI * 1.5 + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_2_y(n, m) -= CInt(ch_Teki1_1_Val36_1_2_2_dy(n, m) * Math.Sin(Math.PI * 1.5 + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
                     End If
                     ' Adds a second step at 300 degrees plus 10 per slot.
                     If m_Back_No >= 50 Then
-                        ch_Teki1_1_Val36_1_2_2_x(n, m) -= CInt(ch_Teki1_1_Val36_1_2_2_dx(n, m) * Math.Cos(Math.PI / 3 * 5 + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
-                        ch_Teki1_1_Val36_1_2_2_y(n, m) -= CInt(ch_Teki1_1_Val36_1_2_2_dy(n, m) * Math.Sin(Math.PI / 3 * 5 + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_2_x(n, m) -= CInt(ch_Teki1_1_Val36_1_2_2_dx(n, m) * Math.Cos(Math.PI / 3 * 5 + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_2_y(n, m) -= CInt(ch_Teki1_1_Val36_1_2_2_dy(n, m) * Math.Sin(Math.PI / 3 * 5 + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
                     End If
                 End If
 
@@ -113,8 +113,8 @@ Partial Public Class Form1
                         ' The hit box spans offsets 10 to 30 from the ship's position on both
                         ' axes. With the ship at (100, 200), a bullet hits when x is 110 to 130
                         ' and y is 210 to 230.
-                        If ch_Jiki1_1_Bkf1_1_MAX <= (ch_Teki1_1_Val36_1_2_2_x(n, m) - ch_Jiki1_1_Px) And (ch_Teki1_1_Val36_1_2_2_x(n, m) - ch_Jiki1_1_Px) <= 30 Then
-                            If ch_Jiki1_1_Bkf1_1_MAX <= (ch_Teki1_1_Val36_1_2_2_y(n, m) - ch_Jiki1_1_Py) And (ch_Teki1_1_Val36_1_2_2_y(n, m) - ch_Jiki1_1_Py) <= 30 Then
+                        If 10 <= (ch_Teki1_1_Val36_1_2_2_x(n, m) - ch_Jiki1_1_Px) And (ch_Teki1_1_Val36_1_2_2_x(n, m) - ch_Jiki1_1_Px) <= 30 Then
+                            If 10 <= (ch_Teki1_1_Val36_1_2_2_y(n, m) - ch_Jiki1_1_Py) And (ch_Teki1_1_Val36_1_2_2_y(n, m) - ch_Jiki1_1_Py) <= 30 Then
                                 ' Only set here. Nothing in these routines clears it.
                                 ch_Jiki1_1_BonBon = 1
                             End If
@@ -135,11 +135,10 @@ Partial Public Class Form1
     Public Sub PutTeki1_1Val36_1_2_3(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)
 
         If ch_Teki1_1_Val36_1_2_3_active(Kazu0, Kazu1) = 0 Then
-            ch_Teki1_1_Val36_1_2_3_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) + 10.0 + ch_Jiki1_1_Bkf1_1_MAX * 5 + ch_Teki1_1_Rt1_2(Kazu0) + ch_Teki1_1_Rt1_3(Kazu0))
-            ch_Teki1_1_Val36_1_2_3_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) + 10.0 + ch_Jiki1_1_Bkf1_1_MAX * 2)
-            ' 10 * 8 / 5 is floating division and gives exactly 16, which is stored as an Integer.
-            ch_Teki1_1_Val36_1_2_3_dx(Kazu0, Kazu1) = ch_Jiki1_1_Bkf1_1_MAX * 8 / 5
-            ch_Teki1_1_Val36_1_2_3_dy(Kazu0, Kazu1) = ch_Jiki1_1_Bkf1_1_MAX * 8 / 5
+            ch_Teki1_1_Val36_1_2_3_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 + 50 + ch_Teki1_1_Rt1_2(Kazu0) + ch_Teki1_1_Rt1_3(Kazu0)
+            ch_Teki1_1_Val36_1_2_3_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 20
+            ch_Teki1_1_Val36_1_2_3_dx(Kazu0, Kazu1) = 16
+            ch_Teki1_1_Val36_1_2_3_dy(Kazu0, Kazu1) = 16
             ' Reset so a reused slot does not carry over the previous bullet's count.
             ch_Teki1_1_Val36_1_2_3_acnt(Kazu0, Kazu1) = 0
             ch_Teki1_1_Val36_1_2_3_active(Kazu0, Kazu1) = 1
@@ -157,12 +156,12 @@ Partial Public Class Form1
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 4 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 2)
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 6 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 3)
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 8 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 4)
-        If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = ch_Jiki1_1_Bkf1_1_MAX Then Call PutTeki1_1Val36_1_2_3(Kazu0, 5)
+        If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 10 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 5)
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 12 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 6)
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 14 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 7)
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 16 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 8)
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 18 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 9)
-        If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 20 Then Call PutTeki1_1Val36_1_2_3(Kazu0, ch_Jiki1_1_Bkf1_1_MAX)
+        If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 20 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 10)
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 22 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 11)
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 24 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 12)
         If ch_Teki1_1_Val36_1_2_3_cnt(Kazu0) = 26 Then Call PutTeki1_1Val36_1_2_3(Kazu0, 13)
@@ -211,20 +210,20 @@ Partial Public Class Form1
                     ' Rounded components as in the first ring, so there are eight directions,
                     ' starting at 180 degrees.
                     If m_Back_No = 1 Then
-                        ch_Teki1_1_Val36_1_2_3_x(n, m) -= ch_Teki1_1_Val36_1_2_3_dx(n, m) * CInt(Math.Cos(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
-                        ch_Teki1_1_Val36_1_2_3_y(n, m) -= ch_Teki1_1_Val36_1_2_3_dy(n, m) * CInt(Math.Sin(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_3_x(n, m) -= ch_Teki1_1_Val36_1_2_3_dx(n, m) * CInt(Math.Cos(Math.PI + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_3_y(n, m) -= ch_Teki1_1_Val36_1_2_3_dy(n, m) * CInt(Math.Sin(Math.PI + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
                     End If
                     ' This is true for any stage of 2 or more. An offset of 2 pi is the same as 0,
                     ' so slot 0 has Cos 1 and x drops by 16 each call.
                     If m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No >= 5 Then
-                        ch_Teki1_1_Val36_1_2_3_x(n, m) -= CInt(ch_Teki1_1_Val36_1_2_3_dx(n, m) * Math.Cos(Math.PI * 2 + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
-                        ch_Teki1_1_Val36_1_2_3_y(n, m) -= CInt(ch_Teki1_1_Val36_1_2_3_dy(n, m) * Math.Sin(Math.PI * 2 + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_3_x(n, m) -= CInt(ch_Teki1_1_Val36_1_2_3_dx(n, m) * Math.Cos(Math.PI * 2 + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_3_y(n, m) -= CInt(ch_Teki1_1_Val36_1_2_3_dy(n, m) * Math.Sin(Math.PI * 2 + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
                     End If
                     ' 7 pi / 3 is 420 degrees, which is the same as 60 degrees. From stage 50 this
                     ' step is added to the one above.
                     If m_Back_No >= 50 Then
-                        ch_Teki1_1_Val36_1_2_3_x(n, m) -= CInt(ch_Teki1_1_Val36_1_2_3_dx(n, m) * Math.Cos(Math.PI / 3 * 7 + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
-                        ch_Teki1_1_Val36_1_2_3_y(n, m) -= CInt(ch_Teki1_1_Val36_1_2_3_dy(n, m) * Math.Sin(Math.PI / 3 * 7 + ch_Jiki1_1_Bkf1_1_MAX * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_3_x(n, m) -= CInt(ch_Teki1_1_Val36_1_2_3_dx(n, m) * Math.Cos(Math.PI / 3 * 7 + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
+                        ch_Teki1_1_Val36_1_2_3_y(n, m) -= CInt(ch_Teki1_1_Val36_1_2_3_dy(n, m) * Math.Sin(Math.PI / 3 * 7 + 10 * m * Math.PI / 180)) 'ˆÚ“®ˆ—
                     End If
                 End If
 
@@ -241,8 +240,8 @@ Partial Public Class Form1
 
                 If ch_Teki1_1_Val36_1_2_3_x(n, m) > 0 Then
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
-                        If ch_Jiki1_1_Bkf1_1_MAX <= (ch_Teki1_1_Val36_1_2_3_x(n, m) - ch_Jiki1_1_Px) And (ch_Teki1_1_Val36_1_2_3_x(n, m) - ch_Jiki1_1_Px) <= 30 Then
-                            If ch_Jiki1_1_Bkf1_1_MAX <= (ch_Teki1_1_Val36_1_2_3_y(n, m) - ch_Jiki1_1_Py) And (ch_Teki1_1_Val36_1_2_3_y(n, m) - ch_Jiki1_1_Py) <= 30 Then
+                        If 10 <= (ch_Teki1_1_Val36_1_2_3_x(n, m) - ch_Jiki1_1_Px) And (ch_Teki1_1_Val36_1_2_3_x(n, m) - ch_Jiki1_1_Px) <= 30 Then
+                            If 10 <= (ch_Teki1_1_Val36_1_2_3_y(n, m) - ch_Jiki1_1_Py) And (ch_Teki1_1_Val36_1_2_3_y(n, m) - ch_Jiki1_1_Py) <= 30 Then
                                 ch_Jiki1_1_BonBon = 1
                             End If
                         End If
@@ -263,10 +262,10 @@ Partial Public Class Form1
     Public Sub PutTeki1_1Val36_1_2_4(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)
 
         If ch_Teki1_1_Val36_1_2_4_active(Kazu0, Kazu1) = 0 Then
-            ch_Teki1_1_Val36_1_2_4_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) + 10.0 + ch_Jiki1_1_Bkf1_1_MAX * 5 + ch_Teki1_1_Rt1_2(Kazu0) + ch_Teki1_1_Rt1_3(Kazu0))
-            ch_Teki1_1_Val36_1_2_4_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) + 10.0 + ch_Jiki1_1_Bkf1_1_MAX * 2)
-            ch_Teki1_1_Val36_1_2_4_dx(Kazu0, Kazu1) = ch_Jiki1_1_Bkf1_1_MAX * 8 / 5
-            ch_Teki1_1_Val36_1_2_4_dy(Kazu0, Kazu1) = ch_Jiki1_1_Bkf1_1_MAX * 8 / 5
+            ch_Teki1_1_Val36_1_2_4_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 + 50 + ch_Teki1_1_Rt1_2(Kazu0) + ch_Teki1_1_Rt1_3(Kazu0)
+            ch_Teki1_1_Val36_1_2_4_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 20
+            ch_Teki1_1_Val36_1_2_4_dx(Kazu0, Kazu1) = 16
+            ch_Teki1_1_Val36_1_2_4_dy(Kazu0, Kazu1) = 16
             ch_Teki1_1_Val36_1_2_4_acnt(Kazu0, Kazu1) = 0
             ch_Teki1_1_Val36_1_2_4_active(Kazu0, Kazu1) = 1
         End If
@@ -283,12 +282,12 @@ Partial Public Class Form1
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 4 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 2)
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 6 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 3)
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 8 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 4)
-        If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = ch_Jiki1_1_Bkf1_1_MAX Then Call PutTeki1_1Val36_1_2_4(Kazu0, 5)
+        If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 10 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 5)
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 12 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 6)
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 14 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 7)
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 16 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 8)
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 18 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 9)
-        If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 20 Then Call PutTeki1_1Val36_1_2_4(Kazu0, ch_Jiki1_1_Bkf1_1_MAX)
+        If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 20 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 10)
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 22 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 11)
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 24 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 12)
         If ch_Teki1_1_Val36_1_2_4_cnt(Kazu0) = 26 Then Call PutTeki1_1Val36_1_2_4(Kazu0, 13)

@@ -24,17 +24,17 @@ Partial Public Class Form1
                     ' scaling, so each step is -dx, 0 or +dx. Later stages scale first and round
                     ' the product.
                     If m_Back_No = 1 Then
-                        ' Slot j sits at ch_Jiki1_1_Bkf1_1_MAX * j degrees. For j = 0 the angle is
+                        ' Slot j sits at 10 * j degrees. For j = 0 the angle is
                         ' PI, and cos(PI) = -1, so x grows by dx and the bullet moves right.
-                        ch_Teki1_1_Val36_1_2_4_x(i, j) = ch_Teki1_1_Val36_1_2_4_x(i, j) - ch_Teki1_1_Val36_1_2_4_dx(i, j) * CInt(Math.Cos(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * j * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_2_4_y(i, j) = ch_Teki1_1_Val36_1_2_4_y(i, j) - ch_Teki1_1_Val36_1_2_4_dy(i, j) * CInt(Math.Sin(Math.PI + ch_Jiki1_1_Bkf1_1_MAX * j * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_2_4_x(i, j) = ch_Teki1_1_Val36_1_2_4_x(i, j) - ch_Teki1_1_Val36_1_2_4_dx(i, j) * CInt(Math.Cos(Math.PI + 10 * j * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_2_4_y(i, j) = ch_Teki1_1_Val36_1_2_4_y(i, j) - ch_Teki1_1_Val36_1_2_4_dy(i, j) * CInt(Math.Sin(Math.PI + 10 * j * Math.PI / 180))
                     End If
                     If m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No >= 5 Then
                         ' The base angle of 5/2 PI turns the ring a quarter turn from stage 1. For
                         ' j = 0, cos is 0 and sin is 1, so x stays put and y falls by dy, which
                         ' moves the bullet up.
-                        ch_Teki1_1_Val36_1_2_4_x(i, j) = ch_Teki1_1_Val36_1_2_4_x(i, j) - CInt(ch_Teki1_1_Val36_1_2_4_dx(i, j) * Math.Cos(Math.PI * (5 / 2) + ch_Jiki1_1_Bkf1_1_MAX * j * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_2_4_y(i, j) = ch_Teki1_1_Val36_1_2_4_y(i, j) - CInt(ch_Teki1_1_Val36_1_2_4_dy(i, j) * Math.Sin(Math.PI * (5 / 2) + ch_Jiki1_1_Bkf1_1_MAX * j * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_2_4_x(i, j) = ch_Teki1_1_Val36_1_2_4_x(i, j) - CInt(ch_Teki1_1_Val36_1_2_4_dx(i, j) * Math.Cos(Math.PI * (5 / 2) + 10 * j * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_2_4_y(i, j) = ch_Teki1_1_Val36_1_2_4_y(i, j) - CInt(ch_Teki1_1_Val36_1_2_4_dy(i, j) * Math.Sin(Math.PI * (5 / 2) + 10 * j * Math.PI / 180))
                     End If
                 End If
 
@@ -55,9 +55,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_Val36_1_2_4_x(i, j) > 0 Then
                     ' Hits are tested while the ship is active, or while no hit is flagged yet.
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
-                        If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_2_4_x(i, j) - ch_Jiki1_1_Px And _
+                        If 10 <= ch_Teki1_1_Val36_1_2_4_x(i, j) - ch_Jiki1_1_Px And _
                             ch_Teki1_1_Val36_1_2_4_x(i, j) - ch_Jiki1_1_Px <= 30 Then
-                            If ch_Jiki1_1_Bkf1_1_MAX <= ch_Teki1_1_Val36_1_2_4_y(i, j) - ch_Jiki1_1_Py And _
+                            If 10 <= ch_Teki1_1_Val36_1_2_4_y(i, j) - ch_Jiki1_1_Py And _
                                 ch_Teki1_1_Val36_1_2_4_y(i, j) - ch_Jiki1_1_Py <= 30 Then
                                 ' The hit flag is only ever set to 1 in this method.
                                 ch_Jiki1_1_BonBon = 1
@@ -142,7 +142,7 @@ Partial Public Class Form1
 		If ch_Teki1_1_55_E_Val1_1_0_cnt = 8 Then
 			PutTeki1_1_55_E_Val1_1_0(3)
 		End If
-		If ch_Teki1_1_55_E_Val1_1_0_cnt = ch_Jiki1_1_Bkf1_1_MAX Then
+		If ch_Teki1_1_55_E_Val1_1_0_cnt = 10 Then
 			PutTeki1_1_55_E_Val1_1_0(4)
 		End If
 		If ch_Teki1_1_55_E_Val1_1_0_cnt = 12 Then
@@ -257,7 +257,7 @@ Partial Public Class Form1
 		If ch_Teki1_1_55_E_Val1_1_1_cnt = 8 Then
 			PutTeki1_1_55_E_Val1_1_1(3)
 		End If
-		If ch_Teki1_1_55_E_Val1_1_1_cnt = ch_Jiki1_1_Bkf1_1_MAX Then
+		If ch_Teki1_1_55_E_Val1_1_1_cnt = 10 Then
 			PutTeki1_1_55_E_Val1_1_1(4)
 		End If
 		If ch_Teki1_1_55_E_Val1_1_1_cnt = 12 Then
@@ -362,7 +362,7 @@ Partial Public Class Form1
 		If ch_Teki1_1_55_E_Val1_1_2_cnt = 8 Then
 			PutTeki1_1_55_E_Val1_1_2(3)
 		End If
-		If ch_Teki1_1_55_E_Val1_1_2_cnt = ch_Jiki1_1_Bkf1_1_MAX Then
+		If ch_Teki1_1_55_E_Val1_1_2_cnt = 10 Then
 			PutTeki1_1_55_E_Val1_1_2(4)
 		End If
 		If ch_Teki1_1_55_E_Val1_1_2_cnt = 12 Then
@@ -468,7 +468,7 @@ Partial Public Class Form1
 		If ch_Teki1_1_55_E_Val1_1_3_cnt = 8 Then
 			PutTeki1_1_55_E_Val1_1_3(3)
 		End If
-		If ch_Teki1_1_55_E_Val1_1_3_cnt = ch_Jiki1_1_Bkf1_1_MAX Then
+		If ch_Teki1_1_55_E_Val1_1_3_cnt = 10 Then
 			PutTeki1_1_55_E_Val1_1_3(4)
 		End If
 		If ch_Teki1_1_55_E_Val1_1_3_cnt = 12 Then
