@@ -158,11 +158,11 @@ Partial Public Class Form1
 
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_2_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_2_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_2_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_2_y(i) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_2_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_2_x(i) >= m_Screen_Width + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_2_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_2_y(i) >= m_Screen_Height + 60 + 500 Then
                 ' Parking at -5550 with zero speed and the flag cleared keeps the slot still and
                 ' fails the x > 0 test below, so a parked bullet can never hit the ship.
-                ch_Teki1_1_55_C_Val1_1_2_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_2_y(i) = -5550
+                ch_Teki1_1_55_C_Val1_1_2_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_2_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_2_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_2_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_2_active(i) = 0
@@ -323,11 +323,11 @@ Partial Public Class Form1
 
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_3_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_3_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_3_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_3_y(i) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_3_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_3_x(i) >= m_Screen_Width + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_3_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_3_y(i) >= m_Screen_Height + 60 + 500 Then
                 ' Parking far off at -5550 with the flag cleared keeps the slot out of the x > 0
                 ' hit test.
-                ch_Teki1_1_55_C_Val1_1_3_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_3_y(i) = -5550
+                ch_Teki1_1_55_C_Val1_1_3_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_3_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_3_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_3_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_3_active(i) = 0
@@ -478,11 +478,11 @@ Partial Public Class Form1
 
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_4_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_4_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_4_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_4_y(i) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_4_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_4_x(i) >= m_Screen_Width + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_4_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_4_y(i) >= m_Screen_Height + 60 + 500 Then
                 ' Parking far off at -5550 with the flag cleared keeps the slot out of the x > 0
                 ' hit test.
-                ch_Teki1_1_55_C_Val1_1_4_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_4_y(i) = -5550
+                ch_Teki1_1_55_C_Val1_1_4_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_4_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_4_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_4_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_4_active(i) = 0
@@ -633,11 +633,11 @@ Partial Public Class Form1
 
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_5_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_5_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_5_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_5_y(i) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_5_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_5_x(i) >= m_Screen_Width + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_5_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_5_y(i) >= m_Screen_Height + 60 + 500 Then
                 ' Parking far off at -5550 with the flag cleared keeps the slot out of the x > 0
                 ' hit test.
-                ch_Teki1_1_55_C_Val1_1_5_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_5_y(i) = -5550
+                ch_Teki1_1_55_C_Val1_1_5_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_5_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_5_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_5_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_5_active(i) = 0

@@ -78,11 +78,11 @@ Partial Public Class Form1
             End If
 
             ' Each slot is reset once it is beyond 500 past the field edges.
-            If ch_Teki1_1_55_C_Val1_1_6_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_6_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_6_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_6_y(i) >= B480 + 60 + 500 Then
+            If ch_Teki1_1_55_C_Val1_1_6_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_6_x(i) >= m_Screen_Width + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_6_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_6_y(i) >= m_Screen_Height + 60 + 500 Then
                 ' Parking a cleared shot at -5550 keeps it far off screen and makes the x > 0 test
                 ' below fail, so a cleared shot can never hit.
-                ch_Teki1_1_55_C_Val1_1_6_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_6_y(i) = -5550
+                ch_Teki1_1_55_C_Val1_1_6_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_6_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_6_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_6_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_6_active(i) = 0
@@ -206,9 +206,9 @@ Partial Public Class Form1
             ch_Teki1_1_55_C_Val1_1_7_y(i) += CInt(ch_Teki1_1_55_C_Val1_1_7_dy(i) * Math.Sin(Math.PI + ch_Teki1_1_55_C_Val1_1_7_dr(i)))
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_7_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_7_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_7_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_7_y(i) >= B480 + 60 + 500 Then
-                ch_Teki1_1_55_C_Val1_1_7_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_7_y(i) = -5550
+            If ch_Teki1_1_55_C_Val1_1_7_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_7_x(i) >= m_Screen_Width + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_7_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_7_y(i) >= m_Screen_Height + 60 + 500 Then
+                ch_Teki1_1_55_C_Val1_1_7_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_7_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_7_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_7_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_7_active(i) = 0
@@ -309,9 +309,9 @@ Partial Public Class Form1
             ch_Teki1_1_55_C_Val1_1_8_y(i) += CInt(ch_Teki1_1_55_C_Val1_1_8_dy(i) * Math.Sin(Math.PI + ch_Teki1_1_55_C_Val1_1_8_dr(i)))
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_8_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_8_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_8_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_8_y(i) >= B480 + 60 + 500 Then
-                ch_Teki1_1_55_C_Val1_1_8_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_8_y(i) = -5550
+            If ch_Teki1_1_55_C_Val1_1_8_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_8_x(i) >= m_Screen_Width + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_8_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_8_y(i) >= m_Screen_Height + 60 + 500 Then
+                ch_Teki1_1_55_C_Val1_1_8_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_8_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_8_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_8_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_8_active(i) = 0
@@ -413,9 +413,9 @@ Partial Public Class Form1
             ch_Teki1_1_55_C_Val1_1_9_y(i) += CInt(ch_Teki1_1_55_C_Val1_1_9_dy(i) * Math.Sin(Math.PI + ch_Teki1_1_55_C_Val1_1_9_dr(i)))
             End If
 
-            If ch_Teki1_1_55_C_Val1_1_9_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_9_x(i) >= B270 + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_9_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_9_y(i) >= B480 + 60 + 500 Then
-                ch_Teki1_1_55_C_Val1_1_9_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_9_y(i) = -5550
+            If ch_Teki1_1_55_C_Val1_1_9_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_9_x(i) >= m_Screen_Width + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_9_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_9_y(i) >= m_Screen_Height + 60 + 500 Then
+                ch_Teki1_1_55_C_Val1_1_9_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_9_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_9_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_9_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_9_active(i) = 0

@@ -38,13 +38,13 @@ Partial Public Class Form1
                 ch_Teki1_1_55_E_Val1_1_4_y(j) += CInt(ch_Teki1_1_55_E_Val1_1_4_dy(j) * Math.Sin(Math.PI / 180 * 200 + CDbl(ch_Teki1_1_55_E_Val1_1_4_dr(j))))
             End If
 
-            ' This runs for inactive slots too. A bullet is retired once it is 30 past 0 or B270
-            ' horizontally, or 60 past 0 or B480 vertically.
-            If ch_Teki1_1_55_E_Val1_1_4_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_1_4_x(j) >= B270 + 30 Or ch_Teki1_1_55_E_Val1_1_4_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_1_4_y(j) >= B480 + 60 Then
+            ' This runs for inactive slots too. A bullet is retired once it is 30 past 0 or m_Screen_Width
+            ' horizontally, or 60 past 0 or m_Screen_Height vertically.
+            If ch_Teki1_1_55_E_Val1_1_4_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_1_4_x(j) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_1_4_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_1_4_y(j) >= m_Screen_Height + 60 Then
                 ' Parking at -5550 keeps the slot outside the bounds and below the x > 0 hit test,
                 ' so a retired bullet cannot hit.
-                ch_Teki1_1_55_E_Val1_1_4_x(j) = -5550
-                ch_Teki1_1_55_E_Val1_1_4_y(j) = -5550
+                ch_Teki1_1_55_E_Val1_1_4_x(j) = Er5550
+                ch_Teki1_1_55_E_Val1_1_4_y(j) = Er5550
                 ch_Teki1_1_55_E_Val1_1_4_dx(j) = 0
                 ch_Teki1_1_55_E_Val1_1_4_dy(j) = 0
                 ch_Teki1_1_55_E_Val1_1_4_active(j) = 0
@@ -144,9 +144,9 @@ Partial Public Class Form1
 
             ' Same bounds and parking rule as MoveTeki1_1_55_E_Val1_1_4. A parked slot is
             ' re-parked every step, which leaves it unchanged.
-            If ch_Teki1_1_55_E_Val1_2_0_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_0_x(j) >= B270 + 30 Or ch_Teki1_1_55_E_Val1_2_0_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_0_y(j) >= B480 + 60 Then
-                ch_Teki1_1_55_E_Val1_2_0_x(j) = -5550
-                ch_Teki1_1_55_E_Val1_2_0_y(j) = -5550
+            If ch_Teki1_1_55_E_Val1_2_0_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_0_x(j) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_2_0_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_0_y(j) >= m_Screen_Height + 60 Then
+                ch_Teki1_1_55_E_Val1_2_0_x(j) = Er5550
+                ch_Teki1_1_55_E_Val1_2_0_y(j) = Er5550
                 ch_Teki1_1_55_E_Val1_2_0_dx(j) = 0
                 ch_Teki1_1_55_E_Val1_2_0_dy(j) = 0
                 ch_Teki1_1_55_E_Val1_2_0_active(j) = 0
@@ -226,9 +226,9 @@ Partial Public Class Form1
                 ch_Teki1_1_55_E_Val1_2_1_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_1_dy(j) * Math.Sin(Math.PI / 180 * 170 + CDbl(ch_Teki1_1_55_E_Val1_2_1_dr(j))))
             End If
 
-            If ch_Teki1_1_55_E_Val1_2_1_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_1_x(j) >= B270 + 30 Or ch_Teki1_1_55_E_Val1_2_1_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_1_y(j) >= B480 + 60 Then
-                ch_Teki1_1_55_E_Val1_2_1_x(j) = -5550
-                ch_Teki1_1_55_E_Val1_2_1_y(j) = -5550
+            If ch_Teki1_1_55_E_Val1_2_1_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_1_x(j) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_2_1_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_1_y(j) >= m_Screen_Height + 60 Then
+                ch_Teki1_1_55_E_Val1_2_1_x(j) = Er5550
+                ch_Teki1_1_55_E_Val1_2_1_y(j) = Er5550
                 ch_Teki1_1_55_E_Val1_2_1_dx(j) = 0
                 ch_Teki1_1_55_E_Val1_2_1_dy(j) = 0
                 ch_Teki1_1_55_E_Val1_2_1_active(j) = 0
@@ -305,9 +305,9 @@ Partial Public Class Form1
                 ch_Teki1_1_55_E_Val1_2_2_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_2_dy(j) * Math.Sin(Math.PI / 180 * 190 + CDbl(ch_Teki1_1_55_E_Val1_2_2_dr(j))))
             End If
 
-            If ch_Teki1_1_55_E_Val1_2_2_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_2_x(j) >= B270 + 30 Or ch_Teki1_1_55_E_Val1_2_2_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_2_y(j) >= B480 + 60 Then
-                ch_Teki1_1_55_E_Val1_2_2_x(j) = -5550
-                ch_Teki1_1_55_E_Val1_2_2_y(j) = -5550
+            If ch_Teki1_1_55_E_Val1_2_2_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_2_x(j) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_2_2_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_2_y(j) >= m_Screen_Height + 60 Then
+                ch_Teki1_1_55_E_Val1_2_2_x(j) = Er5550
+                ch_Teki1_1_55_E_Val1_2_2_y(j) = Er5550
                 ch_Teki1_1_55_E_Val1_2_2_dx(j) = 0
                 ch_Teki1_1_55_E_Val1_2_2_dy(j) = 0
                 ch_Teki1_1_55_E_Val1_2_2_active(j) = 0
@@ -386,9 +386,9 @@ Partial Public Class Form1
                 ch_Teki1_1_55_E_Val1_2_3_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_3_dy(j) * Math.Sin(Math.PI / 180 * 160 + CDbl(ch_Teki1_1_55_E_Val1_2_3_dr(j))))
             End If
 
-            If ch_Teki1_1_55_E_Val1_2_3_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_3_x(j) >= B270 + 30 Or ch_Teki1_1_55_E_Val1_2_3_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_3_y(j) >= B480 + 60 Then
-                ch_Teki1_1_55_E_Val1_2_3_x(j) = -5550
-                ch_Teki1_1_55_E_Val1_2_3_y(j) = -5550
+            If ch_Teki1_1_55_E_Val1_2_3_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_3_x(j) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_2_3_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_3_y(j) >= m_Screen_Height + 60 Then
+                ch_Teki1_1_55_E_Val1_2_3_x(j) = Er5550
+                ch_Teki1_1_55_E_Val1_2_3_y(j) = Er5550
                 ch_Teki1_1_55_E_Val1_2_3_dx(j) = 0
                 ch_Teki1_1_55_E_Val1_2_3_dy(j) = 0
                 ch_Teki1_1_55_E_Val1_2_3_active(j) = 0

@@ -39,9 +39,9 @@ Partial Public Class Form1
                 ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) += CInt(ch_Teki1_1_55_E_Val1_2_4_dx(Kazu0) * Math.Cos(200 * Math.PI / 180 + ch_Teki1_1_55_E_Val1_2_4_dr(Kazu0)))
                 ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) += CInt(ch_Teki1_1_55_E_Val1_2_4_dy(Kazu0) * Math.Sin(200 * Math.PI / 180 + ch_Teki1_1_55_E_Val1_2_4_dr(Kazu0)))
             End If
-            If ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) <= -30 Or ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) >= B270 + 30 Or ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) <= -60 Or ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) >= B480 + 60 Then
-                ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) = -5550
-                ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) = -5550
+            If ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) <= -30 Or ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) <= -60 Or ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) >= m_Screen_Height + 60 Then
+                ch_Teki1_1_55_E_Val1_2_4_x(Kazu0) = Er5550
+                ch_Teki1_1_55_E_Val1_2_4_y(Kazu0) = Er5550
                 ch_Teki1_1_55_E_Val1_2_4_dx(Kazu0) = 0
                 ch_Teki1_1_55_E_Val1_2_4_dy(Kazu0) = 0
                 ch_Teki1_1_55_E_Val1_2_4_active(Kazu0) = 0
@@ -66,8 +66,8 @@ Partial Public Class Form1
         Dim Kazu1 As Integer
         For Kazu0 = 0 To 3
             For Kazu1 = 0 To 36
-                ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) = -5550
-                ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) = -5550
+                ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) = Er5550
+                ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) = Er5550
                 ch_Teki1_1_55_Val36e_1_1_1_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_55_Val36e_1_1_1_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_55_Val36e_1_1_1_active(Kazu0, Kazu1) = 0
@@ -131,7 +131,7 @@ Partial Public Class Form1
                 ' Bullets are kept until they are more than 1000 past an edge. A ring can
                 ' therefore leave the screen and still be tracked. For example, x is cleared only
                 ' at -1030 or below.
-                If ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) >= B270 + 30 + 1000 Or ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) >= B480 + 30 + 1000 Then
+                If ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) >= m_Screen_Width + 30 + 1000 Or ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) >= m_Screen_Height + 30 + 1000 Then
                     ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) = -2550
                     ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) = -3550
                     ch_Teki1_1_55_Val36e_1_1_1_dx(Kazu0, Kazu1) = 0
@@ -159,8 +159,8 @@ Partial Public Class Form1
         Dim Kazu1 As Integer
         For Kazu0 = 0 To 3
             For Kazu1 = 0 To 36
-                ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) = -5550
-                ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) = -5550
+                ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) = Er5550
+                ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) = Er5550
                 ch_Teki1_1_55_Val36e_1_1_2_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_55_Val36e_1_1_2_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_55_Val36e_1_1_2_active(Kazu0, Kazu1) = 0
@@ -211,7 +211,7 @@ Partial Public Class Form1
                     ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) -= CInt(ch_Teki1_1_55_Val36e_1_1_2_dx(Kazu0, Kazu1) * Math.Cos(10 * Kazu1 * Math.PI / 180))
                     ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_55_Val36e_1_1_2_dy(Kazu0, Kazu1) * Math.Sin(10 * Kazu1 * Math.PI / 180))
                 End If
-                If ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) >= B270 + 30 + 1000 Or ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) >= B480 + 30 + 1000 Then
+                If ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) >= m_Screen_Width + 30 + 1000 Or ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) <= -30 - 1000 Or ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) >= m_Screen_Height + 30 + 1000 Then
                     ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) = -2550
                     ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) = -3550
                     ch_Teki1_1_55_Val36e_1_1_2_dx(Kazu0, Kazu1) = 0
@@ -233,7 +233,7 @@ Partial Public Class Form1
     Public Sub InitItem1_1()
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 0
-                ch_Item1_1_x(Kazu0, Kazu1) = -5550
+                ch_Item1_1_x(Kazu0, Kazu1) = Er5550
                 ch_Item1_1_y(Kazu0, Kazu1) = 5550
                 ch_Item1_1_dx(Kazu0, Kazu1) = 0
                 ch_Item1_1_dy(Kazu0, Kazu1) = 0
@@ -265,10 +265,10 @@ Partial Public Class Form1
                     ch_Item1_1_Active(Kazu0, Kazu1) = 1
                 End If
                 If ch_Item1_1_Active(Kazu0, Kazu1) = 1 Then
-                    ' Below B480 - 400 the item homes on the ship. The angle points from the
+                    ' Below m_Screen_Height - 400 the item homes on the ship. The angle points from the
                     ' ship's centre (Px+25, Py+50) to the item's centre (x+16, y+8). Speed -8
                     ' therefore moves the item toward the ship.
-                    If ch_Item1_1_y(Kazu0, Kazu1) >= B480 - 400 Then
+                    If ch_Item1_1_y(Kazu0, Kazu1) >= m_Screen_Height - 400 Then
                         ch_Item1_1_dx(Kazu0, Kazu1) = -5 - 1 - 1 - 1
                         ch_Item1_1_dy(Kazu0, Kazu1) = -5 - 1 - 1 - 1
                         ch_Item1_1_dr1_1(Kazu0, Kazu1) = Math.Atan2(ch_Item1_1_y(Kazu0, Kazu1) + 8 - (ch_Jiki1_1_Py + 50), ch_Item1_1_x(Kazu0, Kazu1) + 16 - (ch_Jiki1_1_Px + 25))
@@ -296,7 +296,7 @@ Partial Public Class Form1
                     ' parked off-screen, and the count and score (+24) are raised.
                     If ch_Item1_1_cnt1_1(Kazu0, Kazu1) >= 20 Then
                         ch_Item1_1_cnt1_1(Kazu0, Kazu1) = 20 + 1
-                        ch_Item1_1_x(Kazu0, Kazu1) = -5550
+                        ch_Item1_1_x(Kazu0, Kazu1) = Er5550
                         ch_Item1_1_y(Kazu0, Kazu1) = 5550
                         ch_Item1_1_Active2(Kazu0, Kazu1) = 2
                         m_Itemusuu += 1
@@ -310,10 +310,9 @@ Partial Public Class Form1
                         ch_Item1_1_Active2(Kazu0, Kazu1) = 1
                     End If
                 End If
-                ' Leaving past B480 + 100 frees the slot. The parked y of 5550 also lands here
-                ' whenever B480 is below 5450, which frees a collected item.
-                If ch_Item1_1_y(Kazu0, Kazu1) >= B480 + 100 Then
-                    ch_Item1_1_x(Kazu0, Kazu1) = -5550
+                ' Leaving past m_Screen_Height + 100 frees the slot.
+                If ch_Item1_1_y(Kazu0, Kazu1) >= m_Screen_Height + 100 Then
+                    ch_Item1_1_x(Kazu0, Kazu1) = Er5550
                     ch_Item1_1_y(Kazu0, Kazu1) = 5550
                     ch_Item1_1_dx(Kazu0, Kazu1) = 0
                     ch_Item1_1_dy(Kazu0, Kazu1) = 0
@@ -327,7 +326,7 @@ Partial Public Class Form1
     Public Sub InitCoinItem1_1()
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 5
-                ch_CoinItem1_1_x(Kazu0, Kazu1) = -5550
+                ch_CoinItem1_1_x(Kazu0, Kazu1) = Er5550
                 ch_CoinItem1_1_y(Kazu0, Kazu1) = 5550
                 ch_CoinItem1_1_dx(Kazu0, Kazu1) = 0
                 ch_CoinItem1_1_dy(Kazu0, Kazu1) = 0
@@ -359,9 +358,9 @@ Partial Public Class Form1
                     ch_CoinItem1_1_Active(Kazu0, Kazu1) = 1
                 End If
                 If ch_CoinItem1_1_Active(Kazu0, Kazu1) = 1 Then
-                    ' Once past B480 - 400, coins home at speed 10. The coin centre (x+5, y+7) is
+                    ' Once past m_Screen_Height - 400, coins home at speed 10. The coin centre (x+5, y+7) is
                     ' aimed at the ship centre (Px+25, Py+50).
-                    If ch_CoinItem1_1_y(Kazu0, Kazu1) >= B480 - 400 Then
+                    If ch_CoinItem1_1_y(Kazu0, Kazu1) >= m_Screen_Height - 400 Then
                         ch_CoinItem1_1_dx(Kazu0, Kazu1) = -2 - 2 - 2 - 2 - 2
                         ch_CoinItem1_1_dy(Kazu0, Kazu1) = -2 - 2 - 2 - 2 - 2
                         ch_CoinItem1_1_dr1_1(Kazu0, Kazu1) = Math.Atan2(ch_CoinItem1_1_y(Kazu0, Kazu1) + 5 + 2 - (ch_Jiki1_1_Py + 50), ch_CoinItem1_1_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
@@ -384,7 +383,7 @@ Partial Public Class Form1
                     ' animation used by items.
                     If ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) >= 20 Then
                         ch_CoinItem1_1_cnt1_1(Kazu0, Kazu1) = 20 + 1
-                        ch_CoinItem1_1_x(Kazu0, Kazu1) = -5550
+                        ch_CoinItem1_1_x(Kazu0, Kazu1) = Er5550
                         ch_CoinItem1_1_y(Kazu0, Kazu1) = 5550
                         ch_CoinItem1_1_Active2(Kazu0, Kazu1) = 2
                         m_CoinItemusuu += 1
@@ -396,8 +395,8 @@ Partial Public Class Form1
                         ch_CoinItem1_1_Active2(Kazu0, Kazu1) = 1
                     End If
                 End If
-                If ch_CoinItem1_1_y(Kazu0, Kazu1) >= B480 + 100 Then
-                    ch_CoinItem1_1_x(Kazu0, Kazu1) = -5550
+                If ch_CoinItem1_1_y(Kazu0, Kazu1) >= m_Screen_Height + 100 Then
+                    ch_CoinItem1_1_x(Kazu0, Kazu1) = Er5550
                     ch_CoinItem1_1_y(Kazu0, Kazu1) = 5550
                     ch_CoinItem1_1_dx(Kazu0, Kazu1) = 0
                     ch_CoinItem1_1_dy(Kazu0, Kazu1) = 0

@@ -7,15 +7,15 @@ Partial Public Class Form1
     ''' <summary>
     ''' Scrolls the two stage background layers down each tick, the far one (Backs) at half the
     ''' speed of the near one, and wraps each after one screen height so the screen-sized picture
-    ''' tiles with no gap. The frame code draws each layer at Py and again at Py - B480.
+    ''' tiles with no gap. The frame code draws each layer at Py and again at Py - m_Screen_Height.
     ''' </summary>
     Public Sub MoveBack0_0_0()
         ch_Back0_0_0_Dy = 2
         ch_Backs0_0_0_Dy = 1
         ch_Back0_0_0_Py += ch_Back0_0_0_Dy
         ch_Backs0_0_0_Py += ch_Backs0_0_0_Dy
-        If ch_Back0_0_0_Py >= B480 Then ch_Back0_0_0_Py -= B480
-        If ch_Backs0_0_0_Py >= B480 Then ch_Backs0_0_0_Py -= B480
+        If ch_Back0_0_0_Py >= m_Screen_Height Then ch_Back0_0_0_Py -= m_Screen_Height
+        If ch_Backs0_0_0_Py >= m_Screen_Height Then ch_Backs0_0_0_Py -= m_Screen_Height
     End Sub
 
     ''' <summary>

@@ -260,32 +260,32 @@ Partial Public Class Form1
 
             Me.Size = New Size(566, 740)
             PicOnScreen1.Location = New Size(0, 0)
-            PicOnScreen1.Size = New Size(550, 720)
+            PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
 
         If igs1_1 = 1 Then
             Me.Location = New Size(0, 0)
-            Me.Size = New Size(1366, 768)
+            Me.Size = New Size(WG1366, HG768)
             ' Centres the picture on the 1366 by 768 window: (1366 - 550) / 2 = 408 and (768 -
             ' 720) / 2 = 24.
             PicOnScreen1.Location = New Size(408, 24)
-            PicOnScreen1.Size = New Size(550, 720)
+            PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
         '--------------------
         If igs1_1 = 2 Then
             Me.Location = New Size(0, 0)
-            Me.Size = New Size(1366, 768)
+            Me.Size = New Size(WG1366, HG768)
             ' The rotated layout swaps width and height and centres the same way: (1366 - 720) / 2
             ' = 323 and (768 - 550) / 2 = 109.
             PicOnScreen1.Location = New Size(323, 109)
-            PicOnScreen1.Size = New Size(720, 550)
+            PicOnScreen1.Size = New Size(m_Screen_Height, m_Screen_Width)
         End If
         '---------------------
         If igs1_1 = 3 Then
             Me.Location = New Size(0, 0)
-            Me.Size = New Size(1366, 768)
+            Me.Size = New Size(WG1366, HG768)
             PicOnScreen1.Location = New Size(408, 24)
-            PicOnScreen1.Size = New Size(550, 720)
+            PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
         '---------------------
         If igs1_1 = 4 Then
@@ -295,7 +295,7 @@ Partial Public Class Form1
             ' the frame.
             Me.Size = New Size(566, 740)
             PicOnScreen1.Location = New Size(0, 0)
-            PicOnScreen1.Size = New Size(550, 720)
+            PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
         '-----------------
         If igs1_1 >= 5 Then igs1_1 = -1

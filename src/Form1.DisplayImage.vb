@@ -5,28 +5,28 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Composes one B270 x B480 frame from the sprites in the hidden picture boxes, back to front,
-    ''' and shows it in PicOnScreen1, turned 90 degrees clockwise in the rotated layout (igs1_1 =
+    ''' Composes one m_Screen_Width x m_Screen_Height frame from the sprites in the hidden picture
+    ''' boxes, back to front, and shows it in PicOnScreen1, turned 90 degrees clockwise in the rotated layout (igs1_1 =
     ''' 2). Things are drawn only while their Active flag is 1. It also runs the explosions: a hit
     ''' enemy is removed after 20 frames and counted, a shot-down bullet bursts for 6 frames and
     ''' is parked, and the ship's explosion plays once and clears.
     ''' </summary>
     Public Sub DisplayImage()
-        Dim bmp As New Bitmap(B270, B480)
+        Dim bmp As New Bitmap(m_Screen_Width, m_Screen_Height)
         Dim g As Graphics = Graphics.FromImage(bmp)
         Dim i, j As Integer
 
         If m_Back_No = 0 Then
-            g.DrawImage(picTitle01.Image, 0, 0, B270, B480)
+            g.DrawImage(picTitle01.Image, 0, 0, m_Screen_Width, m_Screen_Height)
             Dim sel As Image = Pic("picJikiSelect1_" & m_Jiki_No)
-            DrawPic(g, sel, (B270 - sel.Width) \ 2, B480 - sel.Height - 150)
+            DrawPic(g, sel, (m_Screen_Width - sel.Width) \ 2, m_Screen_Height - sel.Height - 150)
         Else
             ' Both scrolling layers are drawn twice, one screen apart, so they tile as they wrap.
             Dim back As Image = Pic("picBack0_" & m_Back_No & "_0")
-            g.DrawImage(picBacks0_0_0.Image, ch_Backs0_0_0_Px, ch_Backs0_0_0_Py, B270, B480)
-            g.DrawImage(picBacks0_0_0.Image, ch_Backs0_0_0_Px, ch_Backs0_0_0_Py - B480, B270, B480)
-            g.DrawImage(back, ch_Back0_0_0_Px, ch_Back0_0_0_Py, B270, B480)
-            g.DrawImage(back, ch_Back0_0_0_Px, ch_Back0_0_0_Py - B480, B270, B480)
+            g.DrawImage(picBacks0_0_0.Image, ch_Backs0_0_0_Px, ch_Backs0_0_0_Py, m_Screen_Width, m_Screen_Height)
+            g.DrawImage(picBacks0_0_0.Image, ch_Backs0_0_0_Px, ch_Backs0_0_0_Py - m_Screen_Height, m_Screen_Width, m_Screen_Height)
+            g.DrawImage(back, ch_Back0_0_0_Px, ch_Back0_0_0_Py, m_Screen_Width, m_Screen_Height)
+            g.DrawImage(back, ch_Back0_0_0_Px, ch_Back0_0_0_Py - m_Screen_Height, m_Screen_Width, m_Screen_Height)
             DrawPicSized(g, Pic("picJBack0_" & (1 + ch_Back0_1_BkfCnt1_1 \ 4)), ch_Back0_1_Px, ch_Back0_1_Py, (ch_Back0_1_Sx1_1 - ch_Back0_1_Sx1_2) \ 4, (ch_Back0_1_Sy1_1 - ch_Back0_1_Sy1_2) \ 4)
 
             For i = 0 To ch_Jiki1_1_Bkf1_1_MAX
@@ -49,7 +49,7 @@ Partial Public Class Form1
                         DrawPic(g, Pic("picBakuhatu1_" & Math.Min(ch_Teki1_1_BonBon_Cnt(i) \ 2, 10)), ch_Teki1_1_Px(i), ch_Teki1_1_Py(i))
                         ch_Teki1_1_BonBon_Cnt(i) += 1
                         If ch_Teki1_1_BonBon_Cnt(i) > 20 Then
-                            ch_Teki1_1_Px(i) = CInt((B270 - 30) / 2)
+                            ch_Teki1_1_Px(i) = CInt((m_Screen_Width - 30) / 2)
                             ch_Teki1_1_Py(i) = Er6550
                             ch_Teki1_1_Active(i) = 0
                             ch_Teki1_1_BonBon(i) = 0
@@ -64,13 +64,13 @@ Partial Public Class Form1
 
             ' Enemy bullets. The groups that the ship's shots can hit burst and are parked where
             ' their own Move routine parks them.
-            DrawVal(g, picZak52_M1_1_0.Image, ch_Teki1_1_M_Val1_1_0_x, ch_Teki1_1_M_Val1_1_0_y, ch_Teki1_1_M_Val1_1_0_dx, ch_Teki1_1_M_Val1_1_0_dy, ch_Teki1_1_M_Val1_1_0_active, ch_Teki1_1_M_Val1_1_0_bonbon, ch_Teki1_1_M_Val1_1_0_bonbon_cnt, (B270 - 10) / 2, B480 + 2550)
-            DrawVal(g, picZak52_M1_1_0.Image, ch_Teki1_1_M_Val1_1_1_x, ch_Teki1_1_M_Val1_1_1_y, ch_Teki1_1_M_Val1_1_1_dx, ch_Teki1_1_M_Val1_1_1_dy, ch_Teki1_1_M_Val1_1_1_active, ch_Teki1_1_M_Val1_1_1_bonbon, ch_Teki1_1_M_Val1_1_1_bonbon_cnt, (B270 - 10) / 2, B480 + 2550)
-            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_0_x, ch_Teki1_1_E_Val1_1_0_y, ch_Teki1_1_E_Val1_1_0_dx, ch_Teki1_1_E_Val1_1_0_dy, ch_Teki1_1_E_Val1_1_0_active, ch_Teki1_1_E_Val1_1_0_bonbon, ch_Teki1_1_E_Val1_1_0_bonbon_cnt, -5550, -5550)
-            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_1_x, ch_Teki1_1_E_Val1_1_1_y, ch_Teki1_1_E_Val1_1_1_dx, ch_Teki1_1_E_Val1_1_1_dy, ch_Teki1_1_E_Val1_1_1_active, ch_Teki1_1_E_Val1_1_1_bonbon, ch_Teki1_1_E_Val1_1_1_bonbon_cnt, -5550, -5550)
-            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_2_x, ch_Teki1_1_E_Val1_1_2_y, ch_Teki1_1_E_Val1_1_2_dx, ch_Teki1_1_E_Val1_1_2_dy, ch_Teki1_1_E_Val1_1_2_active, ch_Teki1_1_E_Val1_1_2_bonbon, ch_Teki1_1_E_Val1_1_2_bonbon_cnt, -5550, -5550)
-            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_3_x, ch_Teki1_1_E_Val1_1_3_y, ch_Teki1_1_E_Val1_1_3_dx, ch_Teki1_1_E_Val1_1_3_dy, ch_Teki1_1_E_Val1_1_3_active, ch_Teki1_1_E_Val1_1_3_bonbon, ch_Teki1_1_E_Val1_1_3_bonbon_cnt, -5550, -5550)
-            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_4_x, ch_Teki1_1_E_Val1_1_4_y, ch_Teki1_1_E_Val1_1_4_dx, ch_Teki1_1_E_Val1_1_4_dy, ch_Teki1_1_E_Val1_1_4_active, ch_Teki1_1_E_Val1_1_4_bonbon, ch_Teki1_1_E_Val1_1_4_bonbon_cnt, -5550, -5550)
+            DrawVal(g, picZak52_M1_1_0.Image, ch_Teki1_1_M_Val1_1_0_x, ch_Teki1_1_M_Val1_1_0_y, ch_Teki1_1_M_Val1_1_0_dx, ch_Teki1_1_M_Val1_1_0_dy, ch_Teki1_1_M_Val1_1_0_active, ch_Teki1_1_M_Val1_1_0_bonbon, ch_Teki1_1_M_Val1_1_0_bonbon_cnt, (m_Screen_Width - 10) / 2, m_Screen_Height + 2550)
+            DrawVal(g, picZak52_M1_1_0.Image, ch_Teki1_1_M_Val1_1_1_x, ch_Teki1_1_M_Val1_1_1_y, ch_Teki1_1_M_Val1_1_1_dx, ch_Teki1_1_M_Val1_1_1_dy, ch_Teki1_1_M_Val1_1_1_active, ch_Teki1_1_M_Val1_1_1_bonbon, ch_Teki1_1_M_Val1_1_1_bonbon_cnt, (m_Screen_Width - 10) / 2, m_Screen_Height + 2550)
+            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_0_x, ch_Teki1_1_E_Val1_1_0_y, ch_Teki1_1_E_Val1_1_0_dx, ch_Teki1_1_E_Val1_1_0_dy, ch_Teki1_1_E_Val1_1_0_active, ch_Teki1_1_E_Val1_1_0_bonbon, ch_Teki1_1_E_Val1_1_0_bonbon_cnt, Er5550, Er5550)
+            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_1_x, ch_Teki1_1_E_Val1_1_1_y, ch_Teki1_1_E_Val1_1_1_dx, ch_Teki1_1_E_Val1_1_1_dy, ch_Teki1_1_E_Val1_1_1_active, ch_Teki1_1_E_Val1_1_1_bonbon, ch_Teki1_1_E_Val1_1_1_bonbon_cnt, Er5550, Er5550)
+            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_2_x, ch_Teki1_1_E_Val1_1_2_y, ch_Teki1_1_E_Val1_1_2_dx, ch_Teki1_1_E_Val1_1_2_dy, ch_Teki1_1_E_Val1_1_2_active, ch_Teki1_1_E_Val1_1_2_bonbon, ch_Teki1_1_E_Val1_1_2_bonbon_cnt, Er5550, Er5550)
+            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_3_x, ch_Teki1_1_E_Val1_1_3_y, ch_Teki1_1_E_Val1_1_3_dx, ch_Teki1_1_E_Val1_1_3_dy, ch_Teki1_1_E_Val1_1_3_active, ch_Teki1_1_E_Val1_1_3_bonbon, ch_Teki1_1_E_Val1_1_3_bonbon_cnt, Er5550, Er5550)
+            DrawVal(g, picE_Val1_1.Image, ch_Teki1_1_E_Val1_1_4_x, ch_Teki1_1_E_Val1_1_4_y, ch_Teki1_1_E_Val1_1_4_dx, ch_Teki1_1_E_Val1_1_4_dy, ch_Teki1_1_E_Val1_1_4_active, ch_Teki1_1_E_Val1_1_4_bonbon, ch_Teki1_1_E_Val1_1_4_bonbon_cnt, Er5550, Er5550)
             DrawVal(g, picV36_b1_1_1.Image, ch_Teki1_1_Val36_1_1_1_x, ch_Teki1_1_Val36_1_1_1_y, ch_Teki1_1_Val36_1_1_1_dx, ch_Teki1_1_Val36_1_1_1_dy, ch_Teki1_1_Val36_1_1_1_active, ch_Teki1_1_Val36_1_1_1_bonbon, ch_Teki1_1_Val36_1_1_1_bonbon_cnt, -2550, -3550)
             DrawVal(g, picV36_b1_1_2.Image, ch_Teki1_1_Val36_1_1_2_x, ch_Teki1_1_Val36_1_1_2_y, ch_Teki1_1_Val36_1_1_2_dx, ch_Teki1_1_Val36_1_1_2_dy, ch_Teki1_1_Val36_1_1_2_active, ch_Teki1_1_Val36_1_1_2_bonbon, ch_Teki1_1_Val36_1_1_2_bonbon_cnt, -2550, -3550)
             DrawVal(g, picV36_b1_1_1.Image, ch_Teki1_1_Val36_1_1_3_x, ch_Teki1_1_Val36_1_1_3_y, ch_Teki1_1_Val36_1_1_3_dx, ch_Teki1_1_Val36_1_1_3_dy, ch_Teki1_1_Val36_1_1_3_active, ch_Teki1_1_Val36_1_1_3_bonbon, ch_Teki1_1_Val36_1_1_3_bonbon_cnt, -2550, -3550)
@@ -160,7 +160,7 @@ Partial Public Class Form1
             DrawPic(g, picGameClear1_1.Image, ch_GameClear1_1_Px, ch_GameClear1_1_Py)
             DrawPic(g, picGameOver1_1.Image, ch_GameOver1_1_Px, ch_GameOver1_1_Py)
 
-            g.DrawImage(picLayerImage1_1.Image, 0, 0, B270, B480)
+            g.DrawImage(picLayerImage1_1.Image, 0, 0, m_Screen_Width, m_Screen_Height)
             m_Totalsuu = m_Gekituisuu + m_Itemusuu + m_CoinItemusuu
             g.DrawString("SCORE " & m_Score & "   HI-SCORE " & m_HiScore, Me.Font, Brushes.White, 8, 8)
             g.DrawString("KILLS " & m_Gekituisuu & "   ITEMS " & m_Itemusuu & "   COINS " & m_CoinItemusuu & "   TOTAL " & m_Totalsuu, Me.Font, Brushes.White, 8, 28)
@@ -231,8 +231,8 @@ Partial Public Class Form1
 
     Private Sub PlaceBanner(ByRef px As Integer, ByRef py As Integer, ByVal img As Image, ByVal show As Boolean)
         If show Then
-            px = (B270 - img.Width) \ 2
-            py = (B480 - img.Height) \ 2
+            px = (m_Screen_Width - img.Width) \ 2
+            py = (m_Screen_Height - img.Height) \ 2
         Else
             px = -2550
             py = -3550

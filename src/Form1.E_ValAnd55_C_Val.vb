@@ -22,10 +22,10 @@ Partial Public Class Form1
                 End If
                 ' Each shot is parked once it is 30 pixels past either side or 60 past the top or
                 ' bottom.
-                If ch_Teki1_1_E_Val1_1_2_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(i, j) >= CInt(B270) + 30 Or ch_Teki1_1_E_Val1_1_2_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(i, j) >= CInt(B480) + 60 Then
+                If ch_Teki1_1_E_Val1_1_2_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(i, j) >= CInt(m_Screen_Width) + 30 Or ch_Teki1_1_E_Val1_1_2_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(i, j) >= CInt(m_Screen_Height) + 60 Then
                     ' Parking at -5550 keeps the slot out of the x > 0 collision test below.
-                    ch_Teki1_1_E_Val1_1_2_x(i, j) = -5550
-                    ch_Teki1_1_E_Val1_1_2_y(i, j) = -5550
+                    ch_Teki1_1_E_Val1_1_2_x(i, j) = Er5550
+                    ch_Teki1_1_E_Val1_1_2_y(i, j) = Er5550
                     ch_Teki1_1_E_Val1_1_2_dx(i, j) = 0
                     ch_Teki1_1_E_Val1_1_2_dy(i, j) = 0
                     ch_Teki1_1_E_Val1_1_2_active(i, j) = 0
@@ -120,9 +120,9 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_3_y(i, j) = ch_Teki1_1_E_Val1_1_3_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_3_dy(i, j) * System.Math.Sin(2.792526803190927 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
                 End If
                 ' Each shot is cleared on its own once it leaves the field.
-                If ch_Teki1_1_E_Val1_1_3_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(i, j) >= CInt(B270) + 30 Or ch_Teki1_1_E_Val1_1_3_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(i, j) >= CInt(B480) + 60 Then
-                    ch_Teki1_1_E_Val1_1_3_x(i, j) = -5550
-                    ch_Teki1_1_E_Val1_1_3_y(i, j) = -5550
+                If ch_Teki1_1_E_Val1_1_3_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(i, j) >= CInt(m_Screen_Width) + 30 Or ch_Teki1_1_E_Val1_1_3_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(i, j) >= CInt(m_Screen_Height) + 60 Then
+                    ch_Teki1_1_E_Val1_1_3_x(i, j) = Er5550
+                    ch_Teki1_1_E_Val1_1_3_y(i, j) = Er5550
                     ch_Teki1_1_E_Val1_1_3_dx(i, j) = 0
                     ch_Teki1_1_E_Val1_1_3_dy(i, j) = 0
                     ch_Teki1_1_E_Val1_1_3_active(i, j) = 0
@@ -200,9 +200,9 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_4_y(i, j) = ch_Teki1_1_E_Val1_1_4_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_4_dy(i, j) * System.Math.Sin(3.490658503988659 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
                 End If
                 ' Each shot is cleared on its own once it leaves the field.
-                If ch_Teki1_1_E_Val1_1_4_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(i, j) >= CInt(B270) + 30 Or ch_Teki1_1_E_Val1_1_4_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(i, j) >= CInt(B480) + 60 Then
-                    ch_Teki1_1_E_Val1_1_4_x(i, j) = -5550
-                    ch_Teki1_1_E_Val1_1_4_y(i, j) = -5550
+                If ch_Teki1_1_E_Val1_1_4_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(i, j) >= CInt(m_Screen_Width) + 30 Or ch_Teki1_1_E_Val1_1_4_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(i, j) >= CInt(m_Screen_Height) + 60 Then
+                    ch_Teki1_1_E_Val1_1_4_x(i, j) = Er5550
+                    ch_Teki1_1_E_Val1_1_4_y(i, j) = Er5550
                     ch_Teki1_1_E_Val1_1_4_dx(i, j) = 0
                     ch_Teki1_1_E_Val1_1_4_dy(i, j) = 0
                     ch_Teki1_1_E_Val1_1_4_active(i, j) = 0
@@ -297,9 +297,9 @@ Partial Public Class Form1
             End If
             ' Each shot of the stream is parked once it leaves the field. The margin here is 500
             ' pixels wider than for the E volleys.
-            If ch_Teki1_1_55_C_Val1_1_0_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_0_x(i) >= CInt(B270) + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_0_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_0_y(i) >= CInt(B480) + 60 + 500 Then
-                ch_Teki1_1_55_C_Val1_1_0_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_0_y(i) = -5550
+            If ch_Teki1_1_55_C_Val1_1_0_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_0_x(i) >= CInt(m_Screen_Width) + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_0_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_0_y(i) >= CInt(m_Screen_Height) + 60 + 500 Then
+                ch_Teki1_1_55_C_Val1_1_0_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_0_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_0_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_0_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_0_active(i) = 0
@@ -381,9 +381,9 @@ Partial Public Class Form1
                 ch_Teki1_1_55_C_Val1_1_1_y(i) = ch_Teki1_1_55_C_Val1_1_1_y(i) + CInt(ch_Teki1_1_55_C_Val1_1_1_dy(i) * System.Math.Sin(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_1_dr(i)))
             End If
             ' Parks each shot of the right-hand stream once it passes the widened margin.
-            If ch_Teki1_1_55_C_Val1_1_1_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_1_x(i) >= CInt(B270) + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_1_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_1_y(i) >= CInt(B480) + 60 + 500 Then
-                ch_Teki1_1_55_C_Val1_1_1_x(i) = -5550
-                ch_Teki1_1_55_C_Val1_1_1_y(i) = -5550
+            If ch_Teki1_1_55_C_Val1_1_1_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_1_x(i) >= CInt(m_Screen_Width) + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_1_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_1_y(i) >= CInt(m_Screen_Height) + 60 + 500 Then
+                ch_Teki1_1_55_C_Val1_1_1_x(i) = Er5550
+                ch_Teki1_1_55_C_Val1_1_1_y(i) = Er5550
                 ch_Teki1_1_55_C_Val1_1_1_dx(i) = 0
                 ch_Teki1_1_55_C_Val1_1_1_dy(i) = 0
                 ch_Teki1_1_55_C_Val1_1_1_active(i) = 0

@@ -295,18 +295,18 @@ Partial Public Class Form1
 		End If
 
 		' The off-screen limit reaches much farther above (-1500) than to the left (-600) or past
-		' B270 and B480 (+570). A parked enemy goes to x = (B270-30)/2, which is 225 when B270 is
-		' 480, and to y = Er6550, and is deactivated. CInt rounds half to even when B270 is odd.
-		If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= B270 + 570 Or ch_Teki1_1_Py(ti1_1) <= -1500 Or ch_Teki1_1_Py(ti1_1) >= B480 + 570 Then
-			ch_Teki1_1_Px(ti1_1) = CInt((B270 - 30) / 2)
+		' m_Screen_Width and m_Screen_Height (+570). A parked enemy goes to x = (m_Screen_Width - 30) / 2
+		' = 260 and to y = Er6550, and is deactivated.
+		If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= m_Screen_Width + 570 Or ch_Teki1_1_Py(ti1_1) <= -1500 Or ch_Teki1_1_Py(ti1_1) >= m_Screen_Height + 570 Then
+			ch_Teki1_1_Px(ti1_1) = CInt((m_Screen_Width - 30) / 2)
 			ch_Teki1_1_Py(ti1_1) = Er6550
 			ch_Teki1_1_Active(ti1_1) = 0
 		End If
 	End Sub
 	''' <summary>
 	''' Parks all 5 shot slots of every enemy from 0 to ch_Teki1_1_MAX inclusive, so the M_Val
-	''' arrays need bounds of (ch_Teki1_1_MAX, 4). Parked x is 2550 past B270. Parked y is
-	''' (B480 - 10) / 2.
+	''' arrays need bounds of (ch_Teki1_1_MAX, 4). Parked x is 2550 past m_Screen_Width. Parked y is
+	''' (m_Screen_Height - 10) / 2.
 	''' </summary>
 	Public Sub InitTeki1_1_M_Val1_1_0()
 		Dim Kazu0 As Integer
@@ -314,8 +314,8 @@ Partial Public Class Form1
 
 		For Kazu0 = 0 To ch_Teki1_1_MAX
 			For Kazu1 = 0 To 4
-				ch_Teki1_1_M_Val1_1_0_x(Kazu0, Kazu1) = B270 + 2550
-				ch_Teki1_1_M_Val1_1_0_y(Kazu0, Kazu1) = CInt((B480 - 10) / 2)
+				ch_Teki1_1_M_Val1_1_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+				ch_Teki1_1_M_Val1_1_0_y(Kazu0, Kazu1) = CInt((m_Screen_Height - 10) / 2)
 				ch_Teki1_1_M_Val1_1_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_M_Val1_1_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_M_Val1_1_0_dr(Kazu0, Kazu1) = 0

@@ -37,19 +37,11 @@ Partial Public Class Form1
     ''' </summary>
     Dim m_HiScore As Integer = 0
 
-    ''' <summary>
-    ''' WG1366 and HG768 are variables, not Const, so any code in this form can change them at run
-    ''' time. Their starting values match the digits in their names.
-    ''' </summary>
     Dim WG1366 As Integer = 1366
     Dim HG768 As Integer = 768
 
-    ''' <summary>
-    ''' B270 holds 550 and B480 holds 720. The digits in these names are not their values, so read
-    ''' the initializer before using them.
-    ''' </summary>
-    Dim B270 As Integer = 550
-    Dim B480 As Integer = 720
+    Dim m_Screen_Width As Integer = 550
+    Dim m_Screen_Height As Integer = 720
 
 
     ''' <summary>

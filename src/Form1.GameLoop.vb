@@ -103,215 +103,213 @@ Partial Public Class Form1
 			End If
 		End If
 		If m_GameTime = 370 Then
-			' Spawn x positions are offsets from CInt((B270 - 30) / 2). CInt rounds halves to
-			' even, so with B270 = 301 the value 135.5 becomes 136, and an offset of -90 then
-			' gives 46.
-			PutTeki1_1p(20, CInt((B270 - 30) / 2), -210, 4, 4)
+			' Spawn x positions are offsets from CInt((m_Screen_Width - 30) / 2) = 260.
+			PutTeki1_1p(20, CInt((m_Screen_Width - 30) / 2), -210, 4, 4)
 		End If
 		If m_GameTime = 400 Then
-			PutTeki1_1p(21, CInt((B270 - 30) / 2 - 90), -210, 4, 4)
+			PutTeki1_1p(21, CInt((m_Screen_Width - 30) / 2 - 90), -210, 4, 4)
 		End If
 		If m_GameTime = 410 Then
-			PutTeki1_1p(22, CInt((B270 - 30) / 2 + 90), -210, 4, 4)
+			PutTeki1_1p(22, CInt((m_Screen_Width - 30) / 2 + 90), -210, 4, 4)
 		End If
 		If m_GameTime = 430 Then
-			PutTeki1_1p(9, CInt((B270 - 30) / 2), -310, 4, 4)
+			PutTeki1_1p(9, CInt((m_Screen_Width - 30) / 2), -310, 4, 4)
 		End If
 		If m_GameTime = 500 Then
-			PutTeki1_1p(56, CInt((B270 - 30) / 2 - 104), -210, 0, 4)
-			PutTeki1_1p(57, CInt((B270 - 30) / 2 + 104), -210, 0, 4)
+			PutTeki1_1p(56, CInt((m_Screen_Width - 30) / 2 - 104), -210, 0, 4)
+			PutTeki1_1p(57, CInt((m_Screen_Width - 30) / 2 + 104), -210, 0, 4)
 		End If
 		If m_GameTime = 550 Then
-			PutTeki1_1p(58, CInt((B270 - 30) / 2 - 104), -210, 0, 4)
-			PutTeki1_1p(59, CInt((B270 - 30) / 2 + 104), -210, 0, 4)
+			PutTeki1_1p(58, CInt((m_Screen_Width - 30) / 2 - 104), -210, 0, 4)
+			PutTeki1_1p(59, CInt((m_Screen_Width - 30) / 2 + 104), -210, 0, 4)
 		End If
 		If m_GameTime = 600 Then
-			PutTeki1_1p(60, CInt((B270 - 30) / 2 - 104), -210, 0, 4)
-			PutTeki1_1p(61, CInt((B270 - 30) / 2 + 104), -210, 0, 4)
-			PutTeki1_1p(40, CInt((B270 - 30) / 2 - 104), -210, 0, 4)
-			PutTeki1_1p(41, CInt((B270 - 30) / 2 + 104), -210, 0, 4)
+			PutTeki1_1p(60, CInt((m_Screen_Width - 30) / 2 - 104), -210, 0, 4)
+			PutTeki1_1p(61, CInt((m_Screen_Width - 30) / 2 + 104), -210, 0, 4)
+			PutTeki1_1p(40, CInt((m_Screen_Width - 30) / 2 - 104), -210, 0, 4)
+			PutTeki1_1p(41, CInt((m_Screen_Width - 30) / 2 + 104), -210, 0, 4)
 		End If
 		If m_GameTime = 650 Then
-			PutTeki1_1p(62, CInt((B270 - 30) / 2 - 104), -210, 0, 4)
-			PutTeki1_1p(63, CInt((B270 - 30) / 2 + 104), -210, 0, 4)
+			PutTeki1_1p(62, CInt((m_Screen_Width - 30) / 2 - 104), -210, 0, 4)
+			PutTeki1_1p(63, CInt((m_Screen_Width - 30) / 2 + 104), -210, 0, 4)
 		End If
 		If m_GameTime = 700 Then
-			PutTeki1_1p(64, CInt((B270 - 30) / 2 - 104), -210, 0, 4)
-			PutTeki1_1p(65, CInt((B270 - 30) / 2 + 104), -210, 0, 4)
-			PutTeki1_1p(42, CInt((B270 - 30) / 2 - 104), -210, 0, 4)
-			PutTeki1_1p(43, CInt((B270 - 30) / 2 + 104), -210, 0, 4)
+			PutTeki1_1p(64, CInt((m_Screen_Width - 30) / 2 - 104), -210, 0, 4)
+			PutTeki1_1p(65, CInt((m_Screen_Width - 30) / 2 + 104), -210, 0, 4)
+			PutTeki1_1p(42, CInt((m_Screen_Width - 30) / 2 - 104), -210, 0, 4)
+			PutTeki1_1p(43, CInt((m_Screen_Width - 30) / 2 + 104), -210, 0, 4)
 		End If
 		If m_GameTime = 740 Then
-			PutTeki1_1p(6, CInt((B270 - 30) / 2), -210, 4, 4)
+			PutTeki1_1p(6, CInt((m_Screen_Width - 30) / 2), -210, 4, 4)
 		End If
 		If m_GameTime = 770 Then
-			PutTeki1_1p(7, CInt((B270 - 30) / 2 - 90), -210, 4, 4)
+			PutTeki1_1p(7, CInt((m_Screen_Width - 30) / 2 - 90), -210, 4, 4)
 		End If
 		If m_GameTime = 800 Then
-			PutTeki1_1p(8, CInt((B270 - 30) / 2 + 90), -210, 4, 4)
+			PutTeki1_1p(8, CInt((m_Screen_Width - 30) / 2 + 90), -210, 4, 4)
 		End If
 		If m_GameTime = 840 Then
-			PutTeki1_1p(0, CInt((B270 - 30) / 2), -310, 4, 4)
+			PutTeki1_1p(0, CInt((m_Screen_Width - 30) / 2), -310, 4, 4)
 		End If
 		If m_GameTime = 880 Then
-			PutTeki1_1p(1, CInt((B270 - 30) / 2 - 70), -310, 4, 4)
+			PutTeki1_1p(1, CInt((m_Screen_Width - 30) / 2 - 70), -310, 4, 4)
 		End If
 		If m_GameTime = 890 Then
-			PutTeki1_1p(2, CInt((B270 - 30) / 2 + 70), -310, 4, 4)
+			PutTeki1_1p(2, CInt((m_Screen_Width - 30) / 2 + 70), -310, 4, 4)
 		End If
 		If m_GameTime = 930 Then
-			PutTeki1_1p(3, CInt((B270 - 30) / 2 - 130), -310, 4, 4)
+			PutTeki1_1p(3, CInt((m_Screen_Width - 30) / 2 - 130), -310, 4, 4)
 		End If
 		If m_GameTime = 940 Then
-			PutTeki1_1p(4, CInt((B270 - 30) / 2 + 130), -310, 4, 4)
+			PutTeki1_1p(4, CInt((m_Screen_Width - 30) / 2 + 130), -310, 4, 4)
 		End If
 		If m_GameTime = 1000 Then
-			PutTeki1_1p(5, CInt((B270 - 30) / 2), -310, 4, 4)
+			PutTeki1_1p(5, CInt((m_Screen_Width - 30) / 2), -310, 4, 4)
 		End If
 		If m_GameTime = 1050 Then
-			PutTeki1_1p(12, CInt((B270 - 30) / 2), -310, 4, 4)
+			PutTeki1_1p(12, CInt((m_Screen_Width - 30) / 2), -310, 4, 4)
 		End If
 		If m_GameTime = 1090 Then
-			PutTeki1_1p(13, CInt((B270 - 30) / 2 - 105), -310, 4, 4)
+			PutTeki1_1p(13, CInt((m_Screen_Width - 30) / 2 - 105), -310, 4, 4)
 		End If
 		If m_GameTime = 1100 Then
-			PutTeki1_1p(14, CInt((B270 - 30) / 2 + 105), -310, 4, 4)
+			PutTeki1_1p(14, CInt((m_Screen_Width - 30) / 2 + 105), -310, 4, 4)
 		End If
 		If m_GameTime = 1140 Then
-			PutTeki1_1p(15, CInt((B270 - 30) / 2), -310, 4, 4)
+			PutTeki1_1p(15, CInt((m_Screen_Width - 30) / 2), -310, 4, 4)
 		End If
 		If m_GameTime = 1180 Then
-			PutTeki1_1p(16, CInt((B270 - 30) / 2), -310, 4, 4)
+			PutTeki1_1p(16, CInt((m_Screen_Width - 30) / 2), -310, 4, 4)
 		End If
 		If m_GameTime = 1210 Then
-			PutTeki1_1p(10, CInt((B270 - 30) / 2 - 105), -310, 4, 4)
+			PutTeki1_1p(10, CInt((m_Screen_Width - 30) / 2 - 105), -310, 4, 4)
 		End If
 		If m_GameTime = 1220 Then
-			PutTeki1_1p(11, CInt((B270 - 30) / 2 + 105), -310, 4, 4)
+			PutTeki1_1p(11, CInt((m_Screen_Width - 30) / 2 + 105), -310, 4, 4)
 		End If
 		If m_GameTime = 1300 Then
-			PutTeki1_1p(86, CInt((B270 - 30) / 2 - 170), -210, 0, 4)
-			PutTeki1_1p(87, CInt((B270 - 30) / 2 - 80), -210, 0, 4)
-			PutTeki1_1p(88, CInt((B270 - 30) / 2 + 80), -210, 0, 4)
-			PutTeki1_1p(89, CInt((B270 - 30) / 2 + 170), -210, 0, 4)
+			PutTeki1_1p(86, CInt((m_Screen_Width - 30) / 2 - 170), -210, 0, 4)
+			PutTeki1_1p(87, CInt((m_Screen_Width - 30) / 2 - 80), -210, 0, 4)
+			PutTeki1_1p(88, CInt((m_Screen_Width - 30) / 2 + 80), -210, 0, 4)
+			PutTeki1_1p(89, CInt((m_Screen_Width - 30) / 2 + 170), -210, 0, 4)
 		End If
 		If m_GameTime = 1350 Then
-			PutTeki1_1p(90, CInt((B270 - 30) / 2 - 170), -210, 0, 4)
-			PutTeki1_1p(91, CInt((B270 - 30) / 2 - 80), -210, 0, 4)
-			PutTeki1_1p(92, CInt((B270 - 30) / 2 + 80), -210, 0, 4)
-			PutTeki1_1p(93, CInt((B270 - 30) / 2 + 170), -210, 0, 4)
+			PutTeki1_1p(90, CInt((m_Screen_Width - 30) / 2 - 170), -210, 0, 4)
+			PutTeki1_1p(91, CInt((m_Screen_Width - 30) / 2 - 80), -210, 0, 4)
+			PutTeki1_1p(92, CInt((m_Screen_Width - 30) / 2 + 80), -210, 0, 4)
+			PutTeki1_1p(93, CInt((m_Screen_Width - 30) / 2 + 170), -210, 0, 4)
 		End If
 		If m_GameTime = 1400 Then
-			PutTeki1_1p(94, CInt((B270 - 30) / 2 - 170), -210, 0, 4)
-			PutTeki1_1p(95, CInt((B270 - 30) / 2 - 80), -210, 0, 4)
-			PutTeki1_1p(96, CInt((B270 - 30) / 2 + 80), -210, 0, 4)
-			PutTeki1_1p(97, CInt((B270 - 30) / 2 + 170), -210, 0, 4)
+			PutTeki1_1p(94, CInt((m_Screen_Width - 30) / 2 - 170), -210, 0, 4)
+			PutTeki1_1p(95, CInt((m_Screen_Width - 30) / 2 - 80), -210, 0, 4)
+			PutTeki1_1p(96, CInt((m_Screen_Width - 30) / 2 + 80), -210, 0, 4)
+			PutTeki1_1p(97, CInt((m_Screen_Width - 30) / 2 + 170), -210, 0, 4)
 		End If
 		If m_GameTime = 1450 Then
-			PutTeki1_1p(98, CInt((B270 - 30) / 2 - 170), -210, 0, 4)
-			PutTeki1_1p(99, CInt((B270 - 30) / 2 - 80), -210, 0, 4)
-			PutTeki1_1p(100, CInt((B270 - 30) / 2 + 80), -210, 0, 4)
-			PutTeki1_1p(101, CInt((B270 - 30) / 2 + 170), -210, 0, 4)
+			PutTeki1_1p(98, CInt((m_Screen_Width - 30) / 2 - 170), -210, 0, 4)
+			PutTeki1_1p(99, CInt((m_Screen_Width - 30) / 2 - 80), -210, 0, 4)
+			PutTeki1_1p(100, CInt((m_Screen_Width - 30) / 2 + 80), -210, 0, 4)
+			PutTeki1_1p(101, CInt((m_Screen_Width - 30) / 2 + 170), -210, 0, 4)
 		End If
 		If m_GameTime = 1500 Then
-			PutTeki1_1p(102, CInt((B270 - 30) / 2 - 170), -210, 0, 4)
-			PutTeki1_1p(103, CInt((B270 - 30) / 2 - 80), -210, 0, 4)
-			PutTeki1_1p(104, CInt((B270 - 30) / 2 + 80), -210, 0, 4)
-			PutTeki1_1p(105, CInt((B270 - 30) / 2 + 170), -210, 0, 4)
+			PutTeki1_1p(102, CInt((m_Screen_Width - 30) / 2 - 170), -210, 0, 4)
+			PutTeki1_1p(103, CInt((m_Screen_Width - 30) / 2 - 80), -210, 0, 4)
+			PutTeki1_1p(104, CInt((m_Screen_Width - 30) / 2 + 80), -210, 0, 4)
+			PutTeki1_1p(105, CInt((m_Screen_Width - 30) / 2 + 170), -210, 0, 4)
 		End If
 		If m_GameTime = 1550 Then
-			PutTeki1_1p(29, CInt((B270 - 30) / 2), -210, 4, 4)
+			PutTeki1_1p(29, CInt((m_Screen_Width - 30) / 2), -210, 4, 4)
 		End If
 		If m_GameTime = 1590 Then
-			PutTeki1_1p(30, CInt((B270 - 30) / 2), -210, 4, 4)
+			PutTeki1_1p(30, CInt((m_Screen_Width - 30) / 2), -210, 4, 4)
 		End If
 		If m_GameTime = 1640 Then
-			PutTeki1_1p(31, CInt((B270 - 30) / 2 - 100 - 1), -310, 4, 4)
+			PutTeki1_1p(31, CInt((m_Screen_Width - 30) / 2 - 100 - 1), -310, 4, 4)
 		End If
 		If m_GameTime = 1650 Then
-			PutTeki1_1p(32, CInt((B270 - 30) / 2 + 100 + 1), -310, 4, 4)
+			PutTeki1_1p(32, CInt((m_Screen_Width - 30) / 2 + 100 + 1), -310, 4, 4)
 		End If
 		If m_GameTime = 1670 Then
-			PutTeki1_1p(34, CInt((B270 - 30) / 2 - 260 - 91), 410, 0, 0)
-			PutTeki1_1p(37, CInt((B270 - 30) / 2 + 260 + 91), 410, 0, 0)
+			PutTeki1_1p(34, CInt((m_Screen_Width - 30) / 2 - 260 - 91), 410, 0, 0)
+			PutTeki1_1p(37, CInt((m_Screen_Width - 30) / 2 + 260 + 91), 410, 0, 0)
 		End If
 		If m_GameTime = 1750 Then
-			PutTeki1_1p(66, CInt((B270 - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(66, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
 		End If
 		If m_GameTime = 1800 Then
-			PutTeki1_1p(67, CInt((B270 - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(67, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
 		End If
 		If m_GameTime = 1850 Then
-			PutTeki1_1p(68, CInt((B270 - 30) / 2), -210, 0, 4)
-			PutTeki1_1p(44, CInt((B270 - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(68, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(44, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
 		End If
 		If m_GameTime = 1900 Then
-			PutTeki1_1p(69, CInt((B270 - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(69, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
 		End If
 		If m_GameTime = 1950 Then
-			PutTeki1_1p(70, CInt((B270 - 30) / 2), -210, 0, 4)
-			PutTeki1_1p(45, CInt((B270 - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(70, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(45, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
 		End If
 		If m_GameTime = 2100 Then
-			PutTeki1_1p(35, CInt((B270 - 30) / 2 - 260 - 91), 430, 0, 0)
-			PutTeki1_1p(38, CInt((B270 - 30) / 2 + 260 + 91), 430, 0, 0)
+			PutTeki1_1p(35, CInt((m_Screen_Width - 30) / 2 - 260 - 91), 430, 0, 0)
+			PutTeki1_1p(38, CInt((m_Screen_Width - 30) / 2 + 260 + 91), 430, 0, 0)
 		End If
 		If m_GameTime = 2110 Then
-			PutTeki1_1p(36, CInt((B270 - 30) / 2 - 260 - 91), 240, 0, 0)
-			PutTeki1_1p(39, CInt((B270 - 30) / 2 + 260 + 91), 240, 0, 0)
+			PutTeki1_1p(36, CInt((m_Screen_Width - 30) / 2 - 260 - 91), 240, 0, 0)
+			PutTeki1_1p(39, CInt((m_Screen_Width - 30) / 2 + 260 + 91), 240, 0, 0)
 		End If
 		If m_GameTime = 2210 Then
-			PutTeki1_1p(33, CInt((B270 - 30) / 2), -210, 4, 4)
+			PutTeki1_1p(33, CInt((m_Screen_Width - 30) / 2), -210, 4, 4)
 		End If
 		If m_GameTime = 2300 Then
-			PutTeki1_1p(71, CInt((B270 - 30) / 2 - 150), -210, 0, 4)
-			PutTeki1_1p(72, CInt((B270 - 30) / 2), -210, 0, 4)
-			PutTeki1_1p(73, CInt((B270 - 30) / 2 + 150), -210, 0, 4)
+			PutTeki1_1p(71, CInt((m_Screen_Width - 30) / 2 - 150), -210, 0, 4)
+			PutTeki1_1p(72, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(73, CInt((m_Screen_Width - 30) / 2 + 150), -210, 0, 4)
 		End If
 		If m_GameTime = 2350 Then
-			PutTeki1_1p(74, CInt((B270 - 30) / 2 - 150), -210, 0, 4)
-			PutTeki1_1p(75, CInt((B270 - 30) / 2), -210, 0, 4)
-			PutTeki1_1p(76, CInt((B270 - 30) / 2 + 150), -210, 0, 4)
+			PutTeki1_1p(74, CInt((m_Screen_Width - 30) / 2 - 150), -210, 0, 4)
+			PutTeki1_1p(75, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(76, CInt((m_Screen_Width - 30) / 2 + 150), -210, 0, 4)
 		End If
 		If m_GameTime = 2400 Then
-			PutTeki1_1p(77, CInt((B270 - 30) / 2 - 150), -210, 0, 4)
-			PutTeki1_1p(78, CInt((B270 - 30) / 2), -210, 0, 4)
-			PutTeki1_1p(79, CInt((B270 - 30) / 2 + 150), -210, 0, 4)
-			PutTeki1_1p(46, CInt((B270 - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(77, CInt((m_Screen_Width - 30) / 2 - 150), -210, 0, 4)
+			PutTeki1_1p(78, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(79, CInt((m_Screen_Width - 30) / 2 + 150), -210, 0, 4)
+			PutTeki1_1p(46, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
 		End If
 		If m_GameTime = 2450 Then
-			PutTeki1_1p(80, CInt((B270 - 30) / 2 - 150), -210, 0, 4)
-			PutTeki1_1p(81, CInt((B270 - 30) / 2), -210, 0, 4)
-			PutTeki1_1p(82, CInt((B270 - 30) / 2 + 150), -210, 0, 4)
-			PutTeki1_1p(47, CInt((B270 - 30) / 2 - 150), -210, 0, 4)
-			PutTeki1_1p(48, CInt((B270 - 30) / 2 + 150), -210, 0, 4)
+			PutTeki1_1p(80, CInt((m_Screen_Width - 30) / 2 - 150), -210, 0, 4)
+			PutTeki1_1p(81, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(82, CInt((m_Screen_Width - 30) / 2 + 150), -210, 0, 4)
+			PutTeki1_1p(47, CInt((m_Screen_Width - 30) / 2 - 150), -210, 0, 4)
+			PutTeki1_1p(48, CInt((m_Screen_Width - 30) / 2 + 150), -210, 0, 4)
 		End If
 		If m_GameTime = 2500 Then
-			PutTeki1_1p(83, CInt((B270 - 30) / 2 - 150), -210, 0, 4)
-			PutTeki1_1p(84, CInt((B270 - 30) / 2), -210, 0, 4)
-			PutTeki1_1p(85, CInt((B270 - 30) / 2 + 150), -210, 0, 4)
-			PutTeki1_1p(49, CInt((B270 - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(83, CInt((m_Screen_Width - 30) / 2 - 150), -210, 0, 4)
+			PutTeki1_1p(84, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
+			PutTeki1_1p(85, CInt((m_Screen_Width - 30) / 2 + 150), -210, 0, 4)
+			PutTeki1_1p(49, CInt((m_Screen_Width - 30) / 2), -210, 0, 4)
 		End If
 		If m_GameTime = 2600 Then
-			PutTeki1_1p(52, CInt((B270 - 30) / 2), -380, 4, 4)
+			PutTeki1_1p(52, CInt((m_Screen_Width - 30) / 2), -380, 4, 4)
 		End If
 		If m_GameTime = 2630 Then
-			PutTeki1_1p(50, CInt((B270 - 30) / 2 - 260 - 91), 40, 0, 0)
-			PutTeki1_1p(51, CInt((B270 - 30) / 2 + 260 + 91), 40, 0, 0)
+			PutTeki1_1p(50, CInt((m_Screen_Width - 30) / 2 - 260 - 91), 40, 0, 0)
+			PutTeki1_1p(51, CInt((m_Screen_Width - 30) / 2 + 260 + 91), 40, 0, 0)
 		End If
 		If m_GameTime = 2750 Then
-			PutTeki1_1p(53, CInt((B270 - 30) / 2), -210, 4, 4)
+			PutTeki1_1p(53, CInt((m_Screen_Width - 30) / 2), -210, 4, 4)
 		End If
 		If m_GameTime = 2890 Then
-			PutTeki1_1p(55, CInt((B270 - 30) / 2), -510, 4, 4)
+			PutTeki1_1p(55, CInt((m_Screen_Width - 30) / 2), -510, 4, 4)
 		End If
-		' Enemies 0 to 49 qualify only between ticks 201 and 4000, with x from 0 to B270 - 30 and
+		' Enemies 0 to 49 qualify only between ticks 201 and 4000, with x from 0 to m_Screen_Width - 30 and
 		' y of 70 or more. The inner counter is unused, so the setter is called five times per
 		' qualifying enemy on each tick; changing the bound changes that count.
 		For i = 0 To 49
 			For j = 0 To 4
 				If m_GameTime >= 201 And m_GameTime <= 4000 Then
-					If ch_Teki1_1_Px(i) >= 0 And ch_Teki1_1_Px(i) <= B270 - 30 Then
+					If ch_Teki1_1_Px(i) >= 0 And ch_Teki1_1_Px(i) <= m_Screen_Width - 30 Then
 						If ch_Teki1_1_Py(i) >= 70 Then
 							SetTeki1_1_M_Val1_1_0(i)
 						End If
@@ -322,7 +320,7 @@ Partial Public Class Form1
 		For ii = 50 To 55
 			For i1 = 0 To 4
 				If m_GameTime >= 201 And m_GameTime <= 4000 Then
-					If ch_Teki1_1_Px(ii) >= 0 And ch_Teki1_1_Px(ii) <= B270 - 30 Then
+					If ch_Teki1_1_Px(ii) >= 0 And ch_Teki1_1_Px(ii) <= m_Screen_Width - 30 Then
 						If ch_Teki1_1_Py(ii) >= 70 Then
 							SetTeki1_1_M_Val1_1_0(ii)
 						End If
@@ -333,7 +331,7 @@ Partial Public Class Form1
 		For i2 = 56 To ch_Teki1_1_MAX
 			For i3 = 0 To 4
 				If m_GameTime >= 201 And m_GameTime <= 4000 Then
-					If ch_Teki1_1_Px(i2) >= 0 And ch_Teki1_1_Px(i2) <= B270 - 30 Then
+					If ch_Teki1_1_Px(i2) >= 0 And ch_Teki1_1_Px(i2) <= m_Screen_Width - 30 Then
 						If ch_Teki1_1_Py(i2) >= 70 Then
 							SetTeki1_1_M_Val1_1_0(i2)
 						End If
@@ -349,7 +347,7 @@ Partial Public Class Form1
 		For i4 = 0 To 49
 			For i5 = 0 To 5
 				If m_GameTime >= 201 And m_GameTime <= 4000 Then
-					If ch_Teki1_1_Px(i4) >= 0 And ch_Teki1_1_Px(i4) <= B270 - 30 Then
+					If ch_Teki1_1_Px(i4) >= 0 And ch_Teki1_1_Px(i4) <= m_Screen_Width - 30 Then
 						If ch_Teki1_1_Py(i4) >= 70 Then
 							SetTeki1_1_M_Val1_1_1(i4)
 						End If
@@ -360,7 +358,7 @@ Partial Public Class Form1
 		For i6 = 50 To 55
 			For i7 = 0 To 5
 				If m_GameTime >= 201 And m_GameTime <= 4000 Then
-					If ch_Teki1_1_Px(i6) >= 0 And ch_Teki1_1_Px(i6) <= B270 - 30 Then
+					If ch_Teki1_1_Px(i6) >= 0 And ch_Teki1_1_Px(i6) <= m_Screen_Width - 30 Then
 						If ch_Teki1_1_Py(i6) >= 70 Then
 							SetTeki1_1_M_Val1_1_1(i6)
 						End If
@@ -371,7 +369,7 @@ Partial Public Class Form1
 		For i6 = 56 To ch_Teki1_1_MAX
 			For i7 = 0 To 5
 				If m_GameTime >= 201 And m_GameTime <= 4000 Then
-					If ch_Teki1_1_Px(i6) >= 0 And ch_Teki1_1_Px(i6) <= B270 - 30 Then
+					If ch_Teki1_1_Px(i6) >= 0 And ch_Teki1_1_Px(i6) <= m_Screen_Width - 30 Then
 						If ch_Teki1_1_Py(i6) >= 70 Then
 							SetTeki1_1_M_Val1_1_1(i6)
 						End If
@@ -382,10 +380,10 @@ Partial Public Class Form1
 		MoveTeki1_1_M_Val1_1_0()
 		' Which patterns an enemy may start depends on the stage: _0 only in stages 1 to 3, _1 and
 		' _2 from stage 2, and _3 and _4 from stage 3. An enemy starts them only while its y is
-		' between -60 and B480 - 260.
+		' between -60 and m_Screen_Height - 260.
 		For i6 = 0 To ch_Teki1_1_MAX
 			If ch_Teki1_1_Py(i6) >= -60 Then
-				If ch_Teki1_1_Py(i6) <= B480 - 260 Then
+				If ch_Teki1_1_Py(i6) <= m_Screen_Height - 260 Then
 					If m_Back_No >= 1 And m_Back_No <= 3 Then
 						SetTeki1_1_E_Val1_1_0(i6)
 					End If
@@ -414,10 +412,10 @@ Partial Public Class Form1
 			MoveTeki1_1_E_Val1_1_4()
 		End If
 		If m_Back_No >= 1 Then
-			' Val36 patterns start only while the enemy's y is between 0 and B480 - 30.
+			' Val36 patterns start only while the enemy's y is between 0 and m_Screen_Height - 30.
 			For i6 = 6 To 11
 				If ch_Teki1_1_Py(i6) >= 0 Then
-					If ch_Teki1_1_Py(i6) <= B480 - 30 Then
+					If ch_Teki1_1_Py(i6) <= m_Screen_Height - 30 Then
 						SetTeki1_1Val36_1_1_1(i6)
 						SetTeki1_1Val36_1_2_1(i6)
 					End If
@@ -427,7 +425,7 @@ Partial Public Class Form1
 		If m_Back_No >= 1 Then
 			For i6 = 30 To 39
 				If ch_Teki1_1_Py(i6) >= 0 Then
-					If ch_Teki1_1_Py(i6) <= B480 - 30 Then
+					If ch_Teki1_1_Py(i6) <= m_Screen_Height - 30 Then
 						SetTeki1_1Val36_1_1_1(i6)
 						SetTeki1_1Val36_1_2_1(i6)
 					End If
@@ -436,35 +434,35 @@ Partial Public Class Form1
 		End If
 		i6 = 50
 		If ch_Teki1_1_Py(i6) >= 0 Then
-			If ch_Teki1_1_Py(i6) <= B480 - 30 Then
+			If ch_Teki1_1_Py(i6) <= m_Screen_Height - 30 Then
 				SetTeki1_1Val36_1_1_1(i6)
 				SetTeki1_1Val36_1_2_1(i6)
 			End If
 		End If
 		i6 = 51
 		If ch_Teki1_1_Py(i6) >= 0 Then
-			If ch_Teki1_1_Py(i6) <= B480 - 30 Then
+			If ch_Teki1_1_Py(i6) <= m_Screen_Height - 30 Then
 				SetTeki1_1Val36_1_1_1(i6)
 				SetTeki1_1Val36_1_2_1(i6)
 			End If
 		End If
 		i6 = 52
 		If ch_Teki1_1_Py(i6) >= 0 Then
-			If ch_Teki1_1_Py(i6) <= B480 - 30 Then
+			If ch_Teki1_1_Py(i6) <= m_Screen_Height - 30 Then
 				SetTeki1_1Val36_1_1_1(i6)
 				SetTeki1_1Val36_1_2_1(i6)
 			End If
 		End If
 		i6 = 53
 		If ch_Teki1_1_Py(i6) >= 0 Then
-			If ch_Teki1_1_Py(i6) <= B480 - 30 Then
+			If ch_Teki1_1_Py(i6) <= m_Screen_Height - 30 Then
 				SetTeki1_1Val36_1_1_1(i6)
 				SetTeki1_1Val36_1_2_1(i6)
 			End If
 		End If
 		i6 = 54
 		If ch_Teki1_1_Py(i6) >= 0 Then
-			If ch_Teki1_1_Py(i6) <= B480 - 30 Then
+			If ch_Teki1_1_Py(i6) <= m_Screen_Height - 30 Then
 				SetTeki1_1Val36_1_1_1(i6)
 				SetTeki1_1Val36_1_1_2(i6)
 				SetTeki1_1Val36_1_1_3(i6)
@@ -477,7 +475,7 @@ Partial Public Class Form1
 		End If
 		i6 = 55
 		If ch_Teki1_1_Py(i6) >= 0 Then
-			If ch_Teki1_1_Py(i6) <= B480 - 30 Then
+			If ch_Teki1_1_Py(i6) <= m_Screen_Height - 30 Then
 				' Enemy 55 starts one pair of Val36 patterns up to stage 4 and all eight from
 				' stage 5 on, whereas enemy 54 always starts all eight.
 				If m_Back_No >= 1 And m_Back_No <= 4 Then
@@ -499,7 +497,7 @@ Partial Public Class Form1
 		If m_Back_No >= 100 Then
 			For i6 = 56 To 85
 				If ch_Teki1_1_Py(i6) >= 0 Then
-					If ch_Teki1_1_Py(i6) <= B480 - 30 Then
+					If ch_Teki1_1_Py(i6) <= m_Screen_Height - 30 Then
 						SetTeki1_1Val36_1_1_1(i6)
 						SetTeki1_1Val36_1_2_1(i6)
 					End If
@@ -521,7 +519,7 @@ Partial Public Class Form1
 		' first appear in stage 3.
 		If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Or m_Back_No = 9 Then
 			If ch_Teki1_1_Py(55) >= 30 Then
-				If ch_Teki1_1_Py(55) <= B480 - 260 Then
+				If ch_Teki1_1_Py(55) <= m_Screen_Height - 260 Then
 					If m_Back_No >= 1 Then
 						SetTeki1_1_55_E_Val1_1_0()
 					End If
@@ -547,7 +545,7 @@ Partial Public Class Form1
 				MoveTeki1_1_55_E_Val1_1_4()
 			End If
 			If ch_Teki1_1_Py(55) >= 30 Then
-				If ch_Teki1_1_Py(55) <= B480 - 260 Then
+				If ch_Teki1_1_Py(55) <= m_Screen_Height - 260 Then
 					If m_Back_No >= 1 Then
 						SetTeki1_1_55_E_Val1_2_0()
 					End If
@@ -575,9 +573,9 @@ Partial Public Class Form1
 		End If
 		' One more pair of C_Val patterns is added every two stages: 0-1 from stage 1, 2-3 from 3,
 		' 4-5 from 5, 6-7 from 7, and 8-9 from 9. They start only while enemy 55's y is between 50
-		' and B480 - 260.
+		' and m_Screen_Height - 260.
 		If ch_Teki1_1_Py(55) >= 50 Then
-			If ch_Teki1_1_Py(55) <= B480 - 260 Then
+			If ch_Teki1_1_Py(55) <= m_Screen_Height - 260 Then
 				If m_Back_No >= 1 Then
 					SetTeki1_1_55_C_Val1_1_0()
 					SetTeki1_1_55_C_Val1_1_1()

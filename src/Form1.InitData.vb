@@ -96,7 +96,7 @@ Partial Public Class Form1
 		ch_Back0_6_0_Dy = 0
 		
 		' This is the only background layer that does not start at the origin.
-		ch_Back0_1_Px = -5550
+		ch_Back0_1_Px = Er5550
 		ch_Back0_1_Py = -6550
 		ch_Back0_1_Dx = 0
 		ch_Back0_1_Dy = 0
@@ -125,7 +125,7 @@ Partial Public Class Form1
 		ch_Back0_1_BkfCnt1_1 = 0
 		
 		' The ship starts at the same coordinates as ch_Back0_1, with zero velocity.
-		ch_Jiki1_1_Px = -5550
+		ch_Jiki1_1_Px = Er5550
 		ch_Jiki1_1_Py = -6550
 		ch_Jiki1_1_Dx = 0
 		ch_Jiki1_1_Dy = 0
@@ -147,11 +147,8 @@ Partial Public Class Form1
 		' reassigns those fields, so whatever it writes to them stays.
 		Call InitJiki1_1_Bkf1_1()
 		
-		' With Option Strict Off, "/" yields a Double that is converted implicitly on assignment.
-		' If this field is integral, halves round to even. For example, B270 = 271 gives 221 / 2 =
-		' 110.5, which is stored as 110.
-		ch_Jiki1_1_Op1_1_Px = (B270 - 50) / 2
-		ch_Jiki1_1_Op1_1_Py = B480 + 200
+		ch_Jiki1_1_Op1_1_Px = (m_Screen_Width - 50) / 2
+		ch_Jiki1_1_Op1_1_Py = m_Screen_Height + 200
 		ch_Jiki1_1_Op1_1_Dx = 0
 		ch_Jiki1_1_Op1_1_Dy = 0
 		
@@ -169,8 +166,8 @@ Partial Public Class Form1
 		ch_Jiki1_1_Op1_1_Active = 1
 		
 		' All four pods start stacked at the same point as the first pod.
-		ch_Jiki1_1_Op1_2_Px = (B270 - 50) / 2
-		ch_Jiki1_1_Op1_2_Py = B480 + 200
+		ch_Jiki1_1_Op1_2_Px = (m_Screen_Width - 50) / 2
+		ch_Jiki1_1_Op1_2_Py = m_Screen_Height + 200
 		ch_Jiki1_1_Op1_2_Dx = 0
 		ch_Jiki1_1_Op1_2_Dy = 0
 		
@@ -187,8 +184,8 @@ Partial Public Class Form1
 		ch_Jiki1_1_Op1_2_BonBon_Cnt = 0
 		ch_Jiki1_1_Op1_2_Active = 1
 		
-		ch_Jiki1_1_Op1_3_Px = (B270 - 50) / 2
-		ch_Jiki1_1_Op1_3_Py = B480 + 200
+		ch_Jiki1_1_Op1_3_Px = (m_Screen_Width - 50) / 2
+		ch_Jiki1_1_Op1_3_Py = m_Screen_Height + 200
 		ch_Jiki1_1_Op1_3_Dx = 0
 		ch_Jiki1_1_Op1_3_Dy = 0
 		
@@ -205,8 +202,8 @@ Partial Public Class Form1
 		ch_Jiki1_1_Op1_3_BonBon_Cnt = 0
 		ch_Jiki1_1_Op1_3_Active = 1
 		
-		ch_Jiki1_1_Op1_4_Px = (B270 - 50) / 2
-		ch_Jiki1_1_Op1_4_Py = B480 + 200
+		ch_Jiki1_1_Op1_4_Px = (m_Screen_Width - 50) / 2
+		ch_Jiki1_1_Op1_4_Py = m_Screen_Height + 200
 		ch_Jiki1_1_Op1_4_Dx = 0
 		ch_Jiki1_1_Op1_4_Dy = 0
 		
@@ -229,8 +226,8 @@ Partial Public Class Form1
 		' Every Shot1_1 array therefore needs an upper bound of at least 9.
 		For i = 0 To 9
 			'Shot
-			ch_Jiki1_1_Shot1_1_Px(i) = -5550
-			ch_Jiki1_1_Shot1_1_Py(i) = -5550
+			ch_Jiki1_1_Shot1_1_Px(i) = Er5550
+			ch_Jiki1_1_Shot1_1_Py(i) = Er5550
 			ch_Jiki1_1_Shot1_1_Dx(i) = 0
 			ch_Jiki1_1_Shot1_1_Dy(i) = 0
 			ch_Jiki1_1_Shot1_1_Active(i) = 0
@@ -243,8 +240,8 @@ Partial Public Class Form1
 				ch_Jiki1_1_Shot1_1_Stb(i, j) = 0
 			Next 
 			'Jiki1_1_Op1_1 Shot
-			ch_Jiki1_1_Op1_1_Shot1_1_Px(i) = -5550
-			ch_Jiki1_1_Op1_1_Shot1_1_Py(i) = -5550
+			ch_Jiki1_1_Op1_1_Shot1_1_Px(i) = Er5550
+			ch_Jiki1_1_Op1_1_Shot1_1_Py(i) = Er5550
 			ch_Jiki1_1_Op1_1_Shot1_1_Dx(i) = 0
 			ch_Jiki1_1_Op1_1_Shot1_1_Dy(i) = 0
 			ch_Jiki1_1_Op1_1_Shot1_1_Active(i) = 0
@@ -254,8 +251,8 @@ Partial Public Class Form1
 				ch_Jiki1_1_Op1_1_Shot1_1_Stb(i, j) = 0
 			Next 
 			'Jiki1_1_Op1_2 Shot
-			ch_Jiki1_1_Op1_2_Shot1_1_Px(i) = -5550
-			ch_Jiki1_1_Op1_2_Shot1_1_Py(i) = -5550
+			ch_Jiki1_1_Op1_2_Shot1_1_Px(i) = Er5550
+			ch_Jiki1_1_Op1_2_Shot1_1_Py(i) = Er5550
 			ch_Jiki1_1_Op1_2_Shot1_1_Dx(i) = 0
 			ch_Jiki1_1_Op1_2_Shot1_1_Dy(i) = 0
 			ch_Jiki1_1_Op1_2_Shot1_1_Active(i) = 0
@@ -265,8 +262,8 @@ Partial Public Class Form1
 				ch_Jiki1_1_Op1_2_Shot1_1_Stb(i, j) = 0
 			Next 
 			'Jiki1_1_Op1_3 Shot
-			ch_Jiki1_1_Op1_3_Shot1_1_Px(i) = -5550
-			ch_Jiki1_1_Op1_3_Shot1_1_Py(i) = -5550
+			ch_Jiki1_1_Op1_3_Shot1_1_Px(i) = Er5550
+			ch_Jiki1_1_Op1_3_Shot1_1_Py(i) = Er5550
 			ch_Jiki1_1_Op1_3_Shot1_1_Dx(i) = 0
 			ch_Jiki1_1_Op1_3_Shot1_1_Dy(i) = 0
 			ch_Jiki1_1_Op1_3_Shot1_1_Active(i) = 0
@@ -276,8 +273,8 @@ Partial Public Class Form1
 				ch_Jiki1_1_Op1_3_Shot1_1_Stb(i, j) = 0
 			Next 
 			'Jiki1_1_Op1_4 Shot
-			ch_Jiki1_1_Op1_4_Shot1_1_Px(i) = -5550
-			ch_Jiki1_1_Op1_4_Shot1_1_Py(i) = -5550
+			ch_Jiki1_1_Op1_4_Shot1_1_Px(i) = Er5550
+			ch_Jiki1_1_Op1_4_Shot1_1_Py(i) = Er5550
 			ch_Jiki1_1_Op1_4_Shot1_1_Dx(i) = 0
 			ch_Jiki1_1_Op1_4_Shot1_1_Dy(i) = 0
 			ch_Jiki1_1_Op1_4_Shot1_1_Active(i) = 0
@@ -307,7 +304,7 @@ Partial Public Class Form1
 		' There is one lock marker per enemy slot, so these arrays share the 0 to ch_Teki1_1_MAX
 		' bound with the enemy arrays.
 		For i = 0 To ch_Teki1_1_MAX
-			ch_Jiki1_1_Lock1_1_x(i) = -5550
+			ch_Jiki1_1_Lock1_1_x(i) = Er5550
 			ch_Jiki1_1_Lock1_1_y(i) = 5550
 			ch_Jiki1_1_Lock1_1_cnt(i) = 0
 			ch_Jiki1_1_Lock1_1_cn(i) = 0
@@ -317,9 +314,8 @@ Partial Public Class Form1
 		Call InitJiki1_1_Ray1_1()
 		
 		For i = 0 To ch_Teki1_1_MAX
-			' This uses the same halving as the pods, with 30 in place of 50. For example, B270 =
-			' 270 gives 240 / 2 = 120.
-			ch_Teki1_1_Px(i) = (B270 - 30) / 2
+			' This uses the same halving as the pods, with 30 in place of 50.
+			ch_Teki1_1_Px(i) = (m_Screen_Width - 30) / 2
 			ch_Teki1_1_Py(i) = -2550
 			
 			ch_Teki1_1_Dx(i) = 0

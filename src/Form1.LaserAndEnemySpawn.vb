@@ -227,9 +227,9 @@ Partial Public Class Form1
 
                         End If
 
-                        ' Segments are dropped when they go 800 px past any edge of the B270
-                        ' by B480 area.
-                        If ((sp_bl_1y_Ray2_ww1_x(i, i2) > B270 + 800) Or (sp_bl_1y_Ray2_ww1_x(i, i2) < -800) Or (sp_bl_1y_Ray2_ww1_y(i, i2) > B480 + 800) Or (sp_bl_1y_Ray2_ww1_y(i, i2) < -800)) Then
+                        ' Segments are dropped when they go 800 px past any edge of the m_Screen_Width
+                        ' by m_Screen_Height area.
+                        If ((sp_bl_1y_Ray2_ww1_x(i, i2) > m_Screen_Width + 800) Or (sp_bl_1y_Ray2_ww1_x(i, i2) < -800) Or (sp_bl_1y_Ray2_ww1_y(i, i2) > m_Screen_Height + 800) Or (sp_bl_1y_Ray2_ww1_y(i, i2) < -800)) Then
 
                             sp_bl_1y_Ray2_ww1_active(i, i2) = 10
 
@@ -240,7 +240,7 @@ Partial Public Class Form1
 
                             ' As with hits, the whole beam ends only when segment 19 is also
                             ' out of range.
-                            If ((sp_bl_1y_Ray2_ww1_x(i, 19) > B270 + 800) Or (sp_bl_1y_Ray2_ww1_x(i, 19) < -800) Or (sp_bl_1y_Ray2_ww1_y(i, 19) > B480 + 800) Or (sp_bl_1y_Ray2_ww1_y(i, 19) < -800)) Then
+                            If ((sp_bl_1y_Ray2_ww1_x(i, 19) > m_Screen_Width + 800) Or (sp_bl_1y_Ray2_ww1_x(i, 19) < -800) Or (sp_bl_1y_Ray2_ww1_y(i, 19) > m_Screen_Height + 800) Or (sp_bl_1y_Ray2_ww1_y(i, 19) < -800)) Then
 
                                 bl_Ray2_ww1_Set_Active(i) = 10
                                 bl_Ray2_ww1_St(i) = -1
@@ -280,9 +280,9 @@ Partial Public Class Form1
 
         If ch_Teki1_1_Active(ti1_1) = 0 Then
 
-            ' Random.Next needs B270 - 30 to be at least 0. The result stays below B270 - 30,
+            ' Random.Next needs m_Screen_Width - 30 to be at least 0. The result stays below m_Screen_Width - 30,
             ' which keeps the 30-pixel enemy inside the width.
-            ch_Teki1_1_Px(ti1_1) = r1.Next(B270 - 30)
+            ch_Teki1_1_Px(ti1_1) = r1.Next(m_Screen_Width - 30)
             ' Starts well above the top edge, so the beam for this slot only arms after the
             ' enemy descends to -25.
             ch_Teki1_1_Py(ti1_1) = -500

@@ -31,7 +31,7 @@ Partial Public Class Form1
         ' Me.Size is the outer window size, frame and title bar included. That leaves 566 - 550 =
         ' 16 by 740 - 720 = 20 pixels around this 550 x 720 screen box. The Location above is
         ' given as a Size(0, 0); it becomes a Point only because Option Strict is Off.
-        PicOnScreen1.Size = New Size(550, 720)
+        PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
 
         '背景画像を設定
         Me.BackgroundImage = Image.FromFile("images/img61kb1.jpg")

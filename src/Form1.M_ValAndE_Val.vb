@@ -79,17 +79,17 @@ Partial Public Class Form1
                 ' 敵１が壁に当たった判定
                 '==============================================
                 If ch_Teki1_1_M_Val1_1_0_x(cnt0, cnt2) <= -(33 * 10) Or _
-                   ch_Teki1_1_M_Val1_1_0_x(cnt0, cnt2) >= B270 + (33 * 10) Or _
+                   ch_Teki1_1_M_Val1_1_0_x(cnt0, cnt2) >= m_Screen_Width + (33 * 10) Or _
                    ch_Teki1_1_M_Val1_1_0_y(cnt0, cnt2) <= -(6 * 10) Or _
-                   ch_Teki1_1_M_Val1_1_0_y(cnt0, cnt2) >= B480 + (6 * 10) Then
+                   ch_Teki1_1_M_Val1_1_0_y(cnt0, cnt2) >= m_Screen_Height + (6 * 10) Then
                     ' 初期位置の設定
                     ch_Teki1_1_M_Val1_1_0_x( _
-                        cnt0, cnt2) = (B270 - 10) / 2
+                        cnt0, cnt2) = (m_Screen_Width - 10) / 2
                     ' The bounds check runs for inactive slots too. The parked y is 2550 below
-                    ' B480, far past the B480 + 60 bound, so a parked slot is caught again every
+                    ' m_Screen_Height, far past the m_Screen_Height + 60 bound, so a parked slot is caught again every
                     ' frame. With dx and dy at 0 and active at 0 it stays out of play.
                     ch_Teki1_1_M_Val1_1_0_y( _
-                        cnt0, cnt2) = B480 + (51 * 50)
+                        cnt0, cnt2) = m_Screen_Height + (51 * 50)
                     ' 移動量の設定 
                     ch_Teki1_1_M_Val1_1_0_dx( _
                         cnt0, cnt2) = 1 * 0
@@ -141,11 +141,11 @@ Partial Public Class Form1
 
         For cnt0 = 0 To ch_Teki1_1_MAX
             For cnt2 = 0 To 5
-                ' x starts at B270 + 2550, past the B270 + 330 bound, so the first Move call
+                ' x starts at m_Screen_Width + 2550, past the m_Screen_Width + 330 bound, so the first Move call
                 ' catches every slot in the bounds check and parks it.
-                ch_Teki1_1_M_Val1_1_1_x(cnt0, cnt2) = (B270 + (255 * 10))
+                ch_Teki1_1_M_Val1_1_1_x(cnt0, cnt2) = (m_Screen_Width + (255 * 10))
                 ch_Teki1_1_M_Val1_1_1_y(cnt0, cnt2) = _
-                    (B480 - 10) / 2
+                    (m_Screen_Height - 10) / 2
                 ch_Teki1_1_M_Val1_1_1_dx(cnt0, cnt2) = 0
                 ch_Teki1_1_M_Val1_1_1_dy(cnt0, cnt2) = 0
                 ch_Teki1_1_M_Val1_1_1_dr(cnt0, cnt2) = 0
@@ -346,16 +346,16 @@ Partial Public Class Form1
                 ' 敵１が壁に当たった判定
                 '==============================================
                 If ch_Teki1_1_M_Val1_1_1_x(cnt0, cnt2) <= -(33 * 10) Or _
-                   ch_Teki1_1_M_Val1_1_1_x(cnt0, cnt2) >= B270 + (33 * 10) Or _
+                   ch_Teki1_1_M_Val1_1_1_x(cnt0, cnt2) >= m_Screen_Width + (33 * 10) Or _
                    ch_Teki1_1_M_Val1_1_1_y(cnt0, cnt2) <= -(6 * 10) Or _
-                   ch_Teki1_1_M_Val1_1_1_y(cnt0, cnt2) >= B480 + (6 * 10) Then
+                   ch_Teki1_1_M_Val1_1_1_y(cnt0, cnt2) >= m_Screen_Height + (6 * 10) Then
                     ' 初期位置の設定
                     ch_Teki1_1_M_Val1_1_1_x( _
-                        cnt0, cnt2) = (B270 - 10) / 2
-                    ' The parked y of B480 + 2550 is past the bound, so a parked slot keeps being
+                        cnt0, cnt2) = (m_Screen_Width - 10) / 2
+                    ' The parked y of m_Screen_Height + 2550 is past the bound, so a parked slot keeps being
                     ' caught by the check each frame while it stays inactive and motionless.
                     ch_Teki1_1_M_Val1_1_1_y( _
-                        cnt0, cnt2) = B480 + (51 * 50)
+                        cnt0, cnt2) = m_Screen_Height + (51 * 50)
                     ' 移動量の設定 
                     ch_Teki1_1_M_Val1_1_1_dx( _
                         cnt0, cnt2) = 1 * 0
@@ -532,10 +532,10 @@ Partial Public Class Form1
                 ' ちいさな爆発が壁に当たった判定
                 '==============================================
                 If ch_Teki1_1_E_Val1_1_0_x(cnt0, cnt2) <= -(3 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_0_x(cnt0, cnt2) >= B270 + _
+                   ch_Teki1_1_E_Val1_1_0_x(cnt0, cnt2) >= m_Screen_Width + _
                                                        (3 * 10) Or _
                    ch_Teki1_1_E_Val1_1_0_y(cnt0, cnt2) <= -(6 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_0_y(cnt0, cnt2) >= B480 + _
+                   ch_Teki1_1_E_Val1_1_0_y(cnt0, cnt2) >= m_Screen_Height + _
                                                        (6 * 10) Then
                     ' セットされていたメンバー変数をクリアする
                     ch_Teki1_1_E_Val1_1_0_x(cnt0, cnt2) = -(555 * 10)
@@ -713,10 +713,10 @@ Partial Public Class Form1
                 ' ちいさな爆発が壁に当たった判定
                 '==============================================
                 If ch_Teki1_1_E_Val1_1_1_x(cnt0, cnt2) <= -(3 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_1_x(cnt0, cnt2) >= B270 + _
+                   ch_Teki1_1_E_Val1_1_1_x(cnt0, cnt2) >= m_Screen_Width + _
                                                        (3 * 10) Or _
                    ch_Teki1_1_E_Val1_1_1_y(cnt0, cnt2) <= -(6 * 10) Or _
-                   ch_Teki1_1_E_Val1_1_1_y(cnt0, cnt2) >= B480 + _
+                   ch_Teki1_1_E_Val1_1_1_y(cnt0, cnt2) >= m_Screen_Height + _
                                                        (6 * 10) Then
                     ' セットされていたメンバー変数をクリアする
                     ch_Teki1_1_E_Val1_1_1_x(cnt0, cnt2) = -(555 * 10)

@@ -149,8 +149,8 @@ Partial Public Class Form1
                 ' field. The collision checks below still run this tick, using the parked
                 ' position.
                 If (ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) <= -100) Then
-                    ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) = -5550
-                    ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) = -5550
+                    ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) = Er5550
+                    ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) = Er5550
                     ch_Jiki1_1_Op1_1_Shot1_1_Active(lp1) = 0
                 End If
                 ' MAX is inclusive, so this loop covers enemies 0..125 and runs two tests on each.
@@ -189,10 +189,10 @@ Partial Public Class Form1
                 Next
                 For lp2_2 = 0 To ch_Teki1_1_MAX
                     For lp3 = 0 To 4
-                        ' A target counts only once its y reaches B480 - 500. Horizontally the
+                        ' A target counts only once its y reaches m_Screen_Height - 500. Horizontally the
                         ' target spans x - 10 to x + 30. Columns run 0..4 here
                         ' and 0..5 for M_Val1_1_1, so the arrays must be at least that wide.
-                        If (ch_Teki1_1_M_Val1_1_0_y(lp2_2, lp3) >= (B480 - 500)) And _
+                        If (ch_Teki1_1_M_Val1_1_0_y(lp2_2, lp3) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_M_Val1_1_0_x(lp2_2, lp3) - 10)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_M_Val1_1_0_x(lp2_2, lp3) + 30)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= ch_Teki1_1_M_Val1_1_0_y(lp2_2, lp3)) And _
@@ -205,7 +205,7 @@ Partial Public Class Form1
                 Next
                 For lp2_3 = 0 To ch_Teki1_1_MAX
                     For lp3 = 0 To 5
-                        If (ch_Teki1_1_M_Val1_1_1_y(lp2_3, lp3) >= (B480 - 500)) And _
+                        If (ch_Teki1_1_M_Val1_1_1_y(lp2_3, lp3) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_M_Val1_1_1_x(lp2_3, lp3) - 10)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_M_Val1_1_1_x(lp2_3, lp3) + 30)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= ch_Teki1_1_M_Val1_1_1_y(lp2_3, lp3)) And _
@@ -222,7 +222,7 @@ Partial Public Class Form1
                         ' inside the shot's 30 by 30 box. For example, a bullet at x = 100 is hit
                         ' by shots with x from 75 to 105. Marking a bullet does not consume the
                         ' shot.
-                        If (ch_Teki1_1_E_Val1_1_0_y(lp2_4, lp3) >= (B480 - 500)) And _
+                        If (ch_Teki1_1_E_Val1_1_0_y(lp2_4, lp3) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_0_x(lp2_4, lp3) + 5)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_E_Val1_1_0_x(lp2_4, lp3) + 5)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_0_y(lp2_4, lp3) + 5)) And _
@@ -233,7 +233,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For lp3 = 0 To 5
-                        If (ch_Teki1_1_E_Val1_1_1_y(lp2_4, lp3) >= (B480 - 500)) And _
+                        If (ch_Teki1_1_E_Val1_1_1_y(lp2_4, lp3) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_1_x(lp2_4, lp3) + 5)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_E_Val1_1_1_x(lp2_4, lp3) + 5)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_1_y(lp2_4, lp3) + 5)) And _
@@ -244,7 +244,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For lp3 = 0 To 5
-                        If (ch_Teki1_1_E_Val1_1_2_y(lp2_4, lp3) >= (B480 - 500)) And _
+                        If (ch_Teki1_1_E_Val1_1_2_y(lp2_4, lp3) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_2_x(lp2_4, lp3) + 5)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_E_Val1_1_2_x(lp2_4, lp3) + 5)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_2_y(lp2_4, lp3) + 5)) And _
@@ -255,7 +255,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For lp3 = 0 To 5
-                        If (ch_Teki1_1_E_Val1_1_3_y(lp2_4, lp3) >= (B480 - 500)) And _
+                        If (ch_Teki1_1_E_Val1_1_3_y(lp2_4, lp3) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_3_x(lp2_4, lp3) + 5)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_E_Val1_1_3_x(lp2_4, lp3) + 5)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_3_y(lp2_4, lp3) + 5)) And _
@@ -266,7 +266,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For lp3 = 0 To 5
-                        If (ch_Teki1_1_E_Val1_1_4_y(lp2_4, lp3) >= (B480 - 500)) And _
+                        If (ch_Teki1_1_E_Val1_1_4_y(lp2_4, lp3) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_4_x(lp2_4, lp3) + 5)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_E_Val1_1_4_x(lp2_4, lp3) + 5)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_E_Val1_1_4_y(lp2_4, lp3) + 5)) And _
@@ -280,7 +280,7 @@ Partial Public Class Form1
                 ' Val36 rows are read at columns 0..36, so they need 37 entries.
                 For lp2_7 = 0 To ch_Teki1_1_MAX
                     For lp4 = 0 To 36
-                        If (ch_Teki1_1_Val36_1_1_1_y(lp2_7, lp4) >= (B480 - 500)) And _
+                        If (ch_Teki1_1_Val36_1_1_1_y(lp2_7, lp4) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_Val36_1_1_1_x(lp2_7, lp4) + 5)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_Val36_1_1_1_x(lp2_7, lp4) + 5)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_Val36_1_1_1_y(lp2_7, lp4) + 5)) And _
@@ -292,7 +292,7 @@ Partial Public Class Form1
                         ' The _2 to _4 sets are tested only on row 55; their other rows are never
                         ' read here.
                         If (lp2_7 = 55) Then
-                            If (ch_Teki1_1_Val36_1_1_2_y(lp2_7, lp4) >= (B480 - 500)) And _
+                            If (ch_Teki1_1_Val36_1_1_2_y(lp2_7, lp4) >= (m_Screen_Height - 500)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_Val36_1_1_2_x(lp2_7, lp4) + 5)) And _
                             (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_Val36_1_1_2_x(lp2_7, lp4) + 5)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_Val36_1_1_2_y(lp2_7, lp4) + 5)) And _
@@ -301,7 +301,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_Val36_1_1_2_bonbon(lp2_7, lp4) = 1
                                 '敵にHitしているかチェック
                             End If
-                            If (ch_Teki1_1_Val36_1_1_3_y(lp2_7, lp4) >= (B480 - 500)) And _
+                            If (ch_Teki1_1_Val36_1_1_3_y(lp2_7, lp4) >= (m_Screen_Height - 500)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_Val36_1_1_3_x(lp2_7, lp4) + 5)) And _
                             (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_Val36_1_1_3_x(lp2_7, lp4) + 5)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_Val36_1_1_3_y(lp2_7, lp4) + 5)) And _
@@ -310,7 +310,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_Val36_1_1_3_bonbon(lp2_7, lp4) = 1
                                 '敵にHitしているかチェック
                             End If
-                            If (ch_Teki1_1_Val36_1_1_4_y(lp2_7, lp4) >= (B480 - 500)) And _
+                            If (ch_Teki1_1_Val36_1_1_4_y(lp2_7, lp4) >= (m_Screen_Height - 500)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_Val36_1_1_4_x(lp2_7, lp4) + 5)) And _
                             (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_Val36_1_1_4_x(lp2_7, lp4) + 5)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_Val36_1_1_4_y(lp2_7, lp4) + 5)) And _
@@ -322,7 +322,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For lp4 = 0 To 36
-                        If (ch_Teki1_1_Val36_1_2_1_y(lp2_7, lp4) >= (B480 - 500)) And _
+                        If (ch_Teki1_1_Val36_1_2_1_y(lp2_7, lp4) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_Val36_1_2_1_x(lp2_7, lp4) + 5)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_Val36_1_2_1_x(lp2_7, lp4) + 5)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_Val36_1_2_1_y(lp2_7, lp4) + 5)) And _
@@ -332,7 +332,7 @@ Partial Public Class Form1
                             '敵にHitしているかチェック
                         End If
                         If (lp2_7 = 55) Then
-                            If (ch_Teki1_1_Val36_1_2_2_y(lp2_7, lp4) >= (B480 - 500)) And _
+                            If (ch_Teki1_1_Val36_1_2_2_y(lp2_7, lp4) >= (m_Screen_Height - 500)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_Val36_1_2_2_x(lp2_7, lp4) + 5)) And _
                             (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_Val36_1_2_2_x(lp2_7, lp4) + 5)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_Val36_1_2_2_y(lp2_7, lp4) + 5)) And _
@@ -341,7 +341,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_Val36_1_2_2_bonbon(lp2_7, lp4) = 1
                                 '敵にHitしているかチェック
                             End If
-                            If (ch_Teki1_1_Val36_1_2_3_y(lp2_7, lp4) >= (B480 - 500)) And _
+                            If (ch_Teki1_1_Val36_1_2_3_y(lp2_7, lp4) >= (m_Screen_Height - 500)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_Val36_1_2_3_x(lp2_7, lp4) + 5)) And _
                             (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_Val36_1_2_3_x(lp2_7, lp4) + 5)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_Val36_1_2_3_y(lp2_7, lp4) + 5)) And _
@@ -350,7 +350,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_Val36_1_2_3_bonbon(lp2_7, lp4) = 1
                                 '敵にHitしているかチェック
                             End If
-                            If (ch_Teki1_1_Val36_1_2_4_y(lp2_7, lp4) >= (B480 - 500)) And _
+                            If (ch_Teki1_1_Val36_1_2_4_y(lp2_7, lp4) >= (m_Screen_Height - 500)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_Val36_1_2_4_x(lp2_7, lp4) + 5)) And _
                             (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_Val36_1_2_4_x(lp2_7, lp4) + 5)) And _
                             ((ch_Jiki1_1_Op1_1_Shot1_1_Py(lp1) + 30) >= (ch_Teki1_1_Val36_1_2_4_y(lp2_7, lp4) + 5)) And _

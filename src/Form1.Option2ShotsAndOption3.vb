@@ -45,8 +45,8 @@ Partial Public Class Form1
                 ' The shot is parked far off screen as well as switched off, and the hit tests
                 ' below still run this frame with the parked coordinates.
                 If ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) <= -100 Then
-                    ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) = -5550
-                    ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) = -5550
+                    ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) = Er5550
+                    ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) = Er5550
                     ch_Jiki1_1_Op1_2_Shot1_1_Active(i_Op1_2_Shot1_1) = 0
                 End If
                 ' Enemy index runs from 0 to ch_Teki1_1_MAX inclusive, 126 entries. A hit in the
@@ -84,10 +84,10 @@ Partial Public Class Form1
                 For i_Teki1_1_M_Val1_1_0_x As Integer = 0 To ch_Teki1_1_MAX
                     ' This group is scanned only to index 4, while the other groups go to 5.
                     For i_Teki1_1_M_Val1_1_0 As Integer = 0 To 4
-                        ' Bullets above row B480 - 500 are skipped. Subtracting 10 from
+                        ' Bullets above row m_Screen_Height - 500 are skipped. Subtracting 10 from
                         ' the bullet x widens the box on the right: with shot Px 100, a bullet x
                         ' from 70 to 140 counts, and y from shot Py - 40 to Py + 30.
-                        If ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) >= B480 - 500 And _
+                        If ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) - 10 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) + 30 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_x, i_Teki1_1_M_Val1_1_0) And _
@@ -98,7 +98,7 @@ Partial Public Class Form1
                 Next i_Teki1_1_M_Val1_1_0_x
                 For i_Teki1_1_M_Val1_1_1_x As Integer = 0 To ch_Teki1_1_MAX
                     For i_Teki1_1_M_Val1_1_1 As Integer = 0 To 5
-                        If ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) >= B480 - 500 And _
+                        If ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) - 10 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) + 30 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_x, i_Teki1_1_M_Val1_1_1) And _
@@ -112,7 +112,7 @@ Partial Public Class Form1
                         ' The +5 sits on both sides of each comparison, so bullet x must be from
                         ' shot Px - 5 to Px + 25, and y from shot Py - 5 to Py + 25. With shot Px
                         ' 100 that is x 95 to 125.
-                        If ch_Teki1_1_E_Val1_1_0_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_0) >= B480 - 500 And _
+                        If ch_Teki1_1_E_Val1_1_0_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_0) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_0_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_0) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_E_Val1_1_0_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_0) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_0_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_0) + 5 And _
@@ -123,7 +123,7 @@ Partial Public Class Form1
                     ' All five E_Val groups are indexed by the outer E_Val1_1_0_x counter, so each
                     ' needs at least 126 by 6 entries.
                     For i_Teki1_1_E_Val1_1_1 As Integer = 0 To 5
-                        If ch_Teki1_1_E_Val1_1_1_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_1) >= B480 - 500 And _
+                        If ch_Teki1_1_E_Val1_1_1_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_1) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_1_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_1) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_E_Val1_1_1_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_1) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_1_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_1) + 5 And _
@@ -132,7 +132,7 @@ Partial Public Class Form1
                         End If
                     Next i_Teki1_1_E_Val1_1_1
                     For i_Teki1_1_E_Val1_1_2 As Integer = 0 To 5
-                        If ch_Teki1_1_E_Val1_1_2_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_2) >= B480 - 500 And _
+                        If ch_Teki1_1_E_Val1_1_2_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_2) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_2_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_2) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_E_Val1_1_2_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_2) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_2_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_2) + 5 And _
@@ -141,7 +141,7 @@ Partial Public Class Form1
                         End If
                     Next i_Teki1_1_E_Val1_1_2
                     For i_Teki1_1_E_Val1_1_3 As Integer = 0 To 5
-                        If ch_Teki1_1_E_Val1_1_3_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_3) >= B480 - 500 And _
+                        If ch_Teki1_1_E_Val1_1_3_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_3) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_3_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_3) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_E_Val1_1_3_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_3) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_3_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_3) + 5 And _
@@ -150,7 +150,7 @@ Partial Public Class Form1
                         End If
                     Next i_Teki1_1_E_Val1_1_3
                     For i_Teki1_1_E_Val1_1_4 As Integer = 0 To 5
-                        If ch_Teki1_1_E_Val1_1_4_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_4) >= B480 - 500 And _
+                        If ch_Teki1_1_E_Val1_1_4_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_4) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_4_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_4) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_E_Val1_1_4_x(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_4) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_4_y(i_Teki1_1_E_Val1_1_0_x, i_Teki1_1_E_Val1_1_4) + 5 And _
@@ -163,7 +163,7 @@ Partial Public Class Form1
                     ' m_i36 runs from 0 to 36, so each row needs 37 entries. The same variable is
                     ' reused by the second loop below.
                     For m_i36 = 0 To 36
-                        If ch_Teki1_1_Val36_1_1_1_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= B480 - 500 And _
+                        If ch_Teki1_1_Val36_1_1_1_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= m_Screen_Height - 500 And _
                                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_1_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_1_1_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_1_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
@@ -173,21 +173,21 @@ Partial Public Class Form1
                         ' The _2 to _4 sets are tested only for row 55. Every other row checks
                         ' just the _1 set.
                         If i_Teki1_1_Val36_1_1_1_x = 55 Then
-                            If ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= B480 - 500 And _
+                            If ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_2_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_1_2_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 Then
                                 ch_Teki1_1_Val36_1_1_2_bonbon(i_Teki1_1_Val36_1_1_1_x, m_i36) = 1
                             End If
-                            If ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= B480 - 500 And _
+                            If ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_3_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_1_3_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 Then
                                 ch_Teki1_1_Val36_1_1_3_bonbon(i_Teki1_1_Val36_1_1_1_x, m_i36) = 1
                             End If
-                            If ch_Teki1_1_Val36_1_1_4_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= B480 - 500 And _
+                            If ch_Teki1_1_Val36_1_1_4_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_4_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_1_4_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_4_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
@@ -197,7 +197,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For m_i36 = 0 To 36
-                        If ch_Teki1_1_Val36_1_2_1_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= B480 - 500 And _
+                        If ch_Teki1_1_Val36_1_2_1_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= m_Screen_Height - 500 And _
                                            ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_1_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                                            ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_2_1_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                                            ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_1_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
@@ -205,21 +205,21 @@ Partial Public Class Form1
                             ch_Teki1_1_Val36_1_2_1_bonbon(i_Teki1_1_Val36_1_1_1_x, m_i36) = 1
                         End If
                         If i_Teki1_1_Val36_1_1_1_x = 55 Then
-                            If ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= B480 - 500 And _
+                            If ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_2_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_2_2_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 Then
                                 ch_Teki1_1_Val36_1_2_2_bonbon(i_Teki1_1_Val36_1_1_1_x, m_i36) = 1
                             End If
-                            If ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= B480 - 500 And _
+                            If ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_3_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_2_3_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 Then
                                 ch_Teki1_1_Val36_1_2_3_bonbon(i_Teki1_1_Val36_1_1_1_x, m_i36) = 1
                             End If
-                            If ch_Teki1_1_Val36_1_2_4_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= B480 - 500 And _
+                            If ch_Teki1_1_Val36_1_2_4_y(i_Teki1_1_Val36_1_1_1_x, m_i36) >= m_Screen_Height - 500 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_4_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Px(i_Op1_2_Shot1_1) <= ch_Teki1_1_Val36_1_2_4_x(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _
                             ch_Jiki1_1_Op1_2_Shot1_1_Py(i_Op1_2_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_4_y(i_Teki1_1_Val36_1_1_1_x, m_i36) + 5 And _

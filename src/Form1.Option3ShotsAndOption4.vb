@@ -106,8 +106,8 @@ Partial Public Class Form1
             ' tests still run with that position, but they cannot match any enemy at or below y =
             ' -120.
             If ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= -100 Then
-                ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) = -5550
-                ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) = -5550
+                ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) = Er5550
+                ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) = Er5550
                 ch_Jiki1_1_Op1_3_Shot1_1_Active(i_Shot1_1) = 0
             End If
 
@@ -143,11 +143,11 @@ Partial Public Class Form1
 
             For i_Teki1_1_M_Val1_1_0_Queue1 = 0 To ch_Teki1_1_MAX
                 For i_Teki1_1_M_Val1_1_0_1_Queue1_No = 0 To 5 - 1
-                    ' Bullets above y = B480 - 500 are skipped. The x window reaches
+                    ' Bullets above y = m_Screen_Height - 500 are skipped. The x window reaches
                     ' 10 pixels further to the left: a shot at Px = 100 matches
                     ' bullet x from 70 to 140. Setting bonbon does not stop the shot, so it passes
                     ' through and marks every bullet it touches.
-                    If ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) - 10 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) + 40 Then
+                    If ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) - 10 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_x(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_0_y(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) + 40 Then
                         ch_Teki1_1_M_Val1_1_0_bonbon(i_Teki1_1_M_Val1_1_0_Queue1, i_Teki1_1_M_Val1_1_0_1_Queue1_No) = 1
                     End If
                 Next i_Teki1_1_M_Val1_1_0_1_Queue1_No
@@ -158,7 +158,7 @@ Partial Public Class Form1
 
             For i_Teki1_1_M_Val1_1_1_Queue1 = 0 To ch_Teki1_1_MAX
                 For i_Teki1_1_M_Val1_1_1_1_Queue1_No = 0 To 6 - 1
-                    If ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) - 10 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) + 40 Then
+                    If ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) - 10 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_x(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) + 30 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_M_Val1_1_1_y(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) + 40 Then
                         ch_Teki1_1_M_Val1_1_1_bonbon(i_Teki1_1_M_Val1_1_1_Queue1, i_Teki1_1_M_Val1_1_1_1_Queue1_No) = 1
                     End If
                 Next i_Teki1_1_M_Val1_1_1_1_Queue1_No
@@ -174,31 +174,31 @@ Partial Public Class Form1
                     ' These tests treat the bullet as the point (x + 5, y + 5) and check whether
                     ' it lies inside the shot's 30-by-30 square. A shot at (100, 200) hits a
                     ' bullet whose x is 95 to 125 and whose y is 195 to 225.
-                    If ch_Teki1_1_E_Val1_1_0_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_0_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_0_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_0_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_0_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
+                    If ch_Teki1_1_E_Val1_1_0_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_0_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_0_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_0_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_0_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
                         ch_Teki1_1_E_Val1_1_0_bonbon(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) = 1
                     End If
                 Next i_Teki1_1_E_Val1_1_1_Queue1_No
 
                 For i_Teki1_1_E_Val1_1_1_Queue1_No = 0 To 6 - 1
-                    If ch_Teki1_1_E_Val1_1_1_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_1_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_1_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_1_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_1_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
+                    If ch_Teki1_1_E_Val1_1_1_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_1_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_1_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_1_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_1_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
                         ch_Teki1_1_E_Val1_1_1_bonbon(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) = 1
                     End If
                 Next i_Teki1_1_E_Val1_1_1_Queue1_No
 
                 For i_Teki1_1_E_Val1_1_1_Queue1_No = 0 To 6 - 1
-                    If ch_Teki1_1_E_Val1_1_2_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_2_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_2_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_2_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_2_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
+                    If ch_Teki1_1_E_Val1_1_2_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_2_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_2_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_2_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_2_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
                         ch_Teki1_1_E_Val1_1_2_bonbon(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) = 1
                     End If
                 Next i_Teki1_1_E_Val1_1_1_Queue1_No
 
                 For i_Teki1_1_E_Val1_1_1_Queue1_No = 0 To 6 - 1
-                    If ch_Teki1_1_E_Val1_1_3_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_3_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_3_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_3_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_3_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
+                    If ch_Teki1_1_E_Val1_1_3_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_3_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_3_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_3_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_3_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
                         ch_Teki1_1_E_Val1_1_3_bonbon(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) = 1
                     End If
                 Next i_Teki1_1_E_Val1_1_1_Queue1_No
 
                 For i_Teki1_1_E_Val1_1_1_Queue1_No = 0 To 6 - 1
-                    If ch_Teki1_1_E_Val1_1_4_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_4_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_4_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_4_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_4_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
+                    If ch_Teki1_1_E_Val1_1_4_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_4_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_4_x(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_E_Val1_1_4_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_E_Val1_1_4_y(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) + 5 Then
                         ch_Teki1_1_E_Val1_1_4_bonbon(i_Teki1_1_E_Val1_1_Queue1, i_Teki1_1_E_Val1_1_1_Queue1_No) = 1
                     End If
                 Next i_Teki1_1_E_Val1_1_1_Queue1_No
@@ -213,7 +213,7 @@ Partial Public Class Form1
             For i_Teki1_1_Val36_Queue1 = 0 To ch_Teki1_1_MAX
                 ' Each Val36 queue holds 37 entries, indexes 0 to 36.
                 For i_Teki1_1_Val36_1_Queue1_No = 0 To 37 - 1
-                    If ch_Teki1_1_Val36_1_1_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_1_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_1_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
+                    If ch_Teki1_1_Val36_1_1_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_1_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_1_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
                         ch_Teki1_1_Val36_1_1_1_bonbon(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) = 1
                     End If
 
@@ -221,15 +221,15 @@ Partial Public Class Form1
                     ' against set 1 alone.
                     If i_Teki1_1_Val36_Queue1 = 55 Then
 
-                        If ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_2_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_2_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
+                        If ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_2_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_2_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
                             ch_Teki1_1_Val36_1_1_2_bonbon(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) = 1
                         End If
 
-                        If ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_3_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_3_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
+                        If ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_3_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_3_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
                             ch_Teki1_1_Val36_1_1_3_bonbon(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) = 1
                         End If
 
-                        If ch_Teki1_1_Val36_1_1_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_4_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_4_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
+                        If ch_Teki1_1_Val36_1_1_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_4_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_4_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_1_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_1_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
                             ch_Teki1_1_Val36_1_1_4_bonbon(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) = 1
                         End If
 
@@ -239,22 +239,22 @@ Partial Public Class Form1
 
 
                 For i_Teki1_1_Val36_1_Queue1_No = 0 To 37 - 1
-                    If ch_Teki1_1_Val36_1_2_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_1_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_1_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
+                    If ch_Teki1_1_Val36_1_2_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_1_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_1_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_1_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
                         ch_Teki1_1_Val36_1_2_1_bonbon(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) = 1
                     End If
 
                     If i_Teki1_1_Val36_Queue1 = 55 Then
 
 
-                        If ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_2_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_2_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
+                        If ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_2_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_2_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_2_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
                             ch_Teki1_1_Val36_1_2_2_bonbon(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) = 1
                         End If
 
-                        If ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_3_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_3_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
+                        If ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_3_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_3_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_3_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
                             ch_Teki1_1_Val36_1_2_3_bonbon(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) = 1
                         End If
 
-                        If ch_Teki1_1_Val36_1_2_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= B480 - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_4_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_4_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
+                        If ch_Teki1_1_Val36_1_2_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) >= m_Screen_Height - 500 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_4_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Px(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_4_x(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) + 30 >= ch_Teki1_1_Val36_1_2_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 And ch_Jiki1_1_Op1_3_Shot1_1_Py(i_Shot1_1) <= ch_Teki1_1_Val36_1_2_4_y(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) + 5 Then
                             ch_Teki1_1_Val36_1_2_4_bonbon(i_Teki1_1_Val36_Queue1, i_Teki1_1_Val36_1_Queue1_No) = 1
                         End If
 

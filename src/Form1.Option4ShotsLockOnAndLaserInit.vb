@@ -54,8 +54,8 @@ Partial Public Class Form1
                 ' The enemy checks below still run for this shot in the same frame, and the
                 ' far-off park position keeps every box from matching.
                 If ch_Jiki1_1_Op1_4_Shot1_1_Py(i) <= -100 Then
-                    ch_Jiki1_1_Op1_4_Shot1_1_Px(i) = -5550
-                    ch_Jiki1_1_Op1_4_Shot1_1_Py(i) = -5550
+                    ch_Jiki1_1_Op1_4_Shot1_1_Px(i) = Er5550
+                    ch_Jiki1_1_Op1_4_Shot1_1_Py(i) = Er5550
                     ch_Jiki1_1_Op1_4_Shot1_1_Active(i) = 0
                 End If
 
@@ -99,9 +99,8 @@ Partial Public Class Form1
                 For j = 0 To ch_Teki1_1_MAX
                     For k = 0 To 4
 
-                        ' The row counts once its y reaches B480 - 500; with B480 at 480 that is
-                        ' -20.
-                        If ch_Teki1_1_M_Val1_1_0_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                        ' The row counts once its y reaches m_Screen_Height - 500 = 220.
+                        If ch_Teki1_1_M_Val1_1_0_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                             ' The left edge is widened by 10, so a micro enemy
                             ' is hit from 10 pixels further left than a plain 30 by 30 overlap.
                             If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_0_x(j, k) - 10 And _
@@ -120,7 +119,7 @@ Partial Public Class Form1
                     ' This set runs k 0 to 5 while the normal mode runs 0 to 4; each array's
                     ' second dimension must reach its own bound.
                     For k = 0 To 5
-                        If ch_Teki1_1_M_Val1_1_1_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                        If ch_Teki1_1_M_Val1_1_1_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                             If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(j, k) - 10 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_M_Val1_1_1_x(j, k) + 30 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_1_y(j, k) And _
@@ -134,7 +133,7 @@ Partial Public Class Form1
                 ''エネミークルマちゃん
                 For j = 0 To ch_Teki1_1_MAX
                     For k = 0 To 5
-                        If ch_Teki1_1_E_Val1_1_0_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                        If ch_Teki1_1_E_Val1_1_0_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                             ' This is a point-in-box test: it hits only when the car's point (x+5,
                             ' y+5) lies inside the shot's 30 by 30 box, e.g. a shot at Px 100 hits
                             ' a car with x from 95 to 125.
@@ -147,7 +146,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For k = 0 To 5
-                        If ch_Teki1_1_E_Val1_1_1_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                        If ch_Teki1_1_E_Val1_1_1_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                             If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_E_Val1_1_1_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_E_Val1_1_1_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_E_Val1_1_1_y(j, k) + 5 And _
@@ -157,7 +156,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For k = 0 To 5
-                        If ch_Teki1_1_E_Val1_1_2_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                        If ch_Teki1_1_E_Val1_1_2_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                             If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_E_Val1_1_2_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_E_Val1_1_2_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_E_Val1_1_2_y(j, k) + 5 And _
@@ -167,7 +166,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For k = 0 To 5
-                        If ch_Teki1_1_E_Val1_1_3_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                        If ch_Teki1_1_E_Val1_1_3_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                             If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_E_Val1_1_3_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_E_Val1_1_3_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_E_Val1_1_3_y(j, k) + 5 And _
@@ -177,7 +176,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For k = 0 To 5
-                        If ch_Teki1_1_E_Val1_1_4_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                        If ch_Teki1_1_E_Val1_1_4_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                             If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_E_Val1_1_4_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_E_Val1_1_4_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_E_Val1_1_4_y(j, k) + 5 And _
@@ -192,7 +191,7 @@ Partial Public Class Form1
                 For j = 0 To ch_Teki1_1_MAX
                     ' k runs 0 to 36 inclusive, so each boss array needs 37 entries per row.
                     For k = 0 To 36
-                        If ch_Teki1_1_Val36_1_1_1_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                        If ch_Teki1_1_Val36_1_1_1_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                             If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Val36_1_1_1_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_Val36_1_1_1_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Val36_1_1_1_y(j, k) + 5 And _
@@ -203,7 +202,7 @@ Partial Public Class Form1
                         ' Parts 2 to 4 of this boss group are checked only for enemy row 55; every
                         ' other row checks part 1 alone.
                         If j = 55 Then
-                            If ch_Teki1_1_Val36_1_1_2_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                            If ch_Teki1_1_Val36_1_1_2_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                                 If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Val36_1_1_2_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_Val36_1_1_2_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Val36_1_1_2_y(j, k) + 5 And _
@@ -211,7 +210,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_Val36_1_1_2_bonbon(j, k) = 1
                                 End If
                             End If
-                            If ch_Teki1_1_Val36_1_1_3_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                            If ch_Teki1_1_Val36_1_1_3_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                                 If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Val36_1_1_3_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_Val36_1_1_3_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Val36_1_1_3_y(j, k) + 5 And _
@@ -219,7 +218,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_Val36_1_1_3_bonbon(j, k) = 1
                                 End If
                             End If
-                            If ch_Teki1_1_Val36_1_1_4_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                            If ch_Teki1_1_Val36_1_1_4_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                                 If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Val36_1_1_4_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_Val36_1_1_4_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Val36_1_1_4_y(j, k) + 5 And _
@@ -230,7 +229,7 @@ Partial Public Class Form1
                         End If
                     Next
                     For k = 0 To 36
-                        If ch_Teki1_1_Val36_1_2_1_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                        If ch_Teki1_1_Val36_1_2_1_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                             If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Val36_1_2_1_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_Val36_1_2_1_x(j, k) + 5 And _
                                ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Val36_1_2_1_y(j, k) + 5 And _
@@ -239,7 +238,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If j = 55 Then
-                            If ch_Teki1_1_Val36_1_2_2_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                            If ch_Teki1_1_Val36_1_2_2_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                                 If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Val36_1_2_2_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_Val36_1_2_2_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Val36_1_2_2_y(j, k) + 5 And _
@@ -247,7 +246,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_Val36_1_2_2_bonbon(j, k) = 1
                                 End If
                             End If
-                            If ch_Teki1_1_Val36_1_2_3_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                            If ch_Teki1_1_Val36_1_2_3_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                                 If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Val36_1_2_3_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_Val36_1_2_3_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Val36_1_2_3_y(j, k) + 5 And _
@@ -255,7 +254,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_Val36_1_2_3_bonbon(j, k) = 1
                                 End If
                             End If
-                            If ch_Teki1_1_Val36_1_2_4_y(j, k) >= B480 - 500 Then  'スクロールしてたら
+                            If ch_Teki1_1_Val36_1_2_4_y(j, k) >= m_Screen_Height - 500 Then  'スクロールしてたら
                                 If ch_Jiki1_1_Op1_4_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Val36_1_2_4_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Px(i) <= ch_Teki1_1_Val36_1_2_4_x(j, k) + 5 And _
                                    ch_Jiki1_1_Op1_4_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Val36_1_2_4_y(j, k) + 5 And _
@@ -285,7 +284,7 @@ Partial Public Class Form1
             ''緑土管ちゃん・ロック・オン・マルチロックシューティング・ロックオンフ
             ''ァランクス 'Multi lock on shooting -!
 
-            If (ch_Teki1_1_Px(i) + 15 >= 0 And ch_Teki1_1_Px(i) + 15 <= B270 - 30 And ch_Teki1_1_Py(i) + 15 >= 62 And ch_Teki1_1_Py(i) + 15 <= B480 - 72) And ch_Teki1_1_BonBon(i) = 0 Then 'スクロールしてたら
+            If (ch_Teki1_1_Px(i) + 15 >= 0 And ch_Teki1_1_Px(i) + 15 <= m_Screen_Width - 30 And ch_Teki1_1_Py(i) + 15 >= 62 And ch_Teki1_1_Py(i) + 15 <= m_Screen_Height - 72) And ch_Teki1_1_BonBon(i) = 0 Then 'スクロールしてたら
                 ' A new lock snaps to the enemy and restarts both counters only when the slot was
                 ' inactive, so an enemy that leaves and comes back starts over from zero.
                 If ch_Jiki1_1_Lock1_1_Active(i) = 0 And ch_Teki1_1_BonBon(i) = 0 Then
@@ -319,7 +318,7 @@ Partial Public Class Form1
             Else
                 ' An enemy out of the box or already hit loses its lock; the marker parks at y
                 ' +5550, not -5550, and cnt and cn are kept until the next new lock.
-                ch_Jiki1_1_Lock1_1_x(i) = -5550
+                ch_Jiki1_1_Lock1_1_x(i) = Er5550
                 ch_Jiki1_1_Lock1_1_y(i) = 5550
                 ch_Jiki1_1_Lock1_1_Active(i) = 0
             End If

@@ -9,19 +9,19 @@ Partial Public Class Form1
 
             If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or _
                m_Back_No = 7 Or m_Back_No = 9 Then
-                ' During frames 251..290 the position is rewritten every frame. (B270 - 50) / 2
+                ' During frames 251..290 the position is rewritten every frame. (m_Screen_Width - 50) / 2
                 ' leaves equal space on both sides of a 50-wide ship.
                 If m_GameTime >= 251 And m_GameTime <= 290 Then
                     '開始時の移動の設定
-                    ch_Jiki1_1_Px = (B270 - 50) / 2
-                    ch_Jiki1_1_Py = B480 - 280
+                    ch_Jiki1_1_Px = (m_Screen_Width - 50) / 2
+                    ch_Jiki1_1_Py = m_Screen_Height - 280
                 End If
             Else
-                ' The ship starts 200 below B480. At 15 per frame for frames 201..220 it rises
-                ' 300, to B480 - 100. The clamp from frame 221 then pulls it up to B480 - 120.
+                ' The ship starts 200 below m_Screen_Height. At 15 per frame for frames 201..220 it rises
+                ' 300, to m_Screen_Height - 100. The clamp from frame 221 then pulls it up to m_Screen_Height - 120.
                 If m_GameTime = 200 Then
-                    ch_Jiki1_1_Px = (B270 - 50) / 2
-                    ch_Jiki1_1_Py = B480 + (200)
+                    ch_Jiki1_1_Px = (m_Screen_Width - 50) / 2
+                    ch_Jiki1_1_Py = m_Screen_Height + (200)
                 End If
                 If m_GameTime >= 201 And m_GameTime <= 220 Then
                     'ショットをうちながら細かく移動
@@ -51,13 +51,13 @@ Partial Public Class Form1
             End If
 
             ' The clamp is only applied from frame 221 to 3900, so entry and exit can go beyond
-            ' it. Px stays within 60 .. B270 - 110 and Py within 260 .. B480 - 120. The right
+            ' it. Px stays within 60 .. m_Screen_Width - 110 and Py within 260 .. m_Screen_Height - 120. The right
             ' limit keeps a 60 margin beside a 50-wide ship.
             If m_GameTime >= 221 And m_GameTime <= 3900 Then
                 If ch_Jiki1_1_Px <= 60 Then ch_Jiki1_1_Px = 60
-                If ch_Jiki1_1_Px >= B270 - 50 - 60 Then ch_Jiki1_1_Px = B270 - 50 - 60
+                If ch_Jiki1_1_Px >= m_Screen_Width - 50 - 60 Then ch_Jiki1_1_Px = m_Screen_Width - 50 - 60
                 If ch_Jiki1_1_Py <= 260 Then ch_Jiki1_1_Py = 260
-                If ch_Jiki1_1_Py >= B480 - 120 Then ch_Jiki1_1_Py = B480 - 120
+                If ch_Jiki1_1_Py >= m_Screen_Height - 120 Then ch_Jiki1_1_Py = m_Screen_Height - 120
             End If
 
             '自機のバックファイヤーの移動指示と発射
@@ -119,7 +119,7 @@ Partial Public Class Form1
         Else
             ch_Jiki1_1_Bkf1_1_Lt = 0
         End If
-        If ch_Jiki1_1_Px >= B270 - 50 - 60 Then
+        If ch_Jiki1_1_Px >= m_Screen_Width - 50 - 60 Then
             '右側
             ch_Jiki1_1_Bkf1_1_Px(Kazu) = ch_Jiki1_1_Px + 17 + 20
             ch_Jiki1_1_Bkf1_1_Py(Kazu) = ch_Jiki1_1_Py + 42
@@ -244,8 +244,8 @@ Partial Public Class Form1
                 ' The shot is parked far off screen once it passes y -100, so the hit tests below
                 ' cannot match it again.
                 If ch_Jiki1_1_Shot1_1_Py(aaa) <= -100 Then
-                    ch_Jiki1_1_Shot1_1_Px(aaa) = -5550
-                    ch_Jiki1_1_Shot1_1_Py(aaa) = -5550
+                    ch_Jiki1_1_Shot1_1_Px(aaa) = Er5550
+                    ch_Jiki1_1_Shot1_1_Py(aaa) = Er5550
                     ch_Jiki1_1_Shot1_1_Active(aaa) = 0
 
                 End If
@@ -293,10 +293,10 @@ Partial Public Class Form1
             Dim bb1 As Integer
             For aa1 = 0 To ch_Teki1_1_MAX
                 For bb1 = 0 To 4
-                    ' Targets are only tested once their y reaches B480 - 500. x may reach
+                    ' Targets are only tested once their y reaches m_Screen_Height - 500. x may reach
                     ' 10 further left than in the other tests. A hit sets the target's
                     ' bonbon flag but leaves the shot flying.
-                    If ch_Teki1_1_M_Val1_1_0_y(aa1, bb1) >= B480 - 500 Then
+                    If ch_Teki1_1_M_Val1_1_0_y(aa1, bb1) >= m_Screen_Height - 500 Then
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_M_Val1_1_0_x(aa1, bb1) - 10 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_M_Val1_1_0_x(aa1, bb1) + 30 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_M_Val1_1_0_y(aa1, bb1) Then
@@ -317,7 +317,7 @@ Partial Public Class Form1
             Dim bb2 As Integer
             For aa2 = 0 To ch_Teki1_1_MAX
                 For bb2 = 0 To 5
-                    If ch_Teki1_1_M_Val1_1_1_y(aa2, bb2) >= B480 - 500 Then
+                    If ch_Teki1_1_M_Val1_1_1_y(aa2, bb2) >= m_Screen_Height - 500 Then
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_M_Val1_1_1_x(aa2, bb2) - 10 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_M_Val1_1_1_x(aa2, bb2) + 30 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_M_Val1_1_1_y(aa2, bb2) Then
@@ -336,7 +336,7 @@ Partial Public Class Form1
             Dim bb3 As Integer
             For aa3 = 0 To ch_Teki1_1_MAX
                 For bb3 = 0 To 5
-                    If ch_Teki1_1_E_Val1_1_0_y(aa3, bb3) >= B480 - 500 Then
+                    If ch_Teki1_1_E_Val1_1_0_y(aa3, bb3) >= m_Screen_Height - 500 Then
                         ' The box here is narrow: shot x from target x - 25 to target x + 5, and
                         ' shot y from target y - 25 to target y + 5.
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_E_Val1_1_0_x(aa3, bb3) + 5 Then
@@ -352,7 +352,7 @@ Partial Public Class Form1
                     End If
                 Next bb3
                 For bb3 = 0 To 5
-                    If ch_Teki1_1_E_Val1_1_1_y(aa3, bb3) >= B480 - 500 Then
+                    If ch_Teki1_1_E_Val1_1_1_y(aa3, bb3) >= m_Screen_Height - 500 Then
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_E_Val1_1_1_x(aa3, bb3) + 5 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_E_Val1_1_1_x(aa3, bb3) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_E_Val1_1_1_y(aa3, bb3) + 5 Then
@@ -366,7 +366,7 @@ Partial Public Class Form1
                     End If
                 Next bb3
                 For bb3 = 0 To 5
-                    If ch_Teki1_1_E_Val1_1_2_y(aa3, bb3) >= B480 - 500 Then
+                    If ch_Teki1_1_E_Val1_1_2_y(aa3, bb3) >= m_Screen_Height - 500 Then
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_E_Val1_1_2_x(aa3, bb3) + 5 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_E_Val1_1_2_x(aa3, bb3) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_E_Val1_1_2_y(aa3, bb3) + 5 Then
@@ -380,7 +380,7 @@ Partial Public Class Form1
                     End If
                 Next bb3
                 For bb3 = 0 To 5
-                    If ch_Teki1_1_E_Val1_1_3_y(aa3, bb3) >= B480 - 500 Then
+                    If ch_Teki1_1_E_Val1_1_3_y(aa3, bb3) >= m_Screen_Height - 500 Then
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_E_Val1_1_3_x(aa3, bb3) + 5 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_E_Val1_1_3_x(aa3, bb3) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_E_Val1_1_3_y(aa3, bb3) + 5 Then
@@ -394,7 +394,7 @@ Partial Public Class Form1
                     End If
                 Next bb3
                 For bb3 = 0 To 5
-                    If ch_Teki1_1_E_Val1_1_4_y(aa3, bb3) >= B480 - 500 Then
+                    If ch_Teki1_1_E_Val1_1_4_y(aa3, bb3) >= m_Screen_Height - 500 Then
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_E_Val1_1_4_x(aa3, bb3) + 5 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_E_Val1_1_4_x(aa3, bb3) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_E_Val1_1_4_y(aa3, bb3) + 5 Then
@@ -413,7 +413,7 @@ Partial Public Class Form1
             Dim bb5 As Integer
             For aa5 = 0 To ch_Teki1_1_MAX
                 For bb5 = 0 To 36
-                    If ch_Teki1_1_Val36_1_1_1_y(aa5, bb5) >= B480 - 500 Then
+                    If ch_Teki1_1_Val36_1_1_1_y(aa5, bb5) >= m_Screen_Height - 500 Then
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_Val36_1_1_1_x(aa5, bb5) + 5 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_Val36_1_1_1_x(aa5, bb5) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_Val36_1_1_1_y(aa5, bb5) + 5 Then
@@ -428,7 +428,7 @@ Partial Public Class Form1
                     ' The _2, _3 and _4 sets of the 37-entry groups are only tested for enemy
                     ' index 55.
                     If aa5 = 55 Then
-                        If ch_Teki1_1_Val36_1_1_2_y(aa5, bb5) >= B480 - 500 Then
+                        If ch_Teki1_1_Val36_1_1_2_y(aa5, bb5) >= m_Screen_Height - 500 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_Val36_1_1_2_x(aa5, bb5) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_Val36_1_1_2_x(aa5, bb5) + 5 Then
                                     If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_Val36_1_1_2_y(aa5, bb5) + 5 Then
@@ -440,7 +440,7 @@ Partial Public Class Form1
                                 End If
                             End If
                         End If
-                        If ch_Teki1_1_Val36_1_1_3_y(aa5, bb5) >= B480 - 500 Then
+                        If ch_Teki1_1_Val36_1_1_3_y(aa5, bb5) >= m_Screen_Height - 500 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_Val36_1_1_3_x(aa5, bb5) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_Val36_1_1_3_x(aa5, bb5) + 5 Then
                                     If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_Val36_1_1_3_y(aa5, bb5) + 5 Then
@@ -452,7 +452,7 @@ Partial Public Class Form1
                                 End If
                             End If
                         End If
-                        If ch_Teki1_1_Val36_1_1_4_y(aa5, bb5) >= B480 - 500 Then
+                        If ch_Teki1_1_Val36_1_1_4_y(aa5, bb5) >= m_Screen_Height - 500 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_Val36_1_1_4_x(aa5, bb5) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_Val36_1_1_4_x(aa5, bb5) + 5 Then
                                     If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_Val36_1_1_4_y(aa5, bb5) + 5 Then
@@ -467,7 +467,7 @@ Partial Public Class Form1
                     End If
                 Next bb5
                 For bb5 = 0 To 36
-                    If ch_Teki1_1_Val36_1_2_1_y(aa5, bb5) >= B480 - 500 Then
+                    If ch_Teki1_1_Val36_1_2_1_y(aa5, bb5) >= m_Screen_Height - 500 Then
                         If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_Val36_1_2_1_x(aa5, bb5) + 5 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_Val36_1_2_1_x(aa5, bb5) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_Val36_1_2_1_y(aa5, bb5) + 5 Then
@@ -480,7 +480,7 @@ Partial Public Class Form1
                         End If
                     End If
                     If aa5 = 55 Then
-                        If ch_Teki1_1_Val36_1_2_2_y(aa5, bb5) >= B480 - 500 Then
+                        If ch_Teki1_1_Val36_1_2_2_y(aa5, bb5) >= m_Screen_Height - 500 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_Val36_1_2_2_x(aa5, bb5) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_Val36_1_2_2_x(aa5, bb5) + 5 Then
                                     If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_Val36_1_2_2_y(aa5, bb5) + 5 Then
@@ -492,7 +492,7 @@ Partial Public Class Form1
                                 End If
                             End If
                         End If
-                        If ch_Teki1_1_Val36_1_2_3_y(aa5, bb5) >= B480 - 500 Then
+                        If ch_Teki1_1_Val36_1_2_3_y(aa5, bb5) >= m_Screen_Height - 500 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_Val36_1_2_3_x(aa5, bb5) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_Val36_1_2_3_x(aa5, bb5) + 5 Then
                                     If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_Val36_1_2_3_y(aa5, bb5) + 5 Then
@@ -504,7 +504,7 @@ Partial Public Class Form1
                                 End If
                             End If
                         End If
-                        If ch_Teki1_1_Val36_1_2_4_y(aa5, bb5) >= B480 - 500 Then
+                        If ch_Teki1_1_Val36_1_2_4_y(aa5, bb5) >= m_Screen_Height - 500 Then
                             If ch_Jiki1_1_Shot1_1_Px(aaa) + 30 >= ch_Teki1_1_Val36_1_2_4_x(aa5, bb5) + 5 Then
                                 If ch_Jiki1_1_Shot1_1_Px(aaa) <= ch_Teki1_1_Val36_1_2_4_x(aa5, bb5) + 5 Then
                                     If ch_Jiki1_1_Shot1_1_Py(aaa) + 30 >= ch_Teki1_1_Val36_1_2_4_y(aa5, bb5) + 5 Then

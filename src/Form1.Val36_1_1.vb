@@ -91,7 +91,7 @@ Partial Public Class Form1
 
                 End If
                 '[判定]
-                If ch_Teki1_1_Val36_1_1_1_x(i, k) <= -30 Or ch_Teki1_1_Val36_1_1_1_x(i, k) >= B270 + 30 Or ch_Teki1_1_Val36_1_1_1_y(i, k) <= -30 Or ch_Teki1_1_Val36_1_1_1_y(i, k) >= B480 + 30 Then
+                If ch_Teki1_1_Val36_1_1_1_x(i, k) <= -30 Or ch_Teki1_1_Val36_1_1_1_x(i, k) >= m_Screen_Width + 30 Or ch_Teki1_1_Val36_1_1_1_y(i, k) <= -30 Or ch_Teki1_1_Val36_1_1_1_y(i, k) >= m_Screen_Height + 30 Then
                     ' Parking far on the negative side keeps x below 0, which the hit test below
                     ' skips.
                     ch_Teki1_1_Val36_1_1_1_x(i, k) = -2550
@@ -224,7 +224,7 @@ Partial Public Class Form1
 
                 End If
                 '[判定]
-                If ch_Teki1_1_Val36_1_1_2_x(i, k) <= -30 Or ch_Teki1_1_Val36_1_1_2_x(i, k) >= B270 + 30 Or ch_Teki1_1_Val36_1_1_2_y(i, k) <= -30 Or ch_Teki1_1_Val36_1_1_2_y(i, k) >= B480 + 30 Then
+                If ch_Teki1_1_Val36_1_1_2_x(i, k) <= -30 Or ch_Teki1_1_Val36_1_1_2_x(i, k) >= m_Screen_Width + 30 Or ch_Teki1_1_Val36_1_1_2_y(i, k) <= -30 Or ch_Teki1_1_Val36_1_1_2_y(i, k) >= m_Screen_Height + 30 Then
                     ch_Teki1_1_Val36_1_1_2_x(i, k) = -2550
                     ch_Teki1_1_Val36_1_1_2_y(i, k) = -3550
                     ch_Teki1_1_Val36_1_1_2_dx(i, k) = 0

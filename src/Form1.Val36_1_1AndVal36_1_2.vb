@@ -42,10 +42,10 @@ Partial Public Class Form1
                         ch_Teki1_1_Val36_1_1_3_y(i2, i) = ch_Teki1_1_Val36_1_1_3_y(i2, i) + CInt(ch_Teki1_1_Val36_1_1_3_dy(i2, i) * Math.Sin((Math.PI * 2 / 3 * 2) + 10 * i * Math.PI / 180))
                     End If
                 End If
-                ' The bullet is cleared once it is 30 pixels past any edge of the 0..B270 by
-                ' 0..B480 area. If B270 or B480 is still 0, nearly every bullet is cleared at
+                ' The bullet is cleared once it is 30 pixels past any edge of the 0..m_Screen_Width by
+                ' 0..m_Screen_Height area. If m_Screen_Width or m_Screen_Height is still 0, nearly every bullet is cleared at
                 ' once.
-                If ch_Teki1_1_Val36_1_1_3_x(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_3_x(i2, i) >= B270 + 30 Or ch_Teki1_1_Val36_1_1_3_y(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_3_y(i2, i) >= B480 + 30 Then
+                If ch_Teki1_1_Val36_1_1_3_x(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_3_x(i2, i) >= m_Screen_Width + 30 Or ch_Teki1_1_Val36_1_1_3_y(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_3_y(i2, i) >= m_Screen_Height + 30 Then
                     ' The park spot lies outside the bounds, so a parked slot is parked again on
                     ' every call. Being negative, it also fails the x > 0 hit test.
                     ch_Teki1_1_Val36_1_1_3_x(i2, i) = -2550
@@ -241,7 +241,7 @@ Partial Public Class Form1
 				End If 
 				' Same clear rule as the first ring: 30 pixels past the edges, then parked outside
 				' the bounds.
-				If ch_Teki1_1_Val36_1_1_4_x(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_4_x(i2, i) >= B270 + 30 Or ch_Teki1_1_Val36_1_1_4_y(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_4_y(i2, i) >= B480 + 30 Then 
+				If ch_Teki1_1_Val36_1_1_4_x(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_4_x(i2, i) >= m_Screen_Width + 30 Or ch_Teki1_1_Val36_1_1_4_y(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_4_y(i2, i) >= m_Screen_Height + 30 Then 
 					ch_Teki1_1_Val36_1_1_4_x(i2, i) = -2550
 					ch_Teki1_1_Val36_1_1_4_y(i2, i) = -3550
 					ch_Teki1_1_Val36_1_1_4_dx(i2, i) = 0
@@ -416,7 +416,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Val36_1_2_1_y(i2, i) = ch_Teki1_1_Val36_1_2_1_y(i2, i) - CInt(ch_Teki1_1_Val36_1_2_1_dy(i2, i) * Math.Sin(Math.PI + 10 * i * Math.PI / 180))
                     End If
                 End If
-                If ch_Teki1_1_Val36_1_2_1_x(i2, i) <= -30 Or ch_Teki1_1_Val36_1_2_1_x(i2, i) >= B270 + 30 Or ch_Teki1_1_Val36_1_2_1_y(i2, i) <= -30 Or ch_Teki1_1_Val36_1_2_1_y(i2, i) >= B480 + 30 Then
+                If ch_Teki1_1_Val36_1_2_1_x(i2, i) <= -30 Or ch_Teki1_1_Val36_1_2_1_x(i2, i) >= m_Screen_Width + 30 Or ch_Teki1_1_Val36_1_2_1_y(i2, i) <= -30 Or ch_Teki1_1_Val36_1_2_1_y(i2, i) >= m_Screen_Height + 30 Then
                     ch_Teki1_1_Val36_1_2_1_x(i2, i) = -2550
                     ch_Teki1_1_Val36_1_2_1_y(i2, i) = -3550
                     ch_Teki1_1_Val36_1_2_1_dx(i2, i) = 0

@@ -95,7 +95,7 @@ Partial Public Class Form1
                 ' Runs for inactive slots too. Their parked coordinates are below -30, so they are
                 ' parked again each call. Parking happens before the hit test, so a bullet that
                 ' leaves the field cannot hit the ship in the same call.
-                If ch_Teki1_1_Val36_1_2_2_x(n, m) <= -30 Or ch_Teki1_1_Val36_1_2_2_x(n, m) >= B270 + 30 Or ch_Teki1_1_Val36_1_2_2_y(n, m) <= -30 Or ch_Teki1_1_Val36_1_2_2_y(n, m) >= B480 + 30 Then
+                If ch_Teki1_1_Val36_1_2_2_x(n, m) <= -30 Or ch_Teki1_1_Val36_1_2_2_x(n, m) >= m_Screen_Width + 30 Or ch_Teki1_1_Val36_1_2_2_y(n, m) <= -30 Or ch_Teki1_1_Val36_1_2_2_y(n, m) >= m_Screen_Height + 30 Then
                     ' The parked x is negative, which also keeps the x > 0 hit gate false.
                     ch_Teki1_1_Val36_1_2_2_x(n, m) = -2550
                     ch_Teki1_1_Val36_1_2_2_y(n, m) = -3550
@@ -229,7 +229,7 @@ Partial Public Class Form1
 
                 ' Same parking rule as the first ring. It runs before the hit test, for the same
                 ' reason.
-                If ch_Teki1_1_Val36_1_2_3_x(n, m) <= -30 Or ch_Teki1_1_Val36_1_2_3_x(n, m) >= B270 + 30 Or ch_Teki1_1_Val36_1_2_3_y(n, m) <= -30 Or ch_Teki1_1_Val36_1_2_3_y(n, m) >= B480 + 30 Then
+                If ch_Teki1_1_Val36_1_2_3_x(n, m) <= -30 Or ch_Teki1_1_Val36_1_2_3_x(n, m) >= m_Screen_Width + 30 Or ch_Teki1_1_Val36_1_2_3_y(n, m) <= -30 Or ch_Teki1_1_Val36_1_2_3_y(n, m) >= m_Screen_Height + 30 Then
                     ch_Teki1_1_Val36_1_2_3_x(n, m) = -2550
                     ch_Teki1_1_Val36_1_2_3_y(n, m) = -3550
                     ch_Teki1_1_Val36_1_2_3_dx(n, m) = 0

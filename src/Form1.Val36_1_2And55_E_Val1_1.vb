@@ -38,10 +38,10 @@ Partial Public Class Form1
                     End If
                 End If
 
-                ' Runs for inactive slots too. Anything 30 or more units past the 0..B270 by
-                ' 0..B480 area is parked.
-                If ch_Teki1_1_Val36_1_2_4_x(i, j) <= -30 Or ch_Teki1_1_Val36_1_2_4_x(i, j) >= B270 + 30 Or _
-                   ch_Teki1_1_Val36_1_2_4_y(i, j) <= -30 Or ch_Teki1_1_Val36_1_2_4_y(i, j) >= B480 + 30 Then
+                ' Runs for inactive slots too. Anything 30 or more units past the 0..m_Screen_Width by
+                ' 0..m_Screen_Height area is parked.
+                If ch_Teki1_1_Val36_1_2_4_x(i, j) <= -30 Or ch_Teki1_1_Val36_1_2_4_x(i, j) >= m_Screen_Width + 30 Or _
+                   ch_Teki1_1_Val36_1_2_4_y(i, j) <= -30 Or ch_Teki1_1_Val36_1_2_4_y(i, j) >= m_Screen_Height + 30 Then
 					' The parked spot has a negative x, so the x > 0 guard below skips it. Because
 					' parking comes before the hit test, a bullet that leaves the field this step
 					' cannot hit the ship.
@@ -177,10 +177,10 @@ Partial Public Class Form1
 
 			' Uses a 30-unit margin on x and 60 on y. The parked spot of -5550 keeps a dead bullet
 			' out of the x > 0 hit test.
-			If ch_Teki1_1_55_E_Val1_1_0_x(i) <= -30 Or ch_Teki1_1_55_E_Val1_1_0_x(i) >= B270 + 30 Or _
-			   ch_Teki1_1_55_E_Val1_1_0_y(i) <= -60 Or ch_Teki1_1_55_E_Val1_1_0_y(i) >= B480 + 60 Then
-				ch_Teki1_1_55_E_Val1_1_0_x(i) = -5550
-				ch_Teki1_1_55_E_Val1_1_0_y(i) = -5550
+			If ch_Teki1_1_55_E_Val1_1_0_x(i) <= -30 Or ch_Teki1_1_55_E_Val1_1_0_x(i) >= m_Screen_Width + 30 Or _
+			   ch_Teki1_1_55_E_Val1_1_0_y(i) <= -60 Or ch_Teki1_1_55_E_Val1_1_0_y(i) >= m_Screen_Height + 60 Then
+				ch_Teki1_1_55_E_Val1_1_0_x(i) = Er5550
+				ch_Teki1_1_55_E_Val1_1_0_y(i) = Er5550
 				ch_Teki1_1_55_E_Val1_1_0_dx(i) = 0
 				ch_Teki1_1_55_E_Val1_1_0_dy(i) = 0
 				ch_Teki1_1_55_E_Val1_1_0_active(i) = 0
@@ -284,10 +284,10 @@ Partial Public Class Form1
 				ch_Teki1_1_55_E_Val1_1_1_y(i) = ch_Teki1_1_55_E_Val1_1_1_y(i) + CInt(ch_Teki1_1_55_E_Val1_1_1_dy(i) * Math.Sin(Math.PI - Math.PI / 18 + ch_Teki1_1_55_E_Val1_1_1_dr(i)))
 			End If
 
-			If ch_Teki1_1_55_E_Val1_1_1_x(i) <= -30 Or ch_Teki1_1_55_E_Val1_1_1_x(i) >= B270 + 30 Or _
-			   ch_Teki1_1_55_E_Val1_1_1_y(i) <= -60 Or ch_Teki1_1_55_E_Val1_1_1_y(i) >= B480 + 60 Then
-				ch_Teki1_1_55_E_Val1_1_1_x(i) = -5550
-				ch_Teki1_1_55_E_Val1_1_1_y(i) = -5550
+			If ch_Teki1_1_55_E_Val1_1_1_x(i) <= -30 Or ch_Teki1_1_55_E_Val1_1_1_x(i) >= m_Screen_Width + 30 Or _
+			   ch_Teki1_1_55_E_Val1_1_1_y(i) <= -60 Or ch_Teki1_1_55_E_Val1_1_1_y(i) >= m_Screen_Height + 60 Then
+				ch_Teki1_1_55_E_Val1_1_1_x(i) = Er5550
+				ch_Teki1_1_55_E_Val1_1_1_y(i) = Er5550
 				ch_Teki1_1_55_E_Val1_1_1_dx(i) = 0
 				ch_Teki1_1_55_E_Val1_1_1_dy(i) = 0
 				ch_Teki1_1_55_E_Val1_1_1_active(i) = 0
@@ -390,10 +390,10 @@ Partial Public Class Form1
 				ch_Teki1_1_55_E_Val1_1_2_y(i) = ch_Teki1_1_55_E_Val1_1_2_y(i) + CInt(ch_Teki1_1_55_E_Val1_1_2_dy(i) * Math.Sin(Math.PI + Math.PI / 18 + ch_Teki1_1_55_E_Val1_1_2_dr(i)))
 			End If
 
-			If ch_Teki1_1_55_E_Val1_1_2_x(i) <= -30 Or ch_Teki1_1_55_E_Val1_1_2_x(i) >= B270 + 30 Or _
-			   ch_Teki1_1_55_E_Val1_1_2_y(i) <= -60 Or ch_Teki1_1_55_E_Val1_1_2_y(i) >= B480 + 60 Then
-				ch_Teki1_1_55_E_Val1_1_2_x(i) = -5550
-				ch_Teki1_1_55_E_Val1_1_2_y(i) = -5550
+			If ch_Teki1_1_55_E_Val1_1_2_x(i) <= -30 Or ch_Teki1_1_55_E_Val1_1_2_x(i) >= m_Screen_Width + 30 Or _
+			   ch_Teki1_1_55_E_Val1_1_2_y(i) <= -60 Or ch_Teki1_1_55_E_Val1_1_2_y(i) >= m_Screen_Height + 60 Then
+				ch_Teki1_1_55_E_Val1_1_2_x(i) = Er5550
+				ch_Teki1_1_55_E_Val1_1_2_y(i) = Er5550
 				ch_Teki1_1_55_E_Val1_1_2_dx(i) = 0
 				ch_Teki1_1_55_E_Val1_1_2_dy(i) = 0
 				ch_Teki1_1_55_E_Val1_1_2_active(i) = 0
@@ -495,10 +495,10 @@ Partial Public Class Form1
 				ch_Teki1_1_55_E_Val1_1_3_y(i) = ch_Teki1_1_55_E_Val1_1_3_y(i) + CInt(ch_Teki1_1_55_E_Val1_1_3_dy(i) * Math.Sin(Math.PI - Math.PI / 9 + ch_Teki1_1_55_E_Val1_1_3_dr(i)))
 			End If
 
-			If ch_Teki1_1_55_E_Val1_1_3_x(i) <= -30 Or ch_Teki1_1_55_E_Val1_1_3_x(i) >= B270 + 30 Or _
-			   ch_Teki1_1_55_E_Val1_1_3_y(i) <= -60 Or ch_Teki1_1_55_E_Val1_1_3_y(i) >= B480 + 60 Then
-				ch_Teki1_1_55_E_Val1_1_3_x(i) = -5550
-				ch_Teki1_1_55_E_Val1_1_3_y(i) = -5550
+			If ch_Teki1_1_55_E_Val1_1_3_x(i) <= -30 Or ch_Teki1_1_55_E_Val1_1_3_x(i) >= m_Screen_Width + 30 Or _
+			   ch_Teki1_1_55_E_Val1_1_3_y(i) <= -60 Or ch_Teki1_1_55_E_Val1_1_3_y(i) >= m_Screen_Height + 60 Then
+				ch_Teki1_1_55_E_Val1_1_3_x(i) = Er5550
+				ch_Teki1_1_55_E_Val1_1_3_y(i) = Er5550
 				ch_Teki1_1_55_E_Val1_1_3_dx(i) = 0
 				ch_Teki1_1_55_E_Val1_1_3_dy(i) = 0
 				ch_Teki1_1_55_E_Val1_1_3_active(i) = 0
