@@ -34,8 +34,8 @@ Partial Public Class Form1
                 ' bullet, so 180 degrees would head straight at the player and 200 turns the
                 ' bullet 20 degrees off that line. CInt rounds each step: speed 14 at exactly 180
                 ' degrees with dr 0 moves x by -14 and y by 0.
-                ch_Teki1_1_55_E_Val1_1_4_x(j) += CInt(ch_Teki1_1_55_E_Val1_1_4_dx(j) * Math.Cos(Math.PI / 180 * 200 + CDbl(ch_Teki1_1_55_E_Val1_1_4_dr(j))))
-                ch_Teki1_1_55_E_Val1_1_4_y(j) += CInt(ch_Teki1_1_55_E_Val1_1_4_dy(j) * Math.Sin(Math.PI / 180 * 200 + CDbl(ch_Teki1_1_55_E_Val1_1_4_dr(j))))
+                ch_Teki1_1_55_E_Val1_1_4_x(j) += CInt(ch_Teki1_1_55_E_Val1_1_4_dx(j) * Math.Cos(Math.PI / 180 * 200 + ch_Teki1_1_55_E_Val1_1_4_dr(j)))
+                ch_Teki1_1_55_E_Val1_1_4_y(j) += CInt(ch_Teki1_1_55_E_Val1_1_4_dy(j) * Math.Sin(Math.PI / 180 * 200 + ch_Teki1_1_55_E_Val1_1_4_dr(j)))
             End If
 
             ' This runs for inactive slots too. A bullet is retired once it is 30 past 0 or m_Screen_Width
@@ -138,8 +138,8 @@ Partial Public Class Form1
         For j = 0 To 6
             If ch_Teki1_1_55_E_Val1_2_0_active(j) = 1 Then
                 ' Offset 180 degrees: this set flies straight at where the player was at launch.
-                ch_Teki1_1_55_E_Val1_2_0_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_0_dx(j) * Math.Cos(Math.PI / 180 * 180 + CDbl(ch_Teki1_1_55_E_Val1_2_0_dr(j))))
-                ch_Teki1_1_55_E_Val1_2_0_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_0_dy(j) * Math.Sin(Math.PI / 180 * 180 + CDbl(ch_Teki1_1_55_E_Val1_2_0_dr(j))))
+                ch_Teki1_1_55_E_Val1_2_0_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_0_dx(j) * Math.Cos(Math.PI / 180 * 180 + ch_Teki1_1_55_E_Val1_2_0_dr(j)))
+                ch_Teki1_1_55_E_Val1_2_0_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_0_dy(j) * Math.Sin(Math.PI / 180 * 180 + ch_Teki1_1_55_E_Val1_2_0_dr(j)))
             End If
 
             ' Same bounds and parking rule as MoveTeki1_1_55_E_Val1_1_4. A parked slot is
@@ -222,8 +222,8 @@ Partial Public Class Form1
             If ch_Teki1_1_55_E_Val1_2_1_active(j) = 1 Then
                 ' Offset 170 degrees turns this set 10 degrees off the aimed line, mirroring the
                 ' 190 set.
-                ch_Teki1_1_55_E_Val1_2_1_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_1_dx(j) * Math.Cos(Math.PI / 180 * 170 + CDbl(ch_Teki1_1_55_E_Val1_2_1_dr(j))))
-                ch_Teki1_1_55_E_Val1_2_1_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_1_dy(j) * Math.Sin(Math.PI / 180 * 170 + CDbl(ch_Teki1_1_55_E_Val1_2_1_dr(j))))
+                ch_Teki1_1_55_E_Val1_2_1_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_1_dx(j) * Math.Cos(Math.PI / 180 * 170 + ch_Teki1_1_55_E_Val1_2_1_dr(j)))
+                ch_Teki1_1_55_E_Val1_2_1_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_1_dy(j) * Math.Sin(Math.PI / 180 * 170 + ch_Teki1_1_55_E_Val1_2_1_dr(j)))
             End If
 
             If ch_Teki1_1_55_E_Val1_2_1_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_1_x(j) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_2_1_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_1_y(j) >= m_Screen_Height + 60 Then
@@ -301,8 +301,8 @@ Partial Public Class Form1
         For j = 0 To 6
             If ch_Teki1_1_55_E_Val1_2_2_active(j) = 1 Then
                 ' Offset 190 degrees: 10 degrees off the aimed line, opposite to the 170 set.
-                ch_Teki1_1_55_E_Val1_2_2_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_2_dx(j) * Math.Cos(Math.PI / 180 * 190 + CDbl(ch_Teki1_1_55_E_Val1_2_2_dr(j))))
-                ch_Teki1_1_55_E_Val1_2_2_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_2_dy(j) * Math.Sin(Math.PI / 180 * 190 + CDbl(ch_Teki1_1_55_E_Val1_2_2_dr(j))))
+                ch_Teki1_1_55_E_Val1_2_2_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_2_dx(j) * Math.Cos(Math.PI / 180 * 190 + ch_Teki1_1_55_E_Val1_2_2_dr(j)))
+                ch_Teki1_1_55_E_Val1_2_2_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_2_dy(j) * Math.Sin(Math.PI / 180 * 190 + ch_Teki1_1_55_E_Val1_2_2_dr(j)))
             End If
 
             If ch_Teki1_1_55_E_Val1_2_2_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_2_x(j) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_2_2_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_2_y(j) >= m_Screen_Height + 60 Then
@@ -382,8 +382,8 @@ Partial Public Class Form1
                 ' Offset 160 degrees: 20 degrees off the aimed line, opposite to the 200 set of
                 ' MoveTeki1_1_55_E_Val1_1_4. Together the offsets 160, 170, 180, 190 and 200 form
                 ' a five-way fan.
-                ch_Teki1_1_55_E_Val1_2_3_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_3_dx(j) * Math.Cos(Math.PI / 180 * 160 + CDbl(ch_Teki1_1_55_E_Val1_2_3_dr(j))))
-                ch_Teki1_1_55_E_Val1_2_3_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_3_dy(j) * Math.Sin(Math.PI / 180 * 160 + CDbl(ch_Teki1_1_55_E_Val1_2_3_dr(j))))
+                ch_Teki1_1_55_E_Val1_2_3_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_3_dx(j) * Math.Cos(Math.PI / 180 * 160 + ch_Teki1_1_55_E_Val1_2_3_dr(j)))
+                ch_Teki1_1_55_E_Val1_2_3_y(j) += CInt(ch_Teki1_1_55_E_Val1_2_3_dy(j) * Math.Sin(Math.PI / 180 * 160 + ch_Teki1_1_55_E_Val1_2_3_dr(j)))
             End If
 
             If ch_Teki1_1_55_E_Val1_2_3_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_2_3_x(j) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_2_3_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_2_3_y(j) >= m_Screen_Height + 60 Then
