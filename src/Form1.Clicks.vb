@@ -254,16 +254,16 @@ Partial Public Class Form1
         ' Counting before the checks means the first double-click after start lands on 1, so
         ' layout 0 is only reached after the reset to -1 at 5; from start the order is 1, 2, 3, 4,
         ' 5 (no change), 0, 1 and so on.
-        igs1_1 += 1
+        Layout_No += 1
 
-        If igs1_1 = 0 Then
+        If Layout_No = 0 Then
 
             Me.Size = New Size(566, 740)
             PicOnScreen1.Location = New Size(0, 0)
             PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
 
-        If igs1_1 = 1 Then
+        If Layout_No = 1 Then
             Me.Location = New Size(0, 0)
             Me.Size = New Size(WG1366, HG768)
             ' Centres the picture on the 1366 by 768 window: (1366 - 550) / 2 = 408 and (768 -
@@ -272,7 +272,7 @@ Partial Public Class Form1
             PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
         '--------------------
-        If igs1_1 = 2 Then
+        If Layout_No = 2 Then
             Me.Location = New Size(0, 0)
             Me.Size = New Size(WG1366, HG768)
             ' The rotated layout swaps width and height and centres the same way: (1366 - 720) / 2
@@ -281,14 +281,14 @@ Partial Public Class Form1
             PicOnScreen1.Size = New Size(m_Screen_Height, m_Screen_Width)
         End If
         '---------------------
-        If igs1_1 = 3 Then
+        If Layout_No = 3 Then
             Me.Location = New Size(0, 0)
             Me.Size = New Size(WG1366, HG768)
             PicOnScreen1.Location = New Size(408, 24)
             PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
         '---------------------
-        If igs1_1 = 4 Then
+        If Layout_No = 4 Then
 
             ' The windowed layouts never set Location, so the window keeps the top-left spot the
             ' full-screen layouts gave it; 566 by 740 is the 550 by 720 picture plus 16 by 20 for
@@ -298,28 +298,28 @@ Partial Public Class Form1
             PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
         '-----------------
-        If igs1_1 >= 5 Then igs1_1 = -1
+        If Layout_No >= 5 Then Layout_No = -1
     End Sub
 
     '-----------------------------------------
     Private Sub Form1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Click
         ' Four-click cycle: no border, border, no border, then a click that changes nothing and
         ' resets the count, so the border stays off across two clicks in a row.
-        iwfs1_1 += 1
+        Border_No += 1
 
-        If iwfs1_1 = 1 Then
+        If Border_No = 1 Then
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         End If
         '-------------------
-        If iwfs1_1 = 2 Then
+        If Border_No = 2 Then
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
         End If
         '------------------------
-        If iwfs1_1 = 3 Then
+        If Border_No = 3 Then
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         End If
         '-------------------
-        If iwfs1_1 >= 4 Then iwfs1_1 = 0
+        If Border_No >= 4 Then Border_No = 0
     End Sub
     '----------------------------------------------
 

@@ -6,8 +6,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Composes one m_Screen_Width x m_Screen_Height frame from the sprites in the hidden picture
-    ''' boxes, back to front, and shows it in PicOnScreen1, turned 90 degrees clockwise in the rotated layout (igs1_1 =
-    ''' 2). Things are drawn only while their Active flag is 1. It also runs the explosions: a hit
+    ''' boxes, back to front, and shows it in PicOnScreen1, turned 90 degrees clockwise in the
+    ''' rotated layout (Layout_No = 2). Things are drawn only while their Active flag is 1. It also runs the explosions: a hit
     ''' enemy is removed after 20 frames and counted, a shot-down bullet bursts for 6 frames and
     ''' is parked, and the ship's explosion plays once and clears.
     ''' </summary>
@@ -41,7 +41,7 @@ Partial Public Class Form1
             Next
 
             ' A hit enemy shows explosion frame BonBon_Cnt \ 2; after 20 frames it is parked the
-            ' way MoveTeki1_1 parks an enemy and counted as a kill. The D2_1D pulse changes the
+            ' way MoveTeki1_1 parks an enemy and counted as a kill. The enemy pulse (Pulse_On) changes the
             ' size of the others about their centre.
             For i = 0 To ch_Teki1_1_MAX
                 If ch_Teki1_1_Active(i) = 1 Then
@@ -57,7 +57,7 @@ Partial Public Class Form1
                             m_Gekituisuu += 1
                         End If
                     Else
-                        DrawPicSized(g, Pic("picTeki1_" & (i Mod 30 + 1)), ch_Teki1_1_Px(i), ch_Teki1_1_Py(i), D2_1D * (ch_Teki1_1_Sx1_1(i) - ch_Teki1_1_Sx1_2(i)) \ 2, D2_1D * (ch_Teki1_1_Sy1_1(i) - ch_Teki1_1_Sy1_2(i)) \ 2)
+                        DrawPicSized(g, Pic("picTeki1_" & (i Mod 30 + 1)), ch_Teki1_1_Px(i), ch_Teki1_1_Py(i), Pulse_On * (ch_Teki1_1_Sx1_1(i) - ch_Teki1_1_Sx1_2(i)) \ 2, Pulse_On * (ch_Teki1_1_Sy1_1(i) - ch_Teki1_1_Sy1_2(i)) \ 2)
                     End If
                 End If
             Next
@@ -167,7 +167,7 @@ Partial Public Class Form1
         End If
 
         g.Dispose()
-        If igs1_1 = 2 Then bmp.RotateFlip(RotateFlipType.Rotate90FlipNone)
+        If Layout_No = 2 Then bmp.RotateFlip(RotateFlipType.Rotate90FlipNone)
         Dim old As Image = PicOnScreen1.Image
         PicOnScreen1.Image = bmp
         If old IsNot Nothing Then old.Dispose()

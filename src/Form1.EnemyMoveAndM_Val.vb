@@ -23,7 +23,7 @@ Partial Public Class Form1
 			If ch_Teki1_1_BkfCt1_1(ti1_1) >= 20 Then
 				ch_Teki1_1_BkfCt1_1(ti1_1) = 0
 			End If
-			If D2_1D = 1 Then
+			If Pulse_On = 1 Then
 				' 40-frame size pulse. Sx1_1 and Sy1_1 grow by 2 for frames 1-10, shrink for 11-30
 				' and grow for 31-40. They swing 20 either side of the start and return to it,
 				' while the *_2 values move the opposite way.

@@ -1,11 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' VB runs the field initializers after the implicit base constructor call and before the rest
-    ''' of New. So every array and starting value below already exists when InitializeComponent
-    ''' runs, and when any handler it wires up fires.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -19,19 +14,12 @@ Partial Public Class Form1
     Dim m_Laser_On As Integer = 1
     Dim m_Laser_On_No As Integer = 1
 
-    ''' <summary>
-    ''' m_GameTime and the counters down to m_HiScore are Integer. VB checks Integer arithmetic by
-    ''' default, so going past 2,147,483,647 throws OverflowException instead of wrapping.
-    ''' </summary>
     Dim m_GameTime As Integer = 0
     Dim m_Score As Integer = 0
     Dim m_Gekituisuu As Integer = 0
     Dim m_Itemusuu As Integer = 0
     Dim m_CoinItemusuu As Integer = 0
     Dim m_Totalsuu As Integer = 0
-    ''' <summary>
-    ''' Like every field here, m_HiScore starts at 0 for each new Form1 instance.
-    ''' </summary>
     Dim m_HiScore As Integer = 0
 
     Dim WG1366 As Integer = 1366
@@ -41,16 +29,13 @@ Partial Public Class Form1
     Dim m_Screen_Height As Integer = 720
 
 
-    ''' <summary>
-    ''' igs1_1 starts at -1, below the lowest index of every array in this class.
-    ''' </summary>
-    Public igs1_1 As Integer = -1
+    Public Layout_No As Integer = -1
 
     Public igs_max1_1 As Integer = 0
-    Public iwfs1_1 As Integer = 0
+    Public Border_No As Integer = 0
 
 
-    Public D2_1D As Integer = 1
+    Public Pulse_On As Integer = 1
 
     Public Click_Shot_No As Integer = 0
 
@@ -67,11 +52,6 @@ Partial Public Class Form1
     Public ch_Jiki1_1_Bkf1_1_Dy(ch_Jiki1_1_Bkf1_1_MAX) As Integer
     Public ch_Jiki1_1_Bkf1_1_Active(ch_Jiki1_1_Bkf1_1_MAX) As Integer
 
-    ''' <summary>
-    ''' Each shot array has upper bound 9, so it holds 10 slots, indexed from 0. A loop
-    ''' that runs up to 10 steps one past the end and throws IndexOutOfRangeException. Px, Py, Dx, Dy, Active,
-    ''' Acnt, Stf and Stb share that index, so their bounds have to stay equal.
-    ''' </summary>
     Public ch_Jiki1_1_Shot1_1_Px(9) As Integer
     Public ch_Jiki1_1_Shot1_1_Py(9) As Integer
     Public ch_Jiki1_1_Shot1_1_Dx(9) As Integer
@@ -217,11 +197,6 @@ Partial Public Class Form1
     'M_Val1_1
 
     Public ch_Teki1_1_M_Val1_1_0_x(125, 4) As Integer
-    ''' <summary>
-    ''' In this set x, y, dx and dy are Integer, but dr is Double. CInt rounds halves to the nearest
-    ''' even number, so 2.5 becomes 2 and 3.5 becomes 4 when a Double result is stored back into a
-    ''' position.
-    ''' </summary>
     Public ch_Teki1_1_M_Val1_1_0_y(125, 4) As Integer
     Public ch_Teki1_1_M_Val1_1_0_dx(125, 4) As Integer
     Public ch_Teki1_1_M_Val1_1_0_dy(125, 4) As Integer
@@ -349,11 +324,6 @@ Partial Public Class Form1
     Public ch_Teki1_1_E_Val1_1_4_active(125, 5) As Integer
     Public ch_Teki1_1_E_Val1_1_4_cnt(125) As Integer
 
-    ''' <summary>
-    ''' Each Val36 array is 126 by 37 Integers, which is 4,662 values or 18,648 bytes. The eight
-    ''' sets of eight such arrays come to about 1.19 MB, allocated with every Form1. Index 36 is
-    ''' valid in the second dimension.
-    ''' </summary>
     Public ch_Teki1_1_Val36_1_1_1_x(125, 36) As Integer
     Public ch_Teki1_1_Val36_1_1_1_y(125, 36) As Integer
     Public ch_Teki1_1_Val36_1_1_1_dx(125, 36) As Integer

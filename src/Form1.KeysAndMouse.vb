@@ -13,10 +13,10 @@ Partial Public Class Form1
     Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Up
-                ' When igs1_1 is 2 the axes are swapped: Up/Down drive Dx and the Sx/Sy tilt, and
+                ' When Layout_No is 2 the axes are swapped: Up/Down drive Dx and the Sx/Sy tilt, and
                 ' Left/Right drive Dy with no tilt. This matches the rotated mouse mapping in
                 ' PicOnScreen1_MouseMove.
-                If igs1_1 = 2 Then
+                If Layout_No = 2 Then
                     ch_Jiki1_1_Dx = -8
                     ' Growth stops once the value passes the cap, not at it. From 0, Sx goes 4, 8,
                     ' 12 and stops at 12 (12 > 10); Sy goes 5, 10, 15, 20 and stops at 20 (20 >
@@ -27,7 +27,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Dy = -8
                 End If
             Case Keys.Down
-                If igs1_1 = 2 Then
+                If Layout_No = 2 Then
                     ch_Jiki1_1_Dx = 8
                     If ch_Jiki1_1_Sx1_1 >= 0 And ch_Jiki1_1_Sx1_1 <= 10 Then ch_Jiki1_1_Sx1_1 += 4
                     If ch_Jiki1_1_Sy1_1 >= 0 And ch_Jiki1_1_Sy1_1 <= 16 Then ch_Jiki1_1_Sy1_1 += 5
@@ -35,7 +35,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Dy = 8
                 End If
             Case Keys.Left
-                If igs1_1 = 2 Then
+                If Layout_No = 2 Then
                     ch_Jiki1_1_Dy = 8
                 Else
                     ch_Jiki1_1_Dx = -8
@@ -43,7 +43,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Sy1_2 >= 0 And ch_Jiki1_1_Sy1_2 <= 16 Then ch_Jiki1_1_Sy1_2 += 5
                 End If
             Case Keys.Right
-                If igs1_1 = 2 Then
+                If Layout_No = 2 Then
                     ch_Jiki1_1_Dy = -8
                 Else
                     ch_Jiki1_1_Dx = 8
@@ -230,10 +230,10 @@ Partial Public Class Form1
             Case Keys.X
                 m_Jiki_No = 2
             Case Keys.Q
-                ' Q and W latch D2_1D to 1 or 0.
-                D2_1D = 1
+                ' Q and W latch Pulse_On to 1 or 0.
+                Pulse_On = 1
             Case Keys.W
-                D2_1D = 0
+                Pulse_On = 0
             Case Keys.E
                 ' E and R switch lock-on between 1 and 0. T, Y and U pick lock-on mode 1 to 3.
                 m_Lock_On = 1
@@ -297,7 +297,7 @@ Partial Public Class Form1
     Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
             Case Keys.Up
-                If igs1_1 = 2 Then
+                If Layout_No = 2 Then
                     ' Releasing one direction zeroes the step even if the opposite key is still
                     ' held. Movement resumes only when that key auto-repeats.
                     ch_Jiki1_1_Dx = 0
@@ -309,7 +309,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Dy = 0
                 End If
             Case Keys.Down
-                If igs1_1 = 2 Then
+                If Layout_No = 2 Then
                     ch_Jiki1_1_Dx = 0
                     ch_Jiki1_1_Sx1_1 = -1 : If ch_Jiki1_1_Sx1_1 <= 0 Then ch_Jiki1_1_Sx1_1 = 0
                     ch_Jiki1_1_Sy1_1 = -1 : If ch_Jiki1_1_Sy1_1 <= 0 Then ch_Jiki1_1_Sy1_1 = 0
@@ -317,7 +317,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Dy = 0
                 End If
             Case Keys.Left
-                If igs1_1 = 2 Then
+                If Layout_No = 2 Then
                     ch_Jiki1_1_Dy = 0
                 Else
                     ch_Jiki1_1_Dx = 0
@@ -325,7 +325,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Sy1_2 = -1 : If ch_Jiki1_1_Sy1_2 <= 0 Then ch_Jiki1_1_Sy1_2 = 0
                 End If
             Case Keys.Right
-                If igs1_1 = 2 Then
+                If Layout_No = 2 Then
                     ch_Jiki1_1_Dy = 0
                 Else
                     ch_Jiki1_1_Dx = 0
@@ -457,7 +457,7 @@ Partial Public Class Form1
         End Select
     End Sub
     Private Sub PicOnScreen1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicOnScreen1.MouseMove
-        If igs1_1 = 2 Then
+        If Layout_No = 2 Then
             ch_Jiki1_1_Px = e.Y - 25
             ' Rotated view: screen Y drives Px and screen X drives Py inverted. With Height 720
             ' and e.X 0, Py = -50 + 720 + 165 = 835. Each pixel right lowers Py by one.

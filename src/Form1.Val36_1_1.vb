@@ -7,7 +7,6 @@ Partial Public Class Form1
     ''' Each call advances the spawn counter of enemy Kazu0 by one and places at most one ring slot.
     ''' </summary>
     Public Sub SetTeki1_1Val36_1_1_1(ByVal Kazu0 As Integer)
-        Dim i As Integer
 
         '[設定]
         ch_Teki1_1_Val36_1_1_1_cnt(Kazu0) += 1
@@ -149,7 +148,6 @@ Partial Public Class Form1
     ''' Same 72-call schedule as set 1: slot k is placed when the count reaches 2k.
     ''' </summary>
     Public Sub SetTeki1_1Val36_1_1_2(ByVal Kazu0 As Integer)
-        Dim i As Integer
 
         '[設定]
         ch_Teki1_1_Val36_1_1_2_cnt(Kazu0) += 1
@@ -268,7 +266,6 @@ Partial Public Class Form1
     ''' Same 72-call schedule as set 1: slot k is placed when the count reaches 2k.
     ''' </summary>
     Public Sub SetTeki1_1Val36_1_1_3(ByVal Kazu0 As Integer)
-        Dim i As Integer
 
         '[設定]
         ch_Teki1_1_Val36_1_1_3_cnt(Kazu0) += 1

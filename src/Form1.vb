@@ -21,10 +21,6 @@ Partial Public Class Form1
     Public ch_Backs0_0_0_Px, ch_Backs0_0_0_Py, ch_Backs0_0_0_Dx, ch_Backs0_0_0_Dy As Integer        '表示座標
     'スクロール背景関連変数
     Public ch_Back0_0_0_Px, ch_Back0_0_0_Py, ch_Back0_0_0_Dx, ch_Back0_0_0_Dy As Integer        '表示座標
-    ''' <summary>
-    ''' In Visual Basic, one As clause types every name in the comma list before it, so all four
-    ''' names here are Integer. The same rule holds for every multi-name line in this class.
-    ''' </summary>
     Public ch_Back0_0_1_Px, ch_Back0_0_1_Py, ch_Back0_0_1_Dx, ch_Back0_0_1_Dy As Integer        '表示座標
     Public ch_Back0_0_2_Px, ch_Back0_0_2_Py, ch_Back0_0_2_Dx, ch_Back0_0_2_Dy As Integer        '表示座標
     Public ch_Back0_0_3_Px, ch_Back0_0_3_Py, ch_Back0_0_3_Dx, ch_Back0_0_3_Dy As Integer        '表示座標
@@ -60,11 +56,6 @@ Partial Public Class Form1
     Public ch_Jiki1_1_BkfCt1_1, ch_Jiki1_1_BkfCnt1_1 As Integer
     Public ch_Jiki1_1_BonBon, ch_Jiki1_1_BonBon_Cnt, ch_Jiki1_1_Active As Integer
     Public ch_Jiki1_1_Bkf1_1_St, ch_Jiki1_1_Bkf1_1_Lt, ch_Jiki1_1_Bkf1_1_Rt As Integer
-    ''' <summary>
-    ''' Constants in a class are implicitly Shared and are fixed at compile time. Used as a ReDim
-    ''' upper bound, 10 gives indices 0 through 10, which is 11 slots, because Visual Basic bounds
-    ''' are inclusive.
-    ''' </summary>
     Public Const ch_Jiki1_1_Bkf1_1_MAX As Integer = 10
     Public ch_Jiki1_1_Shot1_1_Py_Ft, ch_Jiki1_1_Shot1_1_Py_St As Integer
 
@@ -105,10 +96,6 @@ Partial Public Class Form1
     'レーザー
 
     '敵関連
-    ''' <summary>
-    ''' Used as an inclusive ReDim bound, 125 gives 126 enemy slots, numbered 0 through 125. A loop
-    ''' with For i = 0 To ch_Teki1_1_MAX visits every one of them.
-    ''' </summary>
     Public Const ch_Teki1_1_MAX As Integer = 125
 
     ''' <summary>
@@ -120,10 +107,6 @@ Partial Public Class Form1
     Public Const ch_Teki1_1_M_Val1_1_2_MAX As Integer = 4
     Public Const ch_Teki1_1_M_Val1_1_3_MAX As Integer = 5
 
-    ''' <summary>
-    ''' Every E_Val group uses 5. Declaring the constant after its arrays is allowed because the
-    ''' order of member declarations does not matter in Visual Basic.
-    ''' </summary>
     Public Const ch_Teki1_1_E_Val1_1_0_MAX As Integer = 5
     Public Const ch_Teki1_1_E_Val1_1_1_MAX As Integer = 5
     Public Const ch_Teki1_1_E_Val1_1_2_MAX As Integer = 5
@@ -182,15 +165,8 @@ Partial Public Class Form1
     Public Const ch_Teki1_1_55_C_Val1_1_9_MAX As Integer = 12
 
     'アイテム
-    ''' <summary>
-    ''' A value of 0 used as an inclusive upper bound still gives one slot, index 0. Used as a count
-    ''' or an exclusive limit, it gives none.
-    ''' </summary>
     Public Const ch_Item1_1_MAX As Integer = 0
     'コインアイテム
-    ''' <summary>
-    ''' Used as an inclusive bound, 5 gives six coin slots per row, numbered 0 through 5.
-    ''' </summary>
     Public Const ch_CoinItem1_1_MAX As Integer = 5
 
     '表示文字
@@ -218,10 +194,6 @@ Partial Public Class Form1
     Friend WithEvents picTeki1_14 As System.Windows.Forms.PictureBox
     Friend WithEvents picTeki1_15 As System.Windows.Forms.PictureBox
     Friend WithEvents picTeki1_16 As System.Windows.Forms.PictureBox
-    ''' <summary>
-    ''' Declaration order has no effect on these fields, so picTeki1_22 and picTeki1_17 being listed
-    ''' late changes nothing.
-    ''' </summary>
     Friend WithEvents picTeki1_18 As System.Windows.Forms.PictureBox
     Friend WithEvents picTeki1_19 As System.Windows.Forms.PictureBox
     Friend WithEvents picTeki1_20 As System.Windows.Forms.PictureBox

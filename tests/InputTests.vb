@@ -199,7 +199,7 @@ Public Class InputTests
             Assert.Equal(sizes(k), f.Size)
             Assert.Equal(boxes(k), Screen(f).Bounds)
         Next
-        Assert.Equal(-1, f.igs1_1)
+        Assert.Equal(-1, f.Layout_No)
         f.Close()
     End Sub
 
