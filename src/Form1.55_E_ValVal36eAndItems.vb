@@ -272,8 +272,6 @@ Partial Public Class Form1
                         ch_Item1_1_dx(Kazu0, Kazu1) = -5 - 1 - 1 - 1
                         ch_Item1_1_dy(Kazu0, Kazu1) = -5 - 1 - 1 - 1
                         ch_Item1_1_dr1_1(Kazu0, Kazu1) = Math.Atan2(ch_Item1_1_y(Kazu0, Kazu1) + 8 - (ch_Jiki1_1_Py + 50), ch_Item1_1_x(Kazu0, Kazu1) + 16 - (ch_Jiki1_1_Px + 25))
-                        ' Option Strict Off lets the Double result be rounded back into the
-                        ' Integer position.
                         ch_Item1_1_x(Kazu0, Kazu1) = ch_Item1_1_x(Kazu0, Kazu1) + ch_Item1_1_dx(Kazu0, Kazu1) * Math.Cos(ch_Item1_1_dr1_1(Kazu0, Kazu1))
                         ch_Item1_1_y(Kazu0, Kazu1) = ch_Item1_1_y(Kazu0, Kazu1) + ch_Item1_1_dy(Kazu0, Kazu1) * Math.Sin(ch_Item1_1_dr1_1(Kazu0, Kazu1))
                     Else

@@ -466,8 +466,6 @@ Partial Public Class Form1
             ' Offsets centre the picture box within a 550 by 720 field, with the cursor 25 and 50
             ' pixels from the sprite origin. With Width 500 and e.X 100, Px = 100 - 25 + 25 = 100.
             ch_Jiki1_1_Px = e.X - 25 + (m_Screen_Width - Me.PicOnScreen1.Width) / 2
-            ' The "/" gives a Double that is rounded on assignment, since Option Strict is Off. A
-            ' half gets banker's rounding: 75.5 becomes 76, and 74.5 becomes 74.
             ch_Jiki1_1_Py = e.Y - 50 + (m_Screen_Height - Me.PicOnScreen1.Height) / 2
         End If
     End Sub

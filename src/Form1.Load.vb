@@ -29,8 +29,7 @@ Partial Public Class Form1
         'メイン画面の位置と大きさの設定
         PicOnScreen1.Location = New Size(0, 0)
         ' Me.Size is the outer window size, frame and title bar included. That leaves 566 - 550 =
-        ' 16 by 740 - 720 = 20 pixels around this 550 x 720 screen box. The Location above is
-        ' given as a Size(0, 0); it becomes a Point only because Option Strict is Off.
+        ' 16 by 740 - 720 = 20 pixels around this 550 x 720 screen box.
         PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
 
         '背景画像を設定
