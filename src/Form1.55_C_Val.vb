@@ -13,7 +13,7 @@ Partial Public Class Form1
 		' play.
 		Dim i As Integer
 		
-		For i = 0 To 12
+		For i = 0 To ch_Teki1_1_55_C_Val1_1_2_MAX
 			ch_Teki1_1_55_C_Val1_1_2_x(i) = 0
 			ch_Teki1_1_55_C_Val1_1_2_y(i) = 0 
             ch_Teki1_1_55_C_Val1_1_2_dx(i) = 0
@@ -146,7 +146,7 @@ Partial Public Class Form1
 		
         ' Each slot goes through three steps in order: advance, off-screen reset, then the hit
         ' test at its new position.
-        For i = 0 To 12
+        For i = 0 To ch_Teki1_1_55_C_Val1_1_2_MAX
 
             If ch_Teki1_1_55_C_Val1_1_2_active(i) = 1 Then
 
@@ -196,7 +196,7 @@ Partial Public Class Form1
 		' Same reset as the 1_2 set, for the 1_3 arrays and counter.
 		Dim i As Integer
 		
-		For i = 0 To 12
+		For i = 0 To ch_Teki1_1_55_C_Val1_1_3_MAX
 			ch_Teki1_1_55_C_Val1_1_3_x(i) = 0
 			ch_Teki1_1_55_C_Val1_1_3_y(i) = 0
         ch_Teki1_1_55_C_Val1_1_3_dx(i) = 0
@@ -312,7 +312,7 @@ Partial Public Class Form1
 		
 		Dim i As Integer
 		
-        For i = 0 To 12
+        For i = 0 To ch_Teki1_1_55_C_Val1_1_3_MAX
 
             If ch_Teki1_1_55_C_Val1_1_3_active(i) = 1 Then
 
@@ -354,7 +354,7 @@ Partial Public Class Form1
 		' Same reset as the 1_2 set, for the 1_4 arrays and counter.
 		Dim i As Integer
 		
-		For i = 0 To 12
+		For i = 0 To ch_Teki1_1_55_C_Val1_1_4_MAX
 			ch_Teki1_1_55_C_Val1_1_4_x(i) = 0
 			ch_Teki1_1_55_C_Val1_1_4_y(i) = 0
         ch_Teki1_1_55_C_Val1_1_4_dx(i) = 0
@@ -469,7 +469,7 @@ Partial Public Class Form1
 		
 		Dim i As Integer
 		
-        For i = 0 To 12
+        For i = 0 To ch_Teki1_1_55_C_Val1_1_4_MAX
 
             If ch_Teki1_1_55_C_Val1_1_4_active(i) = 1 Then
 
@@ -509,7 +509,7 @@ Partial Public Class Form1
 		' Same reset as the 1_2 set, for the 1_5 arrays and counter.
 		Dim i As Integer
 		
-		For i = 0 To 12
+		For i = 0 To ch_Teki1_1_55_C_Val1_1_5_MAX
 			ch_Teki1_1_55_C_Val1_1_5_x(i) = 0
 			ch_Teki1_1_55_C_Val1_1_5_y(i) = 0
         ch_Teki1_1_55_C_Val1_1_5_dx(i) = 0
@@ -624,7 +624,7 @@ Partial Public Class Form1
 		
 		Dim i As Integer
 		
-        For i = 0 To 12
+        For i = 0 To ch_Teki1_1_55_C_Val1_1_5_MAX
 
             If ch_Teki1_1_55_C_Val1_1_5_active(i) = 1 Then
 
@@ -664,7 +664,7 @@ Partial Public Class Form1
 		' Same reset as the 1_2 set, for the 1_6 arrays and counter.
 		Dim i As Integer
 		
-		For i = 0 To 12
+		For i = 0 To ch_Teki1_1_55_C_Val1_1_6_MAX
 			ch_Teki1_1_55_C_Val1_1_6_x(i) = 0
 			ch_Teki1_1_55_C_Val1_1_6_y(i) = 0
         ch_Teki1_1_55_C_Val1_1_6_dx(i) = 0

@@ -68,7 +68,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_55_C_Val1_1_6()
 
-        For i As Integer = 0 To 12 Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_6_MAX Step +1
 
             If ch_Teki1_1_55_C_Val1_1_6_active(i) = 1 Then
                 ' CInt rounds each frame's step to a whole pixel, and values halfway between round
@@ -124,7 +124,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_55_C_Val1_1_7()
 
-        For i As Integer = 0 To 12 Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_7_MAX Step +1
 
             ch_Teki1_1_55_C_Val1_1_7_x(i) = 0
             ch_Teki1_1_55_C_Val1_1_7_y(i) = 0
@@ -199,7 +199,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_55_C_Val1_1_7()
 
-        For i As Integer = 0 To 12 Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_7_MAX Step +1
 
             If ch_Teki1_1_55_C_Val1_1_7_active(i) = 1 Then
             ch_Teki1_1_55_C_Val1_1_7_x(i) += CInt(ch_Teki1_1_55_C_Val1_1_7_dx(i) * Math.Cos(Math.PI + ch_Teki1_1_55_C_Val1_1_7_dr(i)))
@@ -236,7 +236,7 @@ Partial Public Class Form1
 
     Public Sub InitTeki1_1_55_C_Val1_1_8()
 
-        For i As Integer = 0 To 12 Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_8_MAX Step +1
 
             ch_Teki1_1_55_C_Val1_1_8_x(i) = 0
             ch_Teki1_1_55_C_Val1_1_8_y(i) = 0
@@ -302,7 +302,7 @@ Partial Public Class Form1
 
     Public Sub MoveTeki1_1_55_C_Val1_1_8()
 
-        For i As Integer = 0 To 12 Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_8_MAX Step +1
 
             If ch_Teki1_1_55_C_Val1_1_8_active(i) = 1 Then
             ch_Teki1_1_55_C_Val1_1_8_x(i) += CInt(ch_Teki1_1_55_C_Val1_1_8_dx(i) * Math.Cos(Math.PI + ch_Teki1_1_55_C_Val1_1_8_dr(i)))
@@ -339,7 +339,7 @@ Partial Public Class Form1
 
     Public Sub InitTeki1_1_55_C_Val1_1_9()
 
-        For i As Integer = 0 To 12 Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_9_MAX Step +1
 
             ch_Teki1_1_55_C_Val1_1_9_x(i) = 0
             ch_Teki1_1_55_C_Val1_1_9_y(i) = 0
@@ -405,7 +405,7 @@ Partial Public Class Form1
 
     Public Sub MoveTeki1_1_55_C_Val1_1_9()
 
-        For i As Integer = 0 To 12 Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_9_MAX Step +1
 
             If ch_Teki1_1_55_C_Val1_1_9_active(i) = 1 Then
 

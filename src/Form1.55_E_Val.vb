@@ -28,7 +28,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub MoveTeki1_1_55_E_Val1_1_4()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_1_4_MAX
             If ch_Teki1_1_55_E_Val1_1_4_active(j) = 1 Then
                 ' The travel angle is dr plus 200 degrees. dr points from the player to the
                 ' bullet, so 180 degrees would head straight at the player and 200 turns the
@@ -75,7 +75,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub InitTeki1_1_55_E_Val1_2_0()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_2_0_MAX
             ch_Teki1_1_55_E_Val1_2_0_x(j) = 0
             ch_Teki1_1_55_E_Val1_2_0_y(j) = 0
             ch_Teki1_1_55_E_Val1_2_0_dx(j) = 0
@@ -135,7 +135,7 @@ Partial Public Class Form1
     End Sub
     Sub MoveTeki1_1_55_E_Val1_2_0()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_2_0_MAX
             If ch_Teki1_1_55_E_Val1_2_0_active(j) = 1 Then
                 ' Offset 180 degrees: this set flies straight at where the player was at launch.
                 ch_Teki1_1_55_E_Val1_2_0_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_0_dx(j) * Math.Cos(Math.PI / 180 * 180 + ch_Teki1_1_55_E_Val1_2_0_dr(j)))
@@ -169,7 +169,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub InitTeki1_1_55_E_Val1_2_1()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_2_1_MAX
             ch_Teki1_1_55_E_Val1_2_1_x(j) = 0
             ch_Teki1_1_55_E_Val1_2_1_y(j) = 0
             ch_Teki1_1_55_E_Val1_2_1_dx(j) = 0
@@ -218,7 +218,7 @@ Partial Public Class Form1
     End Sub
     Sub MoveTeki1_1_55_E_Val1_2_1()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_2_1_MAX
             If ch_Teki1_1_55_E_Val1_2_1_active(j) = 1 Then
                 ' Offset 170 degrees turns this set 10 degrees off the aimed line, mirroring the
                 ' 190 set.
@@ -251,7 +251,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub InitTeki1_1_55_E_Val1_2_2()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_2_2_MAX
             ch_Teki1_1_55_E_Val1_2_2_x(j) = 0
             ch_Teki1_1_55_E_Val1_2_2_y(j) = 0
             ch_Teki1_1_55_E_Val1_2_2_dx(j) = 0
@@ -298,7 +298,7 @@ Partial Public Class Form1
     End Sub
     Sub MoveTeki1_1_55_E_Val1_2_2()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_2_2_MAX
             If ch_Teki1_1_55_E_Val1_2_2_active(j) = 1 Then
                 ' Offset 190 degrees: 10 degrees off the aimed line, opposite to the 170 set.
                 ch_Teki1_1_55_E_Val1_2_2_x(j) += CInt(ch_Teki1_1_55_E_Val1_2_2_dx(j) * Math.Cos(Math.PI / 180 * 190 + ch_Teki1_1_55_E_Val1_2_2_dr(j)))
@@ -330,7 +330,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub InitTeki1_1_55_E_Val1_2_3()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_2_3_MAX
             ch_Teki1_1_55_E_Val1_2_3_x(j) = 0
             ch_Teki1_1_55_E_Val1_2_3_y(j) = 0
             ch_Teki1_1_55_E_Val1_2_3_dx(j) = 0
@@ -377,7 +377,7 @@ Partial Public Class Form1
     End Sub
     Sub MoveTeki1_1_55_E_Val1_2_3()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_2_3_MAX
             If ch_Teki1_1_55_E_Val1_2_3_active(j) = 1 Then
                 ' Offset 160 degrees: 20 degrees off the aimed line, opposite to the 200 set of
                 ' MoveTeki1_1_55_E_Val1_1_4. Together the offsets 160, 170, 180, 190 and 200 form
@@ -412,7 +412,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub InitTeki1_1_55_E_Val1_2_4()
         Dim j%
-        For j = 0 To 6
+        For j = 0 To ch_Teki1_1_55_E_Val1_2_4_MAX
             ch_Teki1_1_55_E_Val1_2_4_x(j) = 0
             ch_Teki1_1_55_E_Val1_2_4_y(j) = 0
             ch_Teki1_1_55_E_Val1_2_4_dx(j) = 0

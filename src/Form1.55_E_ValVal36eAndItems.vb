@@ -31,7 +31,7 @@ Partial Public Class Form1
     End Sub
     Public Sub MoveTeki1_1_55_E_Val1_2_4()
         Dim Kazu0 As Integer
-        For Kazu0 = 0 To 6
+        For Kazu0 = 0 To ch_Teki1_1_55_E_Val1_2_4_MAX
             If ch_Teki1_1_55_E_Val1_2_4_active(Kazu0) = 1 Then
                 ' The heading is 200 degrees plus this bullet's own dr offset in radians. CInt
                 ' rounds each step to a whole pixel, so small speeds can round to zero movement on
@@ -64,7 +64,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_55_Val36e_1_1_1()
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
-        For Kazu0 = 0 To 3
+        For Kazu0 = 0 To ch_Teki1_1_55_Val36e_1_1_1_MAX
             For Kazu1 = 0 To 36
                 ch_Teki1_1_55_Val36e_1_1_1_x(Kazu0, Kazu1) = Er5550
                 ch_Teki1_1_55_Val36e_1_1_1_y(Kazu0, Kazu1) = Er5550
@@ -118,7 +118,7 @@ Partial Public Class Form1
     Public Sub MoveTeki1_1_55_Val36e_1_1_1()
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
-        For Kazu0 = 0 To 3
+        For Kazu0 = 0 To ch_Teki1_1_55_Val36e_1_1_1_MAX
             For Kazu1 = 0 To 36
                 If ch_Teki1_1_55_Val36e_1_1_1_active(Kazu0, Kazu1) = 1 Then
                     ' The angle is Kazu1 * 10 degrees, so the 37 bullets of a ring cover 0 to 360
@@ -157,7 +157,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_55_Val36e_1_1_2()
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
-        For Kazu0 = 0 To 3
+        For Kazu0 = 0 To ch_Teki1_1_55_Val36e_1_1_2_MAX
             For Kazu1 = 0 To 36
                 ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) = Er5550
                 ch_Teki1_1_55_Val36e_1_1_2_y(Kazu0, Kazu1) = Er5550
@@ -205,7 +205,7 @@ Partial Public Class Form1
     Public Sub MoveTeki1_1_55_Val36e_1_1_2()
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
-        For Kazu0 = 0 To 3
+        For Kazu0 = 0 To ch_Teki1_1_55_Val36e_1_1_2_MAX
             For Kazu1 = 0 To 36
                 If ch_Teki1_1_55_Val36e_1_1_2_active(Kazu0, Kazu1) = 1 Then
                     ch_Teki1_1_55_Val36e_1_1_2_x(Kazu0, Kazu1) -= CInt(ch_Teki1_1_55_Val36e_1_1_2_dx(Kazu0, Kazu1) * Math.Cos(10 * Kazu1 * Math.PI / 180))
@@ -232,7 +232,7 @@ Partial Public Class Form1
     End Sub
     Public Sub InitItem1_1()
         For Kazu0 = 0 To ch_Teki1_1_MAX
-            For Kazu1 = 0 To 0
+            For Kazu1 = 0 To ch_Item1_1_MAX
                 ch_Item1_1_x(Kazu0, Kazu1) = Er5550
                 ch_Item1_1_y(Kazu0, Kazu1) = 5550
                 ch_Item1_1_dx(Kazu0, Kazu1) = 0
@@ -247,7 +247,7 @@ Partial Public Class Form1
     End Sub
     Public Sub MoveItem1_1()
         For Kazu0 = 0 To ch_Teki1_1_MAX
-            For Kazu1 = 0 To 0
+            For Kazu1 = 0 To ch_Item1_1_MAX
                 ' An item drops only on the update where that enemy's BonBon_Cnt is exactly 18,
                 ' and only while its slot is free. Each enemy has a single item slot (second index
                 ' 0).
@@ -323,7 +323,7 @@ Partial Public Class Form1
     End Sub
     Public Sub InitCoinItem1_1()
         For Kazu0 = 0 To ch_Teki1_1_MAX
-            For Kazu1 = 0 To 5
+            For Kazu1 = 0 To ch_CoinItem1_1_MAX
                 ch_CoinItem1_1_x(Kazu0, Kazu1) = Er5550
                 ch_CoinItem1_1_y(Kazu0, Kazu1) = 5550
                 ch_CoinItem1_1_dx(Kazu0, Kazu1) = 0
@@ -339,7 +339,7 @@ Partial Public Class Form1
     Public Sub MoveCoinItem1_1()
         Dim ra As New Random
         For Kazu0 = 0 To ch_Teki1_1_MAX
-            For Kazu1 = 0 To 5
+            For Kazu1 = 0 To ch_CoinItem1_1_MAX
                 ' Coins drop when BonBon_Cnt is exactly 20 (3*4+6+2). Each enemy drops up to six
                 ' coins, one per free slot.
                 If (ch_CoinItem1_1_Active(Kazu0, Kazu1) = 0) And ch_Teki1_1_BonBon_Cnt(Kazu0) = 3 * 4 + 6 + 2 Then

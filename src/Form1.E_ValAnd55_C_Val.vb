@@ -11,7 +11,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 5
+            For j = 0 To ch_Teki1_1_E_Val1_1_2_MAX
                 If ch_Teki1_1_E_Val1_1_2_active(i, j) = 1 Then
                     ' A fixed angle offset is added to the heading stored at firing, so this
                     ' volley does not follow the straight line to the aim point. CInt rounds each
@@ -54,7 +54,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 5
+            For j = 0 To ch_Teki1_1_E_Val1_1_3_MAX
                 ch_Teki1_1_E_Val1_1_3_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_3_y(i, j) = 0
                 ch_Teki1_1_E_Val1_1_3_dx(i, j) = 0
@@ -113,7 +113,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 5
+            For j = 0 To ch_Teki1_1_E_Val1_1_3_MAX
                 If ch_Teki1_1_E_Val1_1_3_active(i, j) = 1 Then
                     ch_Teki1_1_E_Val1_1_3_x(i, j) = ch_Teki1_1_E_Val1_1_3_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_3_dx(i, j) * System.Math.Cos(2.792526803190927 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_3_y(i, j) = ch_Teki1_1_E_Val1_1_3_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_3_dy(i, j) * System.Math.Sin(2.792526803190927 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
@@ -145,7 +145,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 5
+            For j = 0 To ch_Teki1_1_E_Val1_1_4_MAX
                 ch_Teki1_1_E_Val1_1_4_x(i, j) = 0
                 ch_Teki1_1_E_Val1_1_4_y(i, j) = 0
                 ch_Teki1_1_E_Val1_1_4_dx(i, j) = 0
@@ -193,7 +193,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         For i = 0 To ch_Teki1_1_MAX
-            For j = 0 To 5
+            For j = 0 To ch_Teki1_1_E_Val1_1_4_MAX
                 If ch_Teki1_1_E_Val1_1_4_active(i, j) = 1 Then
                     ch_Teki1_1_E_Val1_1_4_x(i, j) = ch_Teki1_1_E_Val1_1_4_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_4_dx(i, j) * System.Math.Cos(3.490658503988659 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_4_y(i, j) = ch_Teki1_1_E_Val1_1_4_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_4_dy(i, j) * System.Math.Sin(3.490658503988659 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
@@ -223,7 +223,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_55_C_Val1_1_0()
         Dim i As Integer
-        For i = 0 To 12
+        For i = 0 To ch_Teki1_1_55_C_Val1_1_0_MAX
             ch_Teki1_1_55_C_Val1_1_0_x(i) = 0
             ch_Teki1_1_55_C_Val1_1_0_y(i) = 0
             ch_Teki1_1_55_C_Val1_1_0_dx(i) = 0
@@ -285,7 +285,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_55_C_Val1_1_0()
         Dim i As Integer
-        For i = 0 To 12
+        For i = 0 To ch_Teki1_1_55_C_Val1_1_0_MAX
             If ch_Teki1_1_55_C_Val1_1_0_active(i) = 1 Then
                 ' Adding pi reverses the heading, so the shot flies at the player's centre as it
                 ' was when the shot was fired. Example: bullet centre (100, 0) and player centre
@@ -319,7 +319,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_55_C_Val1_1_1()
         Dim i As Integer
-        For i = 0 To 12
+        For i = 0 To ch_Teki1_1_55_C_Val1_1_1_MAX
             ch_Teki1_1_55_C_Val1_1_1_x(i) = 0
             ch_Teki1_1_55_C_Val1_1_1_y(i) = 0
             ch_Teki1_1_55_C_Val1_1_1_dx(i) = 0
@@ -374,7 +374,7 @@ Partial Public Class Form1
     End Sub
     Public Sub MoveTeki1_1_55_C_Val1_1_1()
         Dim i As Integer
-        For i = 0 To 12
+        For i = 0 To ch_Teki1_1_55_C_Val1_1_1_MAX
             If ch_Teki1_1_55_C_Val1_1_1_active(i) = 1 Then
                 ch_Teki1_1_55_C_Val1_1_1_x(i) = ch_Teki1_1_55_C_Val1_1_1_x(i) + CInt(ch_Teki1_1_55_C_Val1_1_1_dx(i) * System.Math.Cos(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_1_dr(i)))
                 ch_Teki1_1_55_C_Val1_1_1_y(i) = ch_Teki1_1_55_C_Val1_1_1_y(i) + CInt(ch_Teki1_1_55_C_Val1_1_1_dy(i) * System.Math.Sin(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_1_dr(i)))

@@ -313,7 +313,7 @@ Partial Public Class Form1
 		Dim Kazu1 As Integer
 
 		For Kazu0 = 0 To ch_Teki1_1_MAX
-			For Kazu1 = 0 To 4
+			For Kazu1 = 0 To ch_Teki1_1_M_Val1_1_0_MAX
 				ch_Teki1_1_M_Val1_1_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
 				ch_Teki1_1_M_Val1_1_0_y(Kazu0, Kazu1) = CInt((m_Screen_Height - 10) / 2)
 				ch_Teki1_1_M_Val1_1_0_dx(Kazu0, Kazu1) = 0

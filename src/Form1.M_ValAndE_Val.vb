@@ -18,7 +18,7 @@ Partial Public Class Form1
         '　敵１の移動処理
         '==================================
         For cnt0 = 0 To ch_Teki1_1_MAX
-            For cnt2 = 0 To 4
+            For cnt2 = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                 ' 敵１の位置を動かす。
                 If ch_Teki1_1_M_Val1_1_0_active(cnt0, cnt2) = 1 Then
 
@@ -140,7 +140,7 @@ Partial Public Class Form1
         Dim cnt2 As Integer
 
         For cnt0 = 0 To ch_Teki1_1_MAX
-            For cnt2 = 0 To 5
+            For cnt2 = 0 To ch_Teki1_1_M_Val1_1_1_MAX
                 ' x starts at m_Screen_Width + 2550, past the m_Screen_Width + 330 bound, so the first Move call
                 ' catches every slot in the bounds check and parks it.
                 ch_Teki1_1_M_Val1_1_1_x(cnt0, cnt2) = (m_Screen_Width + (255 * 10))
@@ -294,7 +294,7 @@ Partial Public Class Form1
         '　敵１の移動処理
         '==================================
         For cnt0 = 0 To ch_Teki1_1_MAX
-            For cnt2 = 0 To 5
+            For cnt2 = 0 To ch_Teki1_1_M_Val1_1_1_MAX
                 ' 敵１の位置を動かす。
                 If ch_Teki1_1_M_Val1_1_1_active(cnt0, cnt2) = 1 Then
 
@@ -402,7 +402,7 @@ Partial Public Class Form1
         Dim cnt2 As Integer
 
         For cnt0 = 0 To ch_Teki1_1_MAX
-            For cnt2 = 0 To 5
+            For cnt2 = 0 To ch_Teki1_1_E_Val1_1_0_MAX
                 ch_Teki1_1_E_Val1_1_0_x(cnt0, cnt2) = 0
                 ch_Teki1_1_E_Val1_1_0_y(cnt0, cnt2) = 0
                 ch_Teki1_1_E_Val1_1_0_dx(cnt0, cnt2) = 0
@@ -511,7 +511,7 @@ Partial Public Class Form1
         ' bounds and flags a hit on the player's ship on contact.
         Dim cnt2 As Integer
         For cnt0 = 0 To ch_Teki1_1_MAX
-            For cnt2 = 0 To 5
+            For cnt2 = 0 To ch_Teki1_1_E_Val1_1_0_MAX
                 ' ちいさい爆発をの位置を動かす。
                 If ch_Teki1_1_E_Val1_1_0_active(cnt0, cnt2) = 1 Then
 
@@ -585,7 +585,7 @@ Partial Public Class Form1
         Dim cnt2 As Integer
 
         For cnt0 = 0 To ch_Teki1_1_MAX
-            For cnt2 = 0 To 5
+            For cnt2 = 0 To ch_Teki1_1_E_Val1_1_1_MAX
                 ch_Teki1_1_E_Val1_1_1_x(cnt0, cnt2) = 0
                 ch_Teki1_1_E_Val1_1_1_y(cnt0, cnt2) = 0
                 ch_Teki1_1_E_Val1_1_1_dx(cnt0, cnt2) = 0
@@ -690,7 +690,7 @@ Partial Public Class Form1
         ' angle.
         Dim cnt2 As Integer
         For cnt0 = 0 To ch_Teki1_1_MAX
-            For cnt2 = 0 To 5
+            For cnt2 = 0 To ch_Teki1_1_E_Val1_1_1_MAX
                 ' ちいさい爆発をの位置を動かす。
                 If ch_Teki1_1_E_Val1_1_1_active(cnt0, cnt2) = 1 Then
 
@@ -764,7 +764,7 @@ Partial Public Class Form1
         Dim cnt2 As Integer
 
         For cnt0 = 0 To ch_Teki1_1_MAX
-            For cnt2 = 0 To 5
+            For cnt2 = 0 To ch_Teki1_1_E_Val1_1_2_MAX
                 ch_Teki1_1_E_Val1_1_2_x(cnt0, cnt2) = 0
                 ch_Teki1_1_E_Val1_1_2_y(cnt0, cnt2) = 0
                 ch_Teki1_1_E_Val1_1_2_dx(cnt0, cnt2) = 0

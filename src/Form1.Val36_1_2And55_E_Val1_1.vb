@@ -74,7 +74,7 @@ Partial Public Class Form1
 	Sub InitTeki1_1_55_E_Val1_1_0()
 		Dim i As Integer
 
-		For i = 0 To 6
+		For i = 0 To ch_Teki1_1_55_E_Val1_1_0_MAX
 
 			ch_Teki1_1_55_E_Val1_1_0_x(i) = 0
 			ch_Teki1_1_55_E_Val1_1_0_y(i) = 0
@@ -163,7 +163,7 @@ Partial Public Class Form1
 	Sub MoveTeki1_1_55_E_Val1_1_0()
 		Dim i As Integer
 
-		For i = 0 To 6
+		For i = 0 To ch_Teki1_1_55_E_Val1_1_0_MAX
 
 			If ch_Teki1_1_55_E_Val1_1_0_active(i) = 1 Then
 				' For example, if the bullet spawned level with the ship and to its right, dr = 0
@@ -204,7 +204,7 @@ Partial Public Class Form1
 	Sub InitTeki1_1_55_E_Val1_1_1()
 		Dim i As Integer
 
-		For i = 0 To 6
+		For i = 0 To ch_Teki1_1_55_E_Val1_1_1_MAX
 
 			ch_Teki1_1_55_E_Val1_1_1_x(i) = 0
 			ch_Teki1_1_55_E_Val1_1_1_y(i) = 0
@@ -273,7 +273,7 @@ Partial Public Class Form1
 	Sub MoveTeki1_1_55_E_Val1_1_1()
 		Dim i As Integer
 
-		For i = 0 To 6
+		For i = 0 To ch_Teki1_1_55_E_Val1_1_1_MAX
 
 			If ch_Teki1_1_55_E_Val1_1_1_active(i) = 1 Then
 				' Aims 10 degrees (PI / 18) to one side of the straight shot.
@@ -309,7 +309,7 @@ Partial Public Class Form1
 	Sub InitTeki1_1_55_E_Val1_1_2()
 		Dim i As Integer
 
-		For i = 0 To 6
+		For i = 0 To ch_Teki1_1_55_E_Val1_1_2_MAX
 
 			ch_Teki1_1_55_E_Val1_1_2_x(i) = 0
 			ch_Teki1_1_55_E_Val1_1_2_y(i) = 0
@@ -378,7 +378,7 @@ Partial Public Class Form1
 	Sub MoveTeki1_1_55_E_Val1_1_2()
 		Dim i As Integer
 
-		For i = 0 To 6
+		For i = 0 To ch_Teki1_1_55_E_Val1_1_2_MAX
 
 			If ch_Teki1_1_55_E_Val1_1_2_active(i) = 1 Then
 				' Aims 10 degrees to the other side, so the _1 and _2 bursts fan out around the
@@ -415,7 +415,7 @@ Partial Public Class Form1
 	Sub InitTeki1_1_55_E_Val1_1_3()
 		Dim i As Integer
 
-		For i = 0 To 6
+		For i = 0 To ch_Teki1_1_55_E_Val1_1_3_MAX
 
 			ch_Teki1_1_55_E_Val1_1_3_x(i) = 0
 			ch_Teki1_1_55_E_Val1_1_3_y(i) = 0
@@ -484,7 +484,7 @@ Partial Public Class Form1
 	Sub MoveTeki1_1_55_E_Val1_1_3()
 		Dim i As Integer
 
-		For i = 0 To 6
+		For i = 0 To ch_Teki1_1_55_E_Val1_1_3_MAX
 
 			If ch_Teki1_1_55_E_Val1_1_3_active(i) = 1 Then
 				' Aims 20 degrees (PI / 9) to the same side as _1.
@@ -520,7 +520,7 @@ Partial Public Class Form1
 	Sub InitTeki1_1_55_E_Val1_1_4()
 		Dim i As Integer
 
-		For i = 0 To 6
+		For i = 0 To ch_Teki1_1_55_E_Val1_1_4_MAX
 
 			ch_Teki1_1_55_E_Val1_1_4_x(i) = 0
 			ch_Teki1_1_55_E_Val1_1_4_y(i) = 0
