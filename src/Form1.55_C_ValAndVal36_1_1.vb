@@ -42,22 +42,22 @@ Partial Public Class Form1
     Public Sub SetTeki1_1_55_C_Val1_1_6()
 
         ch_Teki1_1_55_C_Val1_1_6_cnt += 1
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 2 Then : PutTeki1_1_55_C_Val1_1_6(0) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 4 Then : PutTeki1_1_55_C_Val1_1_6(1) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 6 Then : PutTeki1_1_55_C_Val1_1_6(2) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 8 Then : PutTeki1_1_55_C_Val1_1_6(3) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 10 Then : PutTeki1_1_55_C_Val1_1_6(4) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 12 Then : PutTeki1_1_55_C_Val1_1_6(5) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 14 Then : PutTeki1_1_55_C_Val1_1_6(6) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 16 Then : PutTeki1_1_55_C_Val1_1_6(7) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 18 Then : PutTeki1_1_55_C_Val1_1_6(8) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 20 Then : PutTeki1_1_55_C_Val1_1_6(9) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_6(10) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 24 Then : PutTeki1_1_55_C_Val1_1_6(11) : End If
-        If ch_Teki1_1_55_C_Val1_1_6_cnt = 26 Then : PutTeki1_1_55_C_Val1_1_6(12) : End If
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 2 Then PutTeki1_1_55_C_Val1_1_6(0)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 4 Then PutTeki1_1_55_C_Val1_1_6(1)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 6 Then PutTeki1_1_55_C_Val1_1_6(2)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 8 Then PutTeki1_1_55_C_Val1_1_6(3)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 10 Then PutTeki1_1_55_C_Val1_1_6(4)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 12 Then PutTeki1_1_55_C_Val1_1_6(5)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 14 Then PutTeki1_1_55_C_Val1_1_6(6)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 16 Then PutTeki1_1_55_C_Val1_1_6(7)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 18 Then PutTeki1_1_55_C_Val1_1_6(8)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 20 Then PutTeki1_1_55_C_Val1_1_6(9)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 22 Then PutTeki1_1_55_C_Val1_1_6(10)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 24 Then PutTeki1_1_55_C_Val1_1_6(11)
+        If ch_Teki1_1_55_C_Val1_1_6_cnt = 26 Then PutTeki1_1_55_C_Val1_1_6(12)
         ' Resetting the counter restarts the launch schedule. Slots are only launched if they were
         ' cleared before their count comes round again.
-        If ch_Teki1_1_55_C_Val1_1_6_cnt >= 580 Then : ch_Teki1_1_55_C_Val1_1_6_cnt = 0 : End If
+        If ch_Teki1_1_55_C_Val1_1_6_cnt >= 580 Then ch_Teki1_1_55_C_Val1_1_6_cnt = 0
 
     End Sub
 
@@ -68,7 +68,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_55_C_Val1_1_6()
 
-        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_6_MAX Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_6_MAX
 
             If ch_Teki1_1_55_C_Val1_1_6_active(i) = 1 Then
                 ' CInt rounds each frame's step to a whole pixel, and values halfway between round
@@ -124,7 +124,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_55_C_Val1_1_7()
 
-        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_7_MAX Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_7_MAX
 
             ch_Teki1_1_55_C_Val1_1_7_x(i) = 0
             ch_Teki1_1_55_C_Val1_1_7_y(i) = 0
@@ -175,20 +175,20 @@ Partial Public Class Form1
     Public Sub SetTeki1_1_55_C_Val1_1_7()
 
         ch_Teki1_1_55_C_Val1_1_7_cnt += 1
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 2 Then : PutTeki1_1_55_C_Val1_1_7(0) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 4 Then : PutTeki1_1_55_C_Val1_1_7(1) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 6 Then : PutTeki1_1_55_C_Val1_1_7(2) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 8 Then : PutTeki1_1_55_C_Val1_1_7(3) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 10 Then : PutTeki1_1_55_C_Val1_1_7(4) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 12 Then : PutTeki1_1_55_C_Val1_1_7(5) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 14 Then : PutTeki1_1_55_C_Val1_1_7(6) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 16 Then : PutTeki1_1_55_C_Val1_1_7(7) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 18 Then : PutTeki1_1_55_C_Val1_1_7(8) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 20 Then : PutTeki1_1_55_C_Val1_1_7(9) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_7(10) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 24 Then : PutTeki1_1_55_C_Val1_1_7(11) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt = 26 Then : PutTeki1_1_55_C_Val1_1_7(12) : End If
-        If ch_Teki1_1_55_C_Val1_1_7_cnt >= 580 Then : ch_Teki1_1_55_C_Val1_1_7_cnt = 0 : End If
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 2 Then PutTeki1_1_55_C_Val1_1_7(0)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 4 Then PutTeki1_1_55_C_Val1_1_7(1)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 6 Then PutTeki1_1_55_C_Val1_1_7(2)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 8 Then PutTeki1_1_55_C_Val1_1_7(3)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 10 Then PutTeki1_1_55_C_Val1_1_7(4)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 12 Then PutTeki1_1_55_C_Val1_1_7(5)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 14 Then PutTeki1_1_55_C_Val1_1_7(6)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 16 Then PutTeki1_1_55_C_Val1_1_7(7)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 18 Then PutTeki1_1_55_C_Val1_1_7(8)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 20 Then PutTeki1_1_55_C_Val1_1_7(9)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 22 Then PutTeki1_1_55_C_Val1_1_7(10)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 24 Then PutTeki1_1_55_C_Val1_1_7(11)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt = 26 Then PutTeki1_1_55_C_Val1_1_7(12)
+        If ch_Teki1_1_55_C_Val1_1_7_cnt >= 580 Then ch_Teki1_1_55_C_Val1_1_7_cnt = 0
 
     End Sub
 
@@ -199,7 +199,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_55_C_Val1_1_7()
 
-        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_7_MAX Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_7_MAX
 
             If ch_Teki1_1_55_C_Val1_1_7_active(i) = 1 Then
             ch_Teki1_1_55_C_Val1_1_7_x(i) += CInt(ch_Teki1_1_55_C_Val1_1_7_dx(i) * Math.Cos(Math.PI + ch_Teki1_1_55_C_Val1_1_7_dr(i)))
@@ -236,7 +236,7 @@ Partial Public Class Form1
 
     Public Sub InitTeki1_1_55_C_Val1_1_8()
 
-        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_8_MAX Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_8_MAX
 
             ch_Teki1_1_55_C_Val1_1_8_x(i) = 0
             ch_Teki1_1_55_C_Val1_1_8_y(i) = 0
@@ -282,27 +282,27 @@ Partial Public Class Form1
     Public Sub SetTeki1_1_55_C_Val1_1_8()
 
         ch_Teki1_1_55_C_Val1_1_8_cnt += 1
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 2 Then : PutTeki1_1_55_C_Val1_1_8(0) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 4 Then : PutTeki1_1_55_C_Val1_1_8(1) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 6 Then : PutTeki1_1_55_C_Val1_1_8(2) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 8 Then : PutTeki1_1_55_C_Val1_1_8(3) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 10 Then : PutTeki1_1_55_C_Val1_1_8(4) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 12 Then : PutTeki1_1_55_C_Val1_1_8(5) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 14 Then : PutTeki1_1_55_C_Val1_1_8(6) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 16 Then : PutTeki1_1_55_C_Val1_1_8(7) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 18 Then : PutTeki1_1_55_C_Val1_1_8(8) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 20 Then : PutTeki1_1_55_C_Val1_1_8(9) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_8(10) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 24 Then : PutTeki1_1_55_C_Val1_1_8(11) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt = 26 Then : PutTeki1_1_55_C_Val1_1_8(12) : End If
-        If ch_Teki1_1_55_C_Val1_1_8_cnt >= 580 Then : ch_Teki1_1_55_C_Val1_1_8_cnt = 0 : End If
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 2 Then PutTeki1_1_55_C_Val1_1_8(0)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 4 Then PutTeki1_1_55_C_Val1_1_8(1)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 6 Then PutTeki1_1_55_C_Val1_1_8(2)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 8 Then PutTeki1_1_55_C_Val1_1_8(3)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 10 Then PutTeki1_1_55_C_Val1_1_8(4)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 12 Then PutTeki1_1_55_C_Val1_1_8(5)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 14 Then PutTeki1_1_55_C_Val1_1_8(6)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 16 Then PutTeki1_1_55_C_Val1_1_8(7)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 18 Then PutTeki1_1_55_C_Val1_1_8(8)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 20 Then PutTeki1_1_55_C_Val1_1_8(9)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 22 Then PutTeki1_1_55_C_Val1_1_8(10)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 24 Then PutTeki1_1_55_C_Val1_1_8(11)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt = 26 Then PutTeki1_1_55_C_Val1_1_8(12)
+        If ch_Teki1_1_55_C_Val1_1_8_cnt >= 580 Then ch_Teki1_1_55_C_Val1_1_8_cnt = 0
 
     End Sub
 
 
     Public Sub MoveTeki1_1_55_C_Val1_1_8()
 
-        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_8_MAX Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_8_MAX
 
             If ch_Teki1_1_55_C_Val1_1_8_active(i) = 1 Then
             ch_Teki1_1_55_C_Val1_1_8_x(i) += CInt(ch_Teki1_1_55_C_Val1_1_8_dx(i) * Math.Cos(Math.PI + ch_Teki1_1_55_C_Val1_1_8_dr(i)))
@@ -339,7 +339,7 @@ Partial Public Class Form1
 
     Public Sub InitTeki1_1_55_C_Val1_1_9()
 
-        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_9_MAX Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_9_MAX
 
             ch_Teki1_1_55_C_Val1_1_9_x(i) = 0
             ch_Teki1_1_55_C_Val1_1_9_y(i) = 0
@@ -385,27 +385,27 @@ Partial Public Class Form1
     Public Sub SetTeki1_1_55_C_Val1_1_9()
 
         ch_Teki1_1_55_C_Val1_1_9_cnt += 1
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 2 Then : PutTeki1_1_55_C_Val1_1_9(0) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 4 Then : PutTeki1_1_55_C_Val1_1_9(1) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 6 Then : PutTeki1_1_55_C_Val1_1_9(2) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 8 Then : PutTeki1_1_55_C_Val1_1_9(3) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 10 Then : PutTeki1_1_55_C_Val1_1_9(4) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 12 Then : PutTeki1_1_55_C_Val1_1_9(5) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 14 Then : PutTeki1_1_55_C_Val1_1_9(6) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 16 Then : PutTeki1_1_55_C_Val1_1_9(7) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 18 Then : PutTeki1_1_55_C_Val1_1_9(8) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 20 Then : PutTeki1_1_55_C_Val1_1_9(9) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 22 Then : PutTeki1_1_55_C_Val1_1_9(10) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 24 Then : PutTeki1_1_55_C_Val1_1_9(11) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt = 26 Then : PutTeki1_1_55_C_Val1_1_9(12) : End If
-        If ch_Teki1_1_55_C_Val1_1_9_cnt >= 580 Then : ch_Teki1_1_55_C_Val1_1_9_cnt = 0 : End If
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 2 Then PutTeki1_1_55_C_Val1_1_9(0)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 4 Then PutTeki1_1_55_C_Val1_1_9(1)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 6 Then PutTeki1_1_55_C_Val1_1_9(2)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 8 Then PutTeki1_1_55_C_Val1_1_9(3)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 10 Then PutTeki1_1_55_C_Val1_1_9(4)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 12 Then PutTeki1_1_55_C_Val1_1_9(5)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 14 Then PutTeki1_1_55_C_Val1_1_9(6)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 16 Then PutTeki1_1_55_C_Val1_1_9(7)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 18 Then PutTeki1_1_55_C_Val1_1_9(8)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 20 Then PutTeki1_1_55_C_Val1_1_9(9)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 22 Then PutTeki1_1_55_C_Val1_1_9(10)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 24 Then PutTeki1_1_55_C_Val1_1_9(11)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt = 26 Then PutTeki1_1_55_C_Val1_1_9(12)
+        If ch_Teki1_1_55_C_Val1_1_9_cnt >= 580 Then ch_Teki1_1_55_C_Val1_1_9_cnt = 0
 
     End Sub
 
 
     Public Sub MoveTeki1_1_55_C_Val1_1_9()
 
-        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_9_MAX Step +1
+        For i As Integer = 0 To ch_Teki1_1_55_C_Val1_1_9_MAX
 
             If ch_Teki1_1_55_C_Val1_1_9_active(i) = 1 Then
 
