@@ -16,8 +16,8 @@ Partial Public Class Form1
                     ' A fixed angle offset is added to the heading stored at firing, so this
                     ' volley does not follow the straight line to the aim point. CInt rounds each
                     ' axis step to a whole pixel every frame.
-                    ch_Teki1_1_E_Val1_1_2_x(i, j) = ch_Teki1_1_E_Val1_1_2_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_2_dx(i, j) * System.Math.Cos(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(i, j)))
-                    ch_Teki1_1_E_Val1_1_2_y(i, j) = ch_Teki1_1_E_Val1_1_2_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_2_dy(i, j) * System.Math.Sin(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(i, j)))
+                    ch_Teki1_1_E_Val1_1_2_x(i, j) = ch_Teki1_1_E_Val1_1_2_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_2_dx(i, j) * System.Math.Cos(Math.PI * 19 / 18 + ch_Teki1_1_E_Val1_1_2_dr(i, j)))
+                    ch_Teki1_1_E_Val1_1_2_y(i, j) = ch_Teki1_1_E_Val1_1_2_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_2_dy(i, j) * System.Math.Sin(Math.PI * 19 / 18 + ch_Teki1_1_E_Val1_1_2_dr(i, j)))
                 End If
                 ' Each shot is parked once it is 30 pixels past either side or 60 past the top or
                 ' bottom.
@@ -115,8 +115,8 @@ Partial Public Class Form1
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To ch_Teki1_1_E_Val1_1_3_MAX
                 If ch_Teki1_1_E_Val1_1_3_active(i, j) = 1 Then
-                    ch_Teki1_1_E_Val1_1_3_x(i, j) = ch_Teki1_1_E_Val1_1_3_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_3_dx(i, j) * System.Math.Cos(2.792526803190927 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
-                    ch_Teki1_1_E_Val1_1_3_y(i, j) = ch_Teki1_1_E_Val1_1_3_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_3_dy(i, j) * System.Math.Sin(2.792526803190927 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
+                    ch_Teki1_1_E_Val1_1_3_x(i, j) = ch_Teki1_1_E_Val1_1_3_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_3_dx(i, j) * System.Math.Cos(Math.PI / 180 * 160 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
+                    ch_Teki1_1_E_Val1_1_3_y(i, j) = ch_Teki1_1_E_Val1_1_3_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_3_dy(i, j) * System.Math.Sin(Math.PI / 180 * 160 + ch_Teki1_1_E_Val1_1_3_dr(i, j)))
                 End If
                 ' Each shot is cleared on its own once it leaves the field.
                 If ch_Teki1_1_E_Val1_1_3_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(i, j) >= CInt(m_Screen_Width) + 30 Or ch_Teki1_1_E_Val1_1_3_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(i, j) >= CInt(m_Screen_Height) + 60 Then
@@ -195,8 +195,8 @@ Partial Public Class Form1
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To ch_Teki1_1_E_Val1_1_4_MAX
                 If ch_Teki1_1_E_Val1_1_4_active(i, j) = 1 Then
-                    ch_Teki1_1_E_Val1_1_4_x(i, j) = ch_Teki1_1_E_Val1_1_4_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_4_dx(i, j) * System.Math.Cos(3.490658503988659 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
-                    ch_Teki1_1_E_Val1_1_4_y(i, j) = ch_Teki1_1_E_Val1_1_4_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_4_dy(i, j) * System.Math.Sin(3.490658503988659 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
+                    ch_Teki1_1_E_Val1_1_4_x(i, j) = ch_Teki1_1_E_Val1_1_4_x(i, j) + CInt(ch_Teki1_1_E_Val1_1_4_dx(i, j) * System.Math.Cos(Math.PI / 180 * 200 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
+                    ch_Teki1_1_E_Val1_1_4_y(i, j) = ch_Teki1_1_E_Val1_1_4_y(i, j) + CInt(ch_Teki1_1_E_Val1_1_4_dy(i, j) * System.Math.Sin(Math.PI / 180 * 200 + ch_Teki1_1_E_Val1_1_4_dr(i, j)))
                 End If
                 ' Each shot is cleared on its own once it leaves the field.
                 If ch_Teki1_1_E_Val1_1_4_x(i, j) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(i, j) >= CInt(m_Screen_Width) + 30 Or ch_Teki1_1_E_Val1_1_4_y(i, j) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(i, j) >= CInt(m_Screen_Height) + 60 Then
@@ -291,8 +291,8 @@ Partial Public Class Form1
                 ' was when the shot was fired. Example: bullet centre (100, 0) and player centre
                 ' (100, 200) give Atan2(-200, 0) = -pi/2, and adding pi gives pi/2. With m_Back_No
                 ' at 0, the shot moves 0 in x and +20 in y each frame.
-                ch_Teki1_1_55_C_Val1_1_0_x(i) = ch_Teki1_1_55_C_Val1_1_0_x(i) + CInt(ch_Teki1_1_55_C_Val1_1_0_dx(i) * System.Math.Cos(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_0_dr(i)))
-                ch_Teki1_1_55_C_Val1_1_0_y(i) = ch_Teki1_1_55_C_Val1_1_0_y(i) + CInt(ch_Teki1_1_55_C_Val1_1_0_dy(i) * System.Math.Sin(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_0_dr(i)))
+                ch_Teki1_1_55_C_Val1_1_0_x(i) = ch_Teki1_1_55_C_Val1_1_0_x(i) + CInt(ch_Teki1_1_55_C_Val1_1_0_dx(i) * System.Math.Cos(Math.PI + ch_Teki1_1_55_C_Val1_1_0_dr(i)))
+                ch_Teki1_1_55_C_Val1_1_0_y(i) = ch_Teki1_1_55_C_Val1_1_0_y(i) + CInt(ch_Teki1_1_55_C_Val1_1_0_dy(i) * System.Math.Sin(Math.PI + ch_Teki1_1_55_C_Val1_1_0_dr(i)))
             End If
             ' Each shot of the stream is parked once it leaves the field. The margin here is 500
             ' pixels wider than for the E volleys.
@@ -376,8 +376,8 @@ Partial Public Class Form1
         Dim i As Integer
         For i = 0 To ch_Teki1_1_55_C_Val1_1_1_MAX
             If ch_Teki1_1_55_C_Val1_1_1_active(i) = 1 Then
-                ch_Teki1_1_55_C_Val1_1_1_x(i) = ch_Teki1_1_55_C_Val1_1_1_x(i) + CInt(ch_Teki1_1_55_C_Val1_1_1_dx(i) * System.Math.Cos(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_1_dr(i)))
-                ch_Teki1_1_55_C_Val1_1_1_y(i) = ch_Teki1_1_55_C_Val1_1_1_y(i) + CInt(ch_Teki1_1_55_C_Val1_1_1_dy(i) * System.Math.Sin(3.141592653589793 + ch_Teki1_1_55_C_Val1_1_1_dr(i)))
+                ch_Teki1_1_55_C_Val1_1_1_x(i) = ch_Teki1_1_55_C_Val1_1_1_x(i) + CInt(ch_Teki1_1_55_C_Val1_1_1_dx(i) * System.Math.Cos(Math.PI + ch_Teki1_1_55_C_Val1_1_1_dr(i)))
+                ch_Teki1_1_55_C_Val1_1_1_y(i) = ch_Teki1_1_55_C_Val1_1_1_y(i) + CInt(ch_Teki1_1_55_C_Val1_1_1_dy(i) * System.Math.Sin(Math.PI + ch_Teki1_1_55_C_Val1_1_1_dr(i)))
             End If
             ' Parks each shot of the right-hand stream once it passes the widened margin.
             If ch_Teki1_1_55_C_Val1_1_1_x(i) <= -530 Or ch_Teki1_1_55_C_Val1_1_1_x(i) >= CInt(m_Screen_Width) + 30 + 500 Or ch_Teki1_1_55_C_Val1_1_1_y(i) <= -560 Or ch_Teki1_1_55_C_Val1_1_1_y(i) >= CInt(m_Screen_Height) + 60 + 500 Then

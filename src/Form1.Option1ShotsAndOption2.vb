@@ -422,8 +422,8 @@ Partial Public Class Form1
                 ' tick, so one turn takes 90 ticks. At 391 the angle is 0, which puts the helper
                 ' at player x + 93, y + 25, the same height it held just before. Dx and Dy are
                 ' rewritten to 80 every tick, so values set elsewhere do not last here.
-                ch_Jiki1_1_Op1_2_Px = CInt(Math.Floor(ch_Jiki1_1_Px + 13 + ch_Jiki1_1_Op1_2_Dx * Math.Cos(((0 + 4 * (m_GameTime - 391)) * 3.141592653589793 / 180)))) '自機座標1_2
-                ch_Jiki1_1_Op1_2_Py = CInt(Math.Floor(ch_Jiki1_1_Py + 25 + ch_Jiki1_1_Op1_2_Dy * Math.Sin(((0 + 4 * (m_GameTime - 391)) * 3.141592653589793 / 180)))) '自機座標1_2
+                ch_Jiki1_1_Op1_2_Px = CInt(Math.Floor(ch_Jiki1_1_Px + 13 + ch_Jiki1_1_Op1_2_Dx * Math.Cos(((0 + 4 * (m_GameTime - 391)) * Math.PI / 180)))) '自機座標1_2
+                ch_Jiki1_1_Op1_2_Py = CInt(Math.Floor(ch_Jiki1_1_Py + 25 + ch_Jiki1_1_Op1_2_Dy * Math.Sin(((0 + 4 * (m_GameTime - 391)) * Math.PI / 180)))) '自機座標1_2
 
                 ' BkfCt steps through 1..20 and resets to 0 on the tick it reaches 20, so one
                 ' cycle is 20 ticks. BkfCnt rises by 1 on counts 1..10 and falls by 1 on counts

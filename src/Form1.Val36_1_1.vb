@@ -209,15 +209,15 @@ Partial Public Class Form1
                     End If
                     If m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No >= 5 Then
                         ' The added constant is π/2, which turns the whole ring by 90°.
-                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_2_dx(i, k) * Math.Cos(1.5707963267948966 + 10 * k * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_2_dy(i, k) * Math.Sin(1.5707963267948966 + 10 * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_2_dx(i, k) * Math.Cos(Math.PI / 2 + 10 * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_2_dy(i, k) * Math.Sin(Math.PI / 2 + 10 * k * Math.PI / 180))
                     End If
                     ' A value of 50 or more also passes the test above, so both updates run in one
                     ' frame and the bullet moves by the sum of the 90° and 120° offset steps.
                     If 50 <= m_Back_No Then
                         ' The added constant is 2π/3, a 120° turn.
-                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_2_dx(i, k) * Math.Cos(2.0943951023931953 + 10 * k * Math.PI / 180))
-                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_2_dy(i, k) * Math.Sin(2.0943951023931953 + 10 * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_x(i, k) = ch_Teki1_1_Val36_1_1_2_x(i, k) - CInt(ch_Teki1_1_Val36_1_1_2_dx(i, k) * Math.Cos(Math.PI * 2 / 3 + 10 * k * Math.PI / 180))
+                        ch_Teki1_1_Val36_1_1_2_y(i, k) = ch_Teki1_1_Val36_1_1_2_y(i, k) + CInt(ch_Teki1_1_Val36_1_1_2_dy(i, k) * Math.Sin(Math.PI * 2 / 3 + 10 * k * Math.PI / 180))
                     End If
 
                 End If
