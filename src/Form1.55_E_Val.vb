@@ -38,8 +38,8 @@ Partial Public Class Form1
                 ch_Teki1_1_55_E_Val1_1_4_y(j) += CInt(ch_Teki1_1_55_E_Val1_1_4_dy(j) * Math.Sin(Math.PI / 180 * 200 + ch_Teki1_1_55_E_Val1_1_4_dr(j)))
             End If
 
-            ' This runs for inactive slots too. A bullet is retired once it is 30 past 0 or m_Screen_Width
-            ' horizontally, or 60 past 0 or m_Screen_Height vertically.
+            ' This runs for inactive slots too. A bullet is retired once it is 30 past 0 or
+            ' m_Screen_Width horizontally, or 60 past 0 or m_Screen_Height vertically.
             If ch_Teki1_1_55_E_Val1_1_4_x(j) <= -30 Or ch_Teki1_1_55_E_Val1_1_4_x(j) >= m_Screen_Width + 30 Or ch_Teki1_1_55_E_Val1_1_4_y(j) <= -60 Or ch_Teki1_1_55_E_Val1_1_4_y(j) >= m_Screen_Height + 60 Then
                 ' Parking at -5550 keeps the slot outside the bounds and below the x > 0 hit test,
                 ' so a retired bullet cannot hit.

@@ -356,8 +356,8 @@ Partial Public Class Form1
                     ch_CoinItem1_1_Active(Kazu0, Kazu1) = 1
                 End If
                 If ch_CoinItem1_1_Active(Kazu0, Kazu1) = 1 Then
-                    ' Once past m_Screen_Height - 400, coins home at speed 10. The coin centre (x+5, y+7) is
-                    ' aimed at the ship centre (Px+25, Py+50).
+                    ' Once past m_Screen_Height - 400, coins home at speed 10. The coin centre (x+5,
+                    ' y+7) is aimed at the ship centre (Px+25, Py+50).
                     If ch_CoinItem1_1_y(Kazu0, Kazu1) >= m_Screen_Height - 400 Then
                         ch_CoinItem1_1_dx(Kazu0, Kazu1) = -2 - 2 - 2 - 2 - 2
                         ch_CoinItem1_1_dy(Kazu0, Kazu1) = -2 - 2 - 2 - 2 - 2

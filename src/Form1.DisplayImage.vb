@@ -7,9 +7,9 @@ Partial Public Class Form1
     ''' <summary>
     ''' Composes one m_Screen_Width x m_Screen_Height frame from the sprites in the hidden picture
     ''' boxes, back to front, and shows it in PicOnScreen1, turned 90 degrees clockwise in the
-    ''' rotated layout (Layout_No = 2). Things are drawn only while their Active flag is 1. It also runs the explosions: a hit
-    ''' enemy is removed after 20 frames and counted, a shot-down bullet bursts for 6 frames and
-    ''' is parked, and the ship's explosion plays once and clears.
+    ''' rotated layout (Layout_No = 2). Things are drawn only while their Active flag is 1. It also
+    ''' runs the explosions: a hit enemy is removed after 20 frames and counted, a shot-down bullet
+    ''' bursts for 6 frames and is parked, and the ship's explosion plays once and clears.
     ''' </summary>
     Public Sub DisplayImage()
         Dim bmp As New Bitmap(m_Screen_Width, m_Screen_Height)
@@ -40,9 +40,9 @@ Partial Public Class Form1
                 Next
             Next
 
-            ' A hit enemy shows explosion frame BonBon_Cnt \ 2; after 20 frames it is parked the
-            ' way MoveTeki1_1 parks an enemy and counted as a kill. The enemy pulse (Pulse_On) changes the
-            ' size of the others about their centre.
+            ' A hit enemy shows explosion frame BonBon_Cnt \ 2; after 20 frames it is parked the way
+            ' MoveTeki1_1 parks an enemy and counted as a kill. The enemy pulse (Pulse_On) changes
+            ' the size of the others about their centre.
             For i = 0 To ch_Teki1_1_MAX
                 If ch_Teki1_1_Active(i) = 1 Then
                     If ch_Teki1_1_BonBon(i) = 1 Then

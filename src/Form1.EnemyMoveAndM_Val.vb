@@ -295,8 +295,8 @@ Partial Public Class Form1
 		End If
 
 		' The off-screen limit reaches much farther above (-1500) than to the left (-600) or past
-		' m_Screen_Width and m_Screen_Height (+570). A parked enemy goes to x = (m_Screen_Width - 30) / 2
-		' = 260 and to y = Er6550, and is deactivated.
+		' m_Screen_Width and m_Screen_Height (+570). A parked enemy goes to
+		' x = (m_Screen_Width - 30) / 2 = 260 and to y = Er6550, and is deactivated.
 		If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= m_Screen_Width + 570 Or ch_Teki1_1_Py(ti1_1) <= -1500 Or ch_Teki1_1_Py(ti1_1) >= m_Screen_Height + 570 Then
 			ch_Teki1_1_Px(ti1_1) = CInt((m_Screen_Width - 30) / 2)
 			ch_Teki1_1_Py(ti1_1) = Er6550

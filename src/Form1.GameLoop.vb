@@ -303,9 +303,9 @@ Partial Public Class Form1
 		If m_GameTime = 2890 Then
 			PutTeki1_1p(55, CInt((m_Screen_Width - 30) / 2), -510, 4, 4)
 		End If
-		' Enemies 0 to 49 qualify only between ticks 201 and 4000, with x from 0 to m_Screen_Width - 30 and
-		' y of 70 or more. The inner counter is unused, so the setter is called five times per
-		' qualifying enemy on each tick; changing the bound changes that count.
+		' Enemies 0 to 49 qualify only between ticks 201 and 4000, with x from 0 to
+		' m_Screen_Width - 30 and y of 70 or more. The inner counter is unused, so the setter is called five times
+		' per qualifying enemy on each tick; changing the bound changes that count.
 		For i = 0 To 49
 			For j = 0 To 4
 				If m_GameTime >= 201 And m_GameTime <= 4000 Then

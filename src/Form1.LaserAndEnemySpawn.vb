@@ -280,8 +280,8 @@ Partial Public Class Form1
 
         If ch_Teki1_1_Active(ti1_1) = 0 Then
 
-            ' Random.Next needs m_Screen_Width - 30 to be at least 0. The result stays below m_Screen_Width - 30,
-            ' which keeps the 30-pixel enemy inside the width.
+            ' Random.Next needs m_Screen_Width - 30 to be at least 0. The result stays below
+            ' m_Screen_Width - 30, which keeps the 30-pixel enemy inside the width.
             ch_Teki1_1_Px(ti1_1) = r1.Next(m_Screen_Width - 30)
             ' Starts well above the top edge, so the beam for this slot only arms after the
             ' enemy descends to -25.

@@ -86,8 +86,9 @@ Partial Public Class Form1
                     ch_Teki1_1_M_Val1_1_0_x( _
                         cnt0, cnt2) = (m_Screen_Width - 10) / 2
                     ' The bounds check runs for inactive slots too. The parked y is 2550 below
-                    ' m_Screen_Height, far past the m_Screen_Height + 60 bound, so a parked slot is caught again every
-                    ' frame. With dx and dy at 0 and active at 0 it stays out of play.
+                    ' m_Screen_Height, far past the m_Screen_Height + 60 bound, so a parked slot is
+                    ' caught again every frame. With dx and dy at 0 and active at 0 it stays out of
+                    ' play.
                     ch_Teki1_1_M_Val1_1_0_y( _
                         cnt0, cnt2) = m_Screen_Height + (51 * 50)
                     ' 移動量の設定 
@@ -141,8 +142,8 @@ Partial Public Class Form1
 
         For cnt0 = 0 To ch_Teki1_1_MAX
             For cnt2 = 0 To ch_Teki1_1_M_Val1_1_1_MAX
-                ' x starts at m_Screen_Width + 2550, past the m_Screen_Width + 330 bound, so the first Move call
-                ' catches every slot in the bounds check and parks it.
+                ' x starts at m_Screen_Width + 2550, past the m_Screen_Width + 330 bound, so the
+                ' first Move call catches every slot in the bounds check and parks it.
                 ch_Teki1_1_M_Val1_1_1_x(cnt0, cnt2) = (m_Screen_Width + (255 * 10))
                 ch_Teki1_1_M_Val1_1_1_y(cnt0, cnt2) = _
                     (m_Screen_Height - 10) / 2
@@ -352,8 +353,9 @@ Partial Public Class Form1
                     ' 初期位置の設定
                     ch_Teki1_1_M_Val1_1_1_x( _
                         cnt0, cnt2) = (m_Screen_Width - 10) / 2
-                    ' The parked y of m_Screen_Height + 2550 is past the bound, so a parked slot keeps being
-                    ' caught by the check each frame while it stays inactive and motionless.
+                    ' The parked y of m_Screen_Height + 2550 is past the bound, so a parked slot
+                    ' keeps being caught by the check each frame while it stays inactive and
+                    ' motionless.
                     ch_Teki1_1_M_Val1_1_1_y( _
                         cnt0, cnt2) = m_Screen_Height + (51 * 50)
                     ' 移動量の設定 

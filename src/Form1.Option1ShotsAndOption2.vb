@@ -189,9 +189,9 @@ Partial Public Class Form1
                 Next
                 For lp2_2 = 0 To ch_Teki1_1_MAX
                     For lp3 = 0 To 4
-                        ' A target counts only once its y reaches m_Screen_Height - 500. Horizontally the
-                        ' target spans x - 10 to x + 30. Columns run 0..4 here
-                        ' and 0..5 for M_Val1_1_1, so the arrays must be at least that wide.
+                        ' A target counts only once its y reaches m_Screen_Height - 500.
+                        ' Horizontally the target spans x - 10 to x + 30. Columns run 0..4 here and
+                        ' 0..5 for M_Val1_1_1, so the arrays must be at least that wide.
                         If (ch_Teki1_1_M_Val1_1_0_y(lp2_2, lp3) >= (m_Screen_Height - 500)) And _
                         ((ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) + 30) >= (ch_Teki1_1_M_Val1_1_0_x(lp2_2, lp3) - 10)) And _
                         (ch_Jiki1_1_Op1_1_Shot1_1_Px(lp1) <= (ch_Teki1_1_M_Val1_1_0_x(lp2_2, lp3) + 30)) And _

@@ -9,16 +9,17 @@ Partial Public Class Form1
 
             If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or _
                m_Back_No = 7 Or m_Back_No = 9 Then
-                ' During frames 251..290 the position is rewritten every frame. (m_Screen_Width - 50) / 2
-                ' leaves equal space on both sides of a 50-wide ship.
+                ' During frames 251..290 the position is rewritten every frame.
+                ' (m_Screen_Width - 50) / 2 leaves equal space on both sides of a 50-wide ship.
                 If m_GameTime >= 251 And m_GameTime <= 290 Then
                     '開始時の移動の設定
                     ch_Jiki1_1_Px = (m_Screen_Width - 50) / 2
                     ch_Jiki1_1_Py = m_Screen_Height - 280
                 End If
             Else
-                ' The ship starts 200 below m_Screen_Height. At 15 per frame for frames 201..220 it rises
-                ' 300, to m_Screen_Height - 100. The clamp from frame 221 then pulls it up to m_Screen_Height - 120.
+                ' The ship starts 200 below m_Screen_Height. At 15 per frame for frames 201..220 it
+                ' rises 300, to m_Screen_Height - 100. The clamp from frame 221 then pulls it up to
+                ' m_Screen_Height - 120.
                 If m_GameTime = 200 Then
                     ch_Jiki1_1_Px = (m_Screen_Width - 50) / 2
                     ch_Jiki1_1_Py = m_Screen_Height + (200)
@@ -50,9 +51,9 @@ Partial Public Class Form1
                 ch_Jiki1_1_Py += ch_Jiki1_1_Dy
             End If
 
-            ' The clamp is only applied from frame 221 to 3900, so entry and exit can go beyond
-            ' it. Px stays within 60 .. m_Screen_Width - 110 and Py within 260 .. m_Screen_Height - 120. The right
-            ' limit keeps a 60 margin beside a 50-wide ship.
+            ' The clamp is only applied from frame 221 to 3900, so entry and exit can go beyond it.
+            ' Px stays within 60 .. m_Screen_Width - 110 and Py within 260 .. m_Screen_Height - 120.
+            ' The right limit keeps a 60 margin beside a 50-wide ship.
             If m_GameTime >= 221 And m_GameTime <= 3900 Then
                 If ch_Jiki1_1_Px <= 60 Then ch_Jiki1_1_Px = 60
                 If ch_Jiki1_1_Px >= m_Screen_Width - 50 - 60 Then ch_Jiki1_1_Px = m_Screen_Width - 50 - 60

@@ -42,9 +42,9 @@ Partial Public Class Form1
                         ch_Teki1_1_Val36_1_1_3_y(i2, i) = ch_Teki1_1_Val36_1_1_3_y(i2, i) + CInt(ch_Teki1_1_Val36_1_1_3_dy(i2, i) * Math.Sin((Math.PI * 2 / 3 * 2) + 10 * i * Math.PI / 180))
                     End If
                 End If
-                ' The bullet is cleared once it is 30 pixels past any edge of the 0..m_Screen_Width by
-                ' 0..m_Screen_Height area. If m_Screen_Width or m_Screen_Height is still 0, nearly every bullet is cleared at
-                ' once.
+                ' The bullet is cleared once it is 30 pixels past any edge of the 0..m_Screen_Width
+                ' by 0..m_Screen_Height area. If m_Screen_Width or m_Screen_Height is still 0,
+                ' nearly every bullet is cleared at once.
                 If ch_Teki1_1_Val36_1_1_3_x(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_3_x(i2, i) >= m_Screen_Width + 30 Or ch_Teki1_1_Val36_1_1_3_y(i2, i) <= -30 Or ch_Teki1_1_Val36_1_1_3_y(i2, i) >= m_Screen_Height + 30 Then
                     ' The park spot lies outside the bounds, so a parked slot is parked again on
                     ' every call. Being negative, it also fails the x > 0 hit test.
